@@ -10,52 +10,9 @@ Partial Public Class Form1
 
 #Region " Windows フォーム デザイナで生成されたコード "
 
-    Public m_Jiki_No As Integer
-    Public m_Jiki_Suu As Integer
-    Public m_Lock_On_No As Integer
-    Public m_Laser_On As Integer
-    Public m_Laser_On_No As Integer
-    ''' <summary>
-    ''' Integer tops out at 2,147,483,647. With VB's default integer overflow checking, adding past
-    ''' that limit raises OverflowException instead of wrapping to a negative value.
-    ''' </summary>
-    Public m_Score As Integer
-    Public m_Gekituisuu As Integer
-    Public m_Itemusuu As Integer
-    Public m_CoinItemusuu As Integer
-    Public m_Totalsuu As Integer
-    Public m_HiScore As Integer
-    Public HG768 As Integer       '画面高さ768[pixel]
-    Public B480 As Integer        '画面高さ480[pixel]
-    Public igs_max1_1 As Integer 'ｽﾃｰｼﾞ数MAX
-    Public iwfs1_1 As Integer     'ウェーブ数(グループ表示数)
-    Public D2_1D As Integer        'ウェーブ表示時間
-    Public Click_Jiki_No As Integer
-    Public Click_Shot_No As Integer
 
-    Public m_Muteki_Mode As Integer
-    Public m_SpeedUp_On As Integer
-    Public m_BackFire_On As Integer
-    ''' <summary>
-    ''' This field has no As clause either, so it is also Object and late-bound. Assigning an
-    ''' Integer to it boxes the value, and reading it back into an Integer field converts it at run
-    ''' time.
-    ''' </summary>
-    Public Er6550
-    Public On_Px As Integer
-    Public On_Py As Integer
 
-    Public m_Game_Level As Integer
-    Public m_AutoPlay_On As Integer
-    Public m_RePlay_Memo_On As Integer
-    Public m_RePlay_On As Integer
 
-    Public m_Teki_Bakuen_On As Integer
-    Public m_Blend_Level As Integer
-    Public m_Back_Speed_Level As Integer
-    Public m_Back_Object_Level As Integer
-    Public m_Jiki_Speed_Level As Integer
-    Public m_Itemu_On As Integer
 
     Public ch_Back0_0_0_Dx As Integer
     Public ch_Back1_0_0_Px As Integer
@@ -128,7 +85,6 @@ Partial Public Class Form1
     ''' This is likewise a single step value for all shots of this type, not a per-shot value.
     ''' </summary>
     Public ch_Jiki1_1_Shot1_1_Py_St As Integer        'ｼｮｯﾄ_自機1_1_ｼｮｯﾄ1_1_Y座標ｵﾌｾｯﾄ増加値
-    Public ch_Jiki1_2_Shot1_1_No As Integer
     ''' <summary>
     ''' If used as an array bound, 9 gives ten slots, indexes 0 to 9. A loop written To MAX visits
     ''' all ten, while one written To MAX - 1 skips the last.
@@ -145,7 +101,6 @@ Partial Public Class Form1
     '連射時自機座標を木枯らし状に表示する***************************
     Public ch_Jiki1_1_Shot1_2_Py_Ft As Integer        'ｼｮｯﾄ_自機1_1_ｼｮｯﾄ1_2_Y座標ｵﾌｾｯﾄ初期値
     Public ch_Jiki1_1_Shot1_2_Py_St As Integer        'ｼｮｯﾄ_自機1_1_ｼｮｯﾄ1_2_Y座標ｵﾌｾｯﾄ増加値
-    Public ch_Jiki1_2_Shot1_2_No As Integer
     Public Const ch_Jiki1_1_Shot1_2_MAX As Integer = 9
     'キャラ_自機_０１_ｼｮｯﾄ1_2状態別変数
     'ｼｮｯﾄタイマー_螺旋
@@ -155,7 +110,6 @@ Partial Public Class Form1
     '連射時自機座標を木枯らし状に表示する***************************
     Public ch_Jiki1_1_Shot1_3_Py_Ft As Integer        'ｼｮｯﾄ_自機1_1_ｼｮｯﾄ1_3_Y座標ｵﾌｾｯﾄ初期値
     Public ch_Jiki1_1_Shot1_3_Py_St As Integer        'ｼｮｯﾄ_自機1_1_ｼｮｯﾄ1_3_Y座標ｵﾌｾｯﾄ増加値
-    Public ch_Jiki1_2_Shot1_3_No As Integer
     Public Const ch_Jiki1_1_Shot1_3_MAX As Integer = 9
     'キャラ_自機_０１_ｼｮｯﾄ1_3状態別変数
     'ｼｮｯﾄタイマー_螺旋
@@ -165,7 +119,6 @@ Partial Public Class Form1
     '連射時自機座標を木枯らし状に表示する***************************
     Public ch_Jiki1_1_Shot1_4_Py_Ft As Integer        'ｼｮｯﾄ_自機1_1_ｼｮｯﾄ1_4_Y座標ｵﾌｾｯﾄ初期値
     Public ch_Jiki1_1_Shot1_4_Py_St As Integer        'ｼｮｯﾄ_自機1_1_ｼｮｯﾄ1_4_Y座標ｵﾌｾｯﾄ増加値
-    Public ch_Jiki1_2_Shot1_4_No As Integer
     ''' <summary>
     ''' This bound is larger than those of the other regular shots: 49 gives fifty slots, indexes 0
     ''' to 49.
@@ -179,7 +132,6 @@ Partial Public Class Form1
     '連射時自機座標を木枯らし状に表示する***************************
     Public ch_Jiki1_1_Shot1_5_Py_Ft As Integer        'ｼｮｯﾄ_自機1_1_ｼｮｯﾄ1_5_Y座標ｵﾌｾｯﾄ初期値
     Public ch_Jiki1_1_Shot1_5_Py_St As Integer        'ｼｮｯﾄ_自機1_1_ｼｮｯﾄ1_5_Y座標ｵﾌｾｯﾄ増加値
-    Public ch_Jiki1_2_Shot1_5_No As Integer
     Public Const ch_Jiki1_1_Shot1_5_MAX As Integer = 9
     'キャラ_自機_０１_ｼｮｯﾄ1_5状態別変数
     'ｼｮｯﾄタイマー_螺旋
@@ -189,7 +141,6 @@ Partial Public Class Form1
     '連射時自機座標を木枯らし状に表示する***************************
     Public ch_Jiki1_1_Shot1_6_Py_Ft As Integer        'ｼｮｯﾄ_自機1_1_ｼｮｯﾄ1_6_Y座標ｵﾌｾｯﾄ初期値
     Public ch_Jiki1_1_Shot1_6_Py_St As Integer        'ｼｮｯﾄ_自機1_1_ｼｮｯﾄ1_6_Y座標ｵﾌｾｯﾄ増加値
-    Public ch_Jiki1_2_Shot1_6_No As Integer
     Public Const ch_Jiki1_1_Shot1_6_MAX As Integer = 9
     'キャラ_自機_０１_ｼｮｯﾄ1_6状態別変数
     'ｼｮｯﾄタイマー_爆弾
@@ -199,7 +150,6 @@ Partial Public Class Form1
     '連射時自機座標を木枯らし状に表示する***************************
     Public ch_Jiki1_1_Shot1_7_Py_Ft As Integer        'ｼｮｯﾄ_自機1_1_ｼｮｯﾄ1_7_Y座標ｵﾌｾｯﾄ初期値
     Public ch_Jiki1_1_Shot1_7_Py_St As Integer        'ｼｮｯﾄ_自機1_1_ｼｮｯﾄ1_7_Y座標ｵﾌｾｯﾄ増加値
-    Public ch_Jiki1_2_Shot1_7_No As Integer
     ''' <summary>
     ''' 79 gives eighty slots, indexes 0 to 79.
     ''' </summary>
