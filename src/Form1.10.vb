@@ -3,8 +3,8 @@ Partial Public Class Form1
 
 #Region "  Method  01 "
     ''' <summary>
-    ''' Moves enemy ti1_1 by one frame. Only the two animation counters check ch_Teki1_1_Active;
-    ''' movement, the bounds reset and the hit test run for any index passed in. The index blocks
+    ''' Moves enemy ti1_1 by one frame. Only the two animation counters and the hit test check
+    ''' ch_Teki1_1_Active; movement and the bounds reset run for any index passed in. The index blocks
     ''' below are not chained with Else, so an index that matches two blocks gets both moves in the
     ''' same frame.
     ''' </summary>
@@ -465,11 +465,11 @@ Partial Public Class Form1
             ch_Teki1_1_Active(ti1_1) = 0
         End If
         '---------------
-        If ch_Teki1_1_Px(ti1_1) + 15 <= ch_Jiki1_1_Px + 50 And ch_Teki1_1_Px(ti1_1) + 15 >= ch_Jiki1_1_Px _
+        If ch_Teki1_1_Active(ti1_1) = 1 And ch_Teki1_1_Px(ti1_1) + 15 <= ch_Jiki1_1_Px + 50 And ch_Teki1_1_Px(ti1_1) + 15 >= ch_Jiki1_1_Px _
         And ch_Teki1_1_Py(ti1_1) + 15 <= ch_Jiki1_1_Py + 80 And ch_Teki1_1_Py(ti1_1) + 15 >= ch_Jiki1_1_Py + 20 Then
             ' The test uses the enemy's point at +15,+15 against the box from ch_Jiki1_1_Px to +50
-            ' and from ch_Jiki1_1_Py + 20 to +80, with all edges inclusive. It runs after the
-            ' bounds reset, so an enemy reset this frame is tested at its parked position.
+            ' and from ch_Jiki1_1_Py + 20 to +80, with all edges inclusive. Only an active enemy
+            ' hits, so one switched off and parked by the bounds reset never does.
             ch_Teki1_1_BonBon(ti1_1) = 1
             ch_Jiki1_1_BonBon = 1
         End If

@@ -715,6 +715,9 @@ Partial Public Class Form1
         MoveTeki1_1_V4_1_Val0_0_0()
 
 
+        BonBonJiki1_1()
+        BonBonTeki1_1()
+
         ' Items are moved after the enemies, so drops are spawned from enemy positions updated
         ' this tick.
         MoveItem1_1()

@@ -194,9 +194,10 @@ Partial Public Class Form1
                 ' inclusive. Turning the shot off does not end the loop, so one shot can hit
                 ' several enemies in the same frame.
                 For b = 0 To ch_Teki1_1_MAX
-                    ' Enemies 0-53 and 56 and up are hit only at Py 190 or more, while 54 and 55
-                    ' need Py 360 or more. Below 56, an active laser prevents the kill, but the
-                    ' shot is still used up and sparks still start.
+                    ' Enemies 0-53 and 56 and up are hit only at Py 190 or more, 54 at Py 160 or
+                    ' more (as for the other shot kinds) and 55 at Py 360 or more. Below 56, an
+                    ' active laser prevents the kill, but the shot is still used up and sparks
+                    ' still start.
                     If b >= 0 And b <= 53 Then
                         If ch_Teki1_1_Py(b) >= 190 And ch_Jiki1_1_Shot1_7_Px(a) + 30 >= ch_Teki1_1_Px(b) And ch_Jiki1_1_Shot1_7_Px(a) <= ch_Teki1_1_Px(b) + 30 And ch_Jiki1_1_Shot1_7_Py(a) + 30 >= ch_Teki1_1_Py(b) And ch_Jiki1_1_Shot1_7_Py(a) <= ch_Teki1_1_Py(b) + 60 Then
                             If m_Laser_On = 0 Then ch_Teki1_1_BonBon(b) = 1
@@ -205,7 +206,7 @@ Partial Public Class Form1
                         End If
                     End If
                     If b = 54 Then
-                        If ch_Teki1_1_Py(b) >= 360 And ch_Jiki1_1_Shot1_7_Px(a) + 30 >= ch_Teki1_1_Px(b) And ch_Jiki1_1_Shot1_7_Px(a) <= ch_Teki1_1_Px(b) + 30 And ch_Jiki1_1_Shot1_7_Py(a) + 30 >= ch_Teki1_1_Py(b) And ch_Jiki1_1_Shot1_7_Py(a) <= ch_Teki1_1_Py(b) + 60 Then
+                        If ch_Teki1_1_Py(b) >= 160 And ch_Jiki1_1_Shot1_7_Px(a) + 30 >= ch_Teki1_1_Px(b) And ch_Jiki1_1_Shot1_7_Px(a) <= ch_Teki1_1_Px(b) + 30 And ch_Jiki1_1_Shot1_7_Py(a) + 30 >= ch_Teki1_1_Py(b) And ch_Jiki1_1_Shot1_7_Py(a) <= ch_Teki1_1_Py(b) + 60 Then
                             ' Enemy 54 can be destroyed only once m_GameTime reaches 3200. Before
                             ' that the shot is still used up.
                             If m_Laser_On = 0 Then If m_GameTime >= 3200 Then ch_Teki1_1_BonBon(b) = 1
