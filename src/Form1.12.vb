@@ -593,6 +593,7 @@ Partial Public Class Form1
 
         MoveBack0_0_0()
         MoveJiki1_1()
+        MoveTelop1_1()
 
 
         MoveJiki1_1Shot1_1()

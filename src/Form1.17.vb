@@ -126,6 +126,9 @@ Partial Public Class Form1
                 End If
             Next
 
+            'テロップ
+            DrawTelop1_1(g)
+
             ' Display > Blend lays the layer picture over the scene, translucent.
             If m_Di_Blend_On = 1 Then
                 Dim layer As New ImageAttributes()
@@ -154,6 +157,52 @@ Partial Public Class Form1
         Dim old As Image = PicOnScreen1.Image
         PicOnScreen1.Image = bmp
         If old IsNot Nothing Then old.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' The stage flow: the title with the ship type pick (stage 0), the banners where
+    ''' MoveTelop1_1 puts them, Next Stage with the record as the ship flies out of stages 1-4,
+    ''' and after stage 5 the staff roll with the ranking and the hi-score.
+    ''' </summary>
+    Sub DrawTelop1_1(ByVal g As Graphics)
+        Using f As New Font(FontFamily.GenericSansSerif, 10.0F, FontStyle.Bold)
+            If m_Back_No = 0 Then
+                If m_GameTime <= 100 Then DrawSprite(g, picTitle01.Image, 0, 0) Else DrawSprite(g, picTitle02.Image, 0, 0)
+                ' Ticks 101-200: the three ship types, the picked one framed.
+                If m_GameTime >= 101 Then
+                    Dim cd() As Image = {picCd_Im_0_1.Image, picCd_Im_0_2.Image, picCd_Im_0_3.Image}
+                    For k As Integer = 0 To 2
+                        DrawCentred(g, cd(k), B270 * (k + 1) \ 4, 360, cd(k).Width, cd(k).Height)
+                    Next
+                    DrawCentred(g, picCd_Im_0_4.Image, B270 * m_Jiki_No \ 4, 360, picCd_Im_0_4.Image.Width, picCd_Im_0_4.Image.Height)
+                End If
+            End If
+
+            DrawSprite(g, picGameStart1_1.Image, ch_GameStart1_1_Px, ch_GameStart1_1_Py)
+            DrawSprite(g, picWarning1_1.Image, ch_Warning1_1_Px, ch_Warning1_1_Py)
+            DrawSprite(g, picGameClear1_1.Image, ch_GameClear1_1_Px, ch_GameClear1_1_Py)
+            DrawSprite(g, picGameOver1_1.Image, ch_GameOver1_1_Px, ch_GameOver1_1_Py)
+
+            If m_Back_No >= 1 And m_Back_No <= 4 And m_GameTime >= 3901 And m_GameTime <= 4100 Then
+                Dim ns As Image = picNextStage1_1.Image
+                If (m_GameTime \ 10) Mod 2 = 1 Then ns = picNextStage1_2.Image
+                DrawSprite(g, ns, (B270 - ns.Width) \ 2, 100)
+                Dim kx As Integer = (B270 - picKiroku0_1.Image.Width) \ 2
+                DrawSprite(g, picKiroku0_1.Image, kx, 160)
+                g.DrawString("SCORE " & m_Score & vbCrLf & "KILLS " & m_Gekituisuu & vbCrLf & "ITEMS " & m_Itemusuu & vbCrLf & "TOTAL " & m_Totalsuu, f, Brushes.Black, kx + 10, 166)
+            End If
+
+            If m_Back_No = 5 And ch_StaffRoll1_1_Dy <> 0 Then
+                DrawSprite(g, picEndText0_1.Image, ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
+                DrawSprite(g, picEndText0_2.Image, ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 150)
+                DrawSprite(g, picEndText0_3.Image, ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 300)
+                ' The ranking rolls up behind the texts and stays in the middle.
+                Dim ry As Integer = Math.Max(ch_StaffRoll1_1_Py + 500, 180)
+                Dim rx As Integer = (B270 - picRanking0_1.Image.Width) \ 2
+                DrawSprite(g, picRanking0_1.Image, rx, ry)
+                g.DrawString("HI-SCORE " & m_HiScore, f, Brushes.Black, rx + 10, ry + 10)
+            End If
+        End Using
     End Sub
 
     ''' <summary>

@@ -66,4 +66,88 @@ Partial Public Class Form1
 
 #End Region
 
+#Region " テロップ "
+
+    ''' <summary>
+    ''' Moves the banners of the stage flow with their own fields, at the times of the flow in
+    ''' Timer1_Tick and MoveJiki1_1: Game Start while the ship flies in (to 290), Warning before
+    ''' the strong enemy 54 enters at 2950, Game Clear after stage 5 (3901 to 4100) and then the
+    ''' staff roll until the wrap at 5500, Game Over once the ship is switched off. InitData1_1
+    ''' parks them all at each stage's start; at the title they stay parked.
+    ''' </summary>
+    Sub MoveTelop1_1()
+        If m_Back_No = 0 Then
+            ParkTelop(ch_GameStart1_1_Px, ch_GameStart1_1_Py)
+            ParkTelop(ch_Warning1_1_Px, ch_Warning1_1_Py)
+            ParkTelop(ch_GameClear1_1_Px, ch_GameClear1_1_Py)
+            ParkTelop(ch_GameOver1_1_Px, ch_GameOver1_1_Py)
+            ParkTelop(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
+            Exit Sub
+        End If
+
+        'ゲームスタート: drops in from the top
+        If m_GameTime = 202 Then SetTelop(ch_GameStart1_1_Px, ch_GameStart1_1_Py, ch_GameStart1_1_Dx, ch_GameStart1_1_Dy, ch_GameStart1_1_Acnt, ch_GameStart1_1_Acn, picGameStart1_1.Image, -40, 0, 6, 35)
+        If m_GameTime = 291 Then ParkTelop(ch_GameStart1_1_Px, ch_GameStart1_1_Py)
+        StepTelop(ch_GameStart1_1_Px, ch_GameStart1_1_Py, ch_GameStart1_1_Dx, ch_GameStart1_1_Dy, ch_GameStart1_1_Acnt, ch_GameStart1_1_Acn)
+
+        'Warning: slides in from the right to the centre
+        If m_GameTime = 2800 Then
+            SetTelop(ch_Warning1_1_Px, ch_Warning1_1_Py, ch_Warning1_1_Dx, ch_Warning1_1_Dy, ch_Warning1_1_Acnt, ch_Warning1_1_Acn, picWarning1_1.Image, 200, -8, 0, (B270 + picWarning1_1.Image.Width) \ 2 \ 8)
+            ch_Warning1_1_Px = B270
+        End If
+        If m_GameTime = 2950 Then ParkTelop(ch_Warning1_1_Px, ch_Warning1_1_Py)
+        StepTelop(ch_Warning1_1_Px, ch_Warning1_1_Py, ch_Warning1_1_Dx, ch_Warning1_1_Dy, ch_Warning1_1_Acnt, ch_Warning1_1_Acn)
+
+        'ゲームクリア → スタッフロール
+        If m_Back_No = 5 Then
+            If m_GameTime = 3901 Then SetTelop(ch_GameClear1_1_Px, ch_GameClear1_1_Py, ch_GameClear1_1_Dx, ch_GameClear1_1_Dy, ch_GameClear1_1_Acnt, ch_GameClear1_1_Acn, picGameClear1_1.Image, -40, 0, 6, 35)
+            If m_GameTime = 4101 Then
+                ParkTelop(ch_GameClear1_1_Px, ch_GameClear1_1_Py)
+                ch_StaffRoll1_1_Px = (B270 - picEndText0_1.Image.Width) \ 2
+                ch_StaffRoll1_1_Py = B480
+                ch_StaffRoll1_1_Dx = 0
+                ch_StaffRoll1_1_Dy = -1
+            End If
+            StepTelop(ch_GameClear1_1_Px, ch_GameClear1_1_Py, ch_GameClear1_1_Dx, ch_GameClear1_1_Dy, ch_GameClear1_1_Acnt, ch_GameClear1_1_Acn)
+            If m_GameTime > 4101 Then
+                ch_StaffRoll1_1_Px += ch_StaffRoll1_1_Dx
+                ch_StaffRoll1_1_Py += ch_StaffRoll1_1_Dy
+            End If
+        End If
+
+        'ゲームオーバー: drops in once the ship is switched off
+        If ch_Jiki1_1_Active = 0 And ch_GameOver1_1_Acn = 0 Then SetTelop(ch_GameOver1_1_Px, ch_GameOver1_1_Py, ch_GameOver1_1_Dx, ch_GameOver1_1_Dy, ch_GameOver1_1_Acnt, ch_GameOver1_1_Acn, picGameOver1_1.Image, -40, 0, 6, 35)
+        StepTelop(ch_GameOver1_1_Px, ch_GameOver1_1_Py, ch_GameOver1_1_Dx, ch_GameOver1_1_Dy, ch_GameOver1_1_Acnt, ch_GameOver1_1_Acn)
+    End Sub
+
+    ''' <summary>
+    ''' Places a banner centred across B270 at height y, to move by x_step, y_step for steps ticks.
+    ''' </summary>
+    Sub SetTelop(ByRef Px As Integer, ByRef Py As Integer, ByRef Dx As Integer, ByRef Dy As Integer, ByRef Acnt As Integer, ByRef Acn As Integer, ByVal img As Image, ByVal y As Integer, ByVal x_step As Integer, ByVal y_step As Integer, ByVal steps As Integer)
+        Px = (B270 - img.Width) \ 2
+        Py = y
+        Dx = x_step
+        Dy = y_step
+        Acnt = 0
+        Acn = steps
+    End Sub
+
+    Sub StepTelop(ByRef Px As Integer, ByRef Py As Integer, ByVal Dx As Integer, ByVal Dy As Integer, ByRef Acnt As Integer, ByVal Acn As Integer)
+        If Acnt < Acn Then
+            Px += Dx
+            Py += Dy
+            Acnt += 1
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Parks a banner off screen where InitData1_1 parks it.
+    ''' </summary>
+    Sub ParkTelop(ByRef Px As Integer, ByRef Py As Integer)
+        Px = -2550
+        Py = -3550
+    End Sub
+
+#End Region
+
 End Class

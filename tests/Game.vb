@@ -39,6 +39,25 @@ Public Class Game
         Next
     End Sub
 
+    Public Sub Key(ByVal code As Keys)
+        [Call]("Form1_KeyDown", Form, New KeyEventArgs(code))
+    End Sub
+
+    Public Sub Click(ByVal item As String)
+        [Get](Of ToolStripMenuItem)(item).PerformClick()
+    End Sub
+
+    ' A bullet of enemy 0 held still on the ship's hit box: it hits every tick.
+    Public Sub BulletOnShip()
+        Dim x As Integer = [Get](Of Integer)("ch_Jiki1_1_Px") + 30
+        Dim y As Integer = [Get](Of Integer)("ch_Jiki1_1_Py") + 30
+        [Get](Of Integer(,))("ch_Teki1_1_V_Val1_1_0_x")(0, 0) = x
+        [Get](Of Integer(,))("ch_Teki1_1_V_Val1_1_0_y")(0, 0) = y
+        [Get](Of Integer(,))("ch_Teki1_1_V_Val1_1_0_dx")(0, 0) = 0
+        [Get](Of Integer(,))("ch_Teki1_1_V_Val1_1_0_dy")(0, 0) = 0
+        [Get](Of Integer(,))("ch_Teki1_1_V_Val1_1_0_active")(0, 0) = 1
+    End Sub
+
     Public Function Screen() As Bitmap
         Return CType([Get](Of PictureBox)("PicOnScreen1").Image, Bitmap)
     End Function
@@ -47,3 +66,17 @@ Public Class Game
         Form.Dispose()
     End Sub
 End Class
+
+Public Module Stages
+
+    ' Stage 1 has begun and the ship has flown in; Very Easy, so no enemy fires on its own, and
+    ' the effects are drawn opaque so that colours can be read.
+    Public Function InStage() As Game
+        Dim game As New Game()
+        game.Tick(300)
+        game.Set("m_Game_Level", 0)
+        game.Set("m_Blend_Level", 0)
+        Return game
+    End Function
+
+End Module

@@ -1,28 +1,5 @@
 Public Class HitTests
 
-    ' Stage 1 has begun and the ship has flown in; Very Easy, so no enemy fires on its own.
-    Private Shared Function InStage() As Game
-        Dim game As New Game()
-        game.Tick(300)
-        game.Set("m_Game_Level", 0)
-        Return game
-    End Function
-
-    Private Shared Sub Key(ByVal game As Game, ByVal code As Keys)
-        game.Call("Form1_KeyDown", game.Form, New KeyEventArgs(code))
-    End Sub
-
-    ' A bullet of enemy 0 held still on the ship's hit box: it hits every tick.
-    Private Shared Sub BulletOnShip(ByVal game As Game)
-        Dim x As Integer = game.Get(Of Integer)("ch_Jiki1_1_Px") + 30
-        Dim y As Integer = game.Get(Of Integer)("ch_Jiki1_1_Py") + 30
-        game.Get(Of Integer(,))("ch_Teki1_1_V_Val1_1_0_x")(0, 0) = x
-        game.Get(Of Integer(,))("ch_Teki1_1_V_Val1_1_0_y")(0, 0) = y
-        game.Get(Of Integer(,))("ch_Teki1_1_V_Val1_1_0_dx")(0, 0) = 0
-        game.Get(Of Integer(,))("ch_Teki1_1_V_Val1_1_0_dy")(0, 0) = 0
-        game.Get(Of Integer(,))("ch_Teki1_1_V_Val1_1_0_active")(0, 0) = 1
-    End Sub
-
     <Fact>
     Public Sub HitEnemyDropsItemAtEightThenIsSwitchedOffAndCounted()
         Using game = InStage()
@@ -57,7 +34,7 @@ Public Class HitTests
     Public Sub BulletTakesOneLifeAndNoneDuringTheBlink()
         Using game = InStage()
             Dim lives As Integer = game.Get(Of Integer)("m_Jiki_Suu")
-            BulletOnShip(game)
+            game.BulletOnShip()
             game.Tick(1)
             Assert.Equal(lives - 1, game.Get(Of Integer)("m_Jiki_Suu"))
             game.Tick(40)
@@ -74,8 +51,8 @@ Public Class HitTests
     Public Sub MutekiModeTakesNoLife()
         Using game = InStage()
             Dim lives As Integer = game.Get(Of Integer)("m_Jiki_Suu")
-            Key(game, Keys.I)
-            BulletOnShip(game)
+            game.Key(Keys.I)
+            game.BulletOnShip()
             game.Tick(100)
             Assert.Equal(lives, game.Get(Of Integer)("m_Jiki_Suu"))
             Assert.Equal(1, game.Get(Of Integer)("ch_Jiki1_1_Active"))
@@ -85,9 +62,9 @@ Public Class HitTests
     <Fact>
     Public Sub LastLifeSwitchesTheShipOffAndEndsTheGame()
         Using game = InStage()
-            game.Get(Of ToolStripMenuItem)("JikiSuu1ToolStripMenuItem").PerformClick()
+            game.Click("JikiSuu1ToolStripMenuItem")
             Assert.Equal(1, game.Get(Of Integer)("m_Jiki_Suu"))
-            BulletOnShip(game)
+            game.BulletOnShip()
             game.Tick(1)
             Assert.Equal(0, game.Get(Of Integer)("ch_Jiki1_1_Active"))
             game.Tick(10)
@@ -114,12 +91,12 @@ Public Class HitTests
     <Fact>
     Public Sub BomShotHitsEnemy54()
         Using game = InStage()
-            Key(game, Keys.T)
+            game.Key(Keys.T)
             game.Set("m_GameTime", 3210)
             game.Call("PutTeki1_1p", 54, 165, 200, 0, 0)
             game.Set("ch_Jiki1_1_Px", 155)
             game.Set("ch_Jiki1_1_Py", 300)
-            Key(game, Keys.M)
+            game.Key(Keys.M)
             game.Tick(10)
             Assert.Equal(1, game.Get(Of Integer())("ch_Teki1_1_BonBon")(54))
         End Using

@@ -2,15 +2,6 @@ Public Class RenderTests
 
     Private Shared ReadOnly ShipGreen As Color = Color.FromArgb(0, 255, 0)
 
-    ' Stage 1 under way, no enemy fire, effects drawn opaque so that colours can be read.
-    Private Shared Function InStage() As Game
-        Dim game As New Game()
-        game.Tick(300)
-        game.Set("m_Game_Level", 0)
-        game.Set("m_Blend_Level", 0)
-        Return game
-    End Function
-
     Private Shared Function Count(ByVal screen As Bitmap, ByVal c As Color, Optional ByVal skip As Rectangle = Nothing) As Integer
         Dim data = screen.LockBits(New Rectangle(Point.Empty, screen.Size), Imaging.ImageLockMode.ReadOnly, Imaging.PixelFormat.Format32bppArgb)
         Dim argb(screen.Width * screen.Height - 1) As Integer
@@ -22,14 +13,6 @@ Public Class RenderTests
         Next
         Return n
     End Function
-
-    Private Shared Sub Click(ByVal game As Game, ByVal item As String)
-        game.Get(Of ToolStripMenuItem)(item).PerformClick()
-    End Sub
-
-    Private Shared Sub Key(ByVal game As Game, ByVal code As Keys)
-        game.Call("Form1_KeyDown", game.Form, New KeyEventArgs(code))
-    End Sub
 
     <Fact>
     Public Sub ShotEnemyAndBulletAppearInTheirColoursAtTheirPlaces()
@@ -59,8 +42,8 @@ Public Class RenderTests
             game.Tick(3)
             Assert.True(Count(game.Screen(), lockPink) > 0)
             Assert.True(Count(game.Screen(), ring) > 0)
-            Key(game, Keys.E)
-            Click(game, "BladeCircleToolStripMenuItem")
+            game.Key(Keys.E)
+            game.Click("BladeCircleToolStripMenuItem")
             game.Tick(1)
             Assert.Equal(0, Count(game.Screen(), lockPink))
             Assert.Equal(0, Count(game.Screen(), ring))
@@ -70,7 +53,7 @@ Public Class RenderTests
             game.Get(Of Integer())("ch_Teki1_1_BonBon")(0) = 1
             game.Tick(5)
             Assert.True(Count(game.Screen(), debris, enemy) > 0)
-            Click(game, "EnemyBakuenToolStripMenuItem")
+            game.Click("EnemyBakuenToolStripMenuItem")
             game.Tick(1)
             Assert.Equal(0, Count(game.Screen(), debris, enemy))
         End Using
@@ -79,7 +62,7 @@ Public Class RenderTests
     <Fact>
     Public Sub Layout6TurnsThePictureAQuarterClockwise()
         Using game = InStage()
-            Click(game, "Screen480360ToolStripMenuItem")
+            game.Click("Screen480360ToolStripMenuItem")
             game.Tick(1)
             Dim px As Integer = game.Get(Of Integer)("ch_Jiki1_1_Px")
             Dim py As Integer = game.Get(Of Integer)("ch_Jiki1_1_Py")
@@ -94,13 +77,13 @@ Public Class RenderTests
     <Fact>
     Public Sub TwoPointOneDLeansTheShip()
         Using game = InStage()
-            Key(game, Keys.W)
+            game.Key(Keys.W)
             For i As Integer = 1 To 10
-                Key(game, Keys.Right)
+                game.Key(Keys.Right)
             Next
             game.Tick(1)
             Dim flat As Integer = Count(game.Screen(), ShipGreen)
-            Key(game, Keys.Q)
+            game.Key(Keys.Q)
             game.Tick(1)
             Assert.True(Count(game.Screen(), ShipGreen) < flat)
         End Using
