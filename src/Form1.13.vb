@@ -632,10 +632,11 @@ Partial Public Class Form1
                 Click_Shot_No = 0
             End If
 
-            ' In game time 101 to 200, Click_Jiki_No picks m_Jiki_No: 0, 1 and 4 give 1; 2 and 5
-            ' give 2; 3 and 6 give 3. Values of 7 or more pick nothing and reset to 0. This
-            ' handler never advances Click_Jiki_No.
+            ' In game time 101 to 200, each click advances Click_Jiki_No, which picks m_Jiki_No: 0,
+            ' 1 and 4 give 1; 2 and 5 give 2; 3 and 6 give 3. Values of 7 or more pick nothing
+            ' and reset to 0.
             If m_GameTime >= 101 And m_GameTime <= 200 Then
+                Click_Jiki_No += 1
 
                 If Click_Jiki_No = 0 Then
                     m_Jiki_No = 1
