@@ -131,12 +131,12 @@ Partial Public Class Form1
 
             ' Display > Blend lays the layer picture over the scene, translucent.
             If m_Di_Blend_On = 1 Then
-                Dim layer As New ImageAttributes()
                 Dim lm As New ColorMatrix()
                 lm.Matrix33 = 0.3F
-                layer.SetColorMatrix(lm)
-                DrawCentred(g, picLayerImage1_1.Image, B270 \ 2, B480 \ 2, B270, B480, layer)
+                fx.SetColorMatrix(lm)
+                DrawCentred(g, picLayerImage1_1.Image, B270 \ 2, B480 \ 2, B270, B480, fx)
             End If
+            fx.Dispose()
 
             'スコア
             Using f As New Font(FontFamily.GenericSansSerif, 9.0F, FontStyle.Bold)
