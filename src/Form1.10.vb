@@ -122,10 +122,10 @@ Partial Public Class Form1
                     ' group does not move there.
                     If m_Back_No = 1 Or m_Back_No = 3 Or m_Back_No = 5 Or m_Back_No = 7 Or m_Back_No = 9 Then '左上
 
-                        ' Mr1_1 gains 180 over frames 1–60 and returns over frames 61–120. The
-                        ' counter only increments up to 120, so it then holds at 121 and Mr1_1
-                        ' turns +3 every frame from there on.
-                        If ch_Teki1_1_Mrt1_1(ti1_1) >= 0 And ch_Teki1_1_Mrt1_1(ti1_1) <= 120 Then ch_Teki1_1_Mrt1_1(ti1_1) += 1
+                        ' Mr1_1 gains 180 over frames 1–60, returns over frames 61–120 and turns
+                        ' a full +360 over frames 121–240; the counter then resets and the swing
+                        ' repeats.
+                        If ch_Teki1_1_Mrt1_1(ti1_1) >= 0 And ch_Teki1_1_Mrt1_1(ti1_1) <= 240 Then ch_Teki1_1_Mrt1_1(ti1_1) += 1
                         If ch_Teki1_1_Mrt1_1(ti1_1) >= 1 And ch_Teki1_1_Mrt1_1(ti1_1) <= 30 Then ch_Teki1_1_Mr1_1(ti1_1) += 3
                         If ch_Teki1_1_Mrt1_1(ti1_1) >= 31 And ch_Teki1_1_Mrt1_1(ti1_1) <= 60 Then ch_Teki1_1_Mr1_1(ti1_1) += 3
                         If ch_Teki1_1_Mrt1_1(ti1_1) >= 61 And ch_Teki1_1_Mrt1_1(ti1_1) <= 90 Then ch_Teki1_1_Mr1_1(ti1_1) -= 3
@@ -146,7 +146,7 @@ Partial Public Class Form1
                         ' Mr1_1 turns the other way here and the angle adds π below. Since cos(π −
                         ' m) = −cos m and sin(π − m) = sin m, the path is the odd-stage path
                         ' mirrored left to right, given the same starting Mr1_1.
-                        If ch_Teki1_1_Mrt1_1(ti1_1) >= 0 And ch_Teki1_1_Mrt1_1(ti1_1) <= 120 Then ch_Teki1_1_Mrt1_1(ti1_1) += 1
+                        If ch_Teki1_1_Mrt1_1(ti1_1) >= 0 And ch_Teki1_1_Mrt1_1(ti1_1) <= 240 Then ch_Teki1_1_Mrt1_1(ti1_1) += 1
                         If ch_Teki1_1_Mrt1_1(ti1_1) >= 1 And ch_Teki1_1_Mrt1_1(ti1_1) <= 30 Then ch_Teki1_1_Mr1_1(ti1_1) -= 3
                         If ch_Teki1_1_Mrt1_1(ti1_1) >= 31 And ch_Teki1_1_Mrt1_1(ti1_1) <= 60 Then ch_Teki1_1_Mr1_1(ti1_1) -= 3
                         If ch_Teki1_1_Mrt1_1(ti1_1) >= 61 And ch_Teki1_1_Mrt1_1(ti1_1) <= 90 Then ch_Teki1_1_Mr1_1(ti1_1) += 3

@@ -220,17 +220,16 @@ Partial Public Class Form1
                 '( cx, cyはここでは、現在のch_Jiki1_1_PxとPy )
 
                 ch_Jiki1_1_Px += 10 * Math.Cos(180 * Math.PI / 180 + 10 * (AutoPlay_Jiki1_1_Cmt - 351) * Math.PI / 180)
-                ' The counter resets at 371, which falls inside this window, so only Cmt 351–371
-                ' run. That is 21 steps of 10 px from 180° to 380°, a little over half a loop,
-                ' starting leftward and then turning upward.
+                ' Steps of 10 px from 180° round to 540°, a full loop starting leftward and
+                ' then turning upward.
                 ch_Jiki1_1_Py += 10 * Math.Sin(180 * Math.PI / 180 + 10 * (AutoPlay_Jiki1_1_Cmt - 351) * Math.PI / 180)
 
             End If
 
-            If AutoPlay_Jiki1_1_Cmt >= 371 Then
+            If AutoPlay_Jiki1_1_Cmt >= 388 Then
 
-                ' Mode 3 repeats every 371 calls. This test comes after the 351 block, so that
-                ' block's step at 371 still runs.
+                ' Mode 3 repeats every 388 calls. This test comes after the 351 block, so that
+                ' block's step at 387 still runs.
                 AutoPlay_Jiki1_1_Cmt = 0
 
             End If

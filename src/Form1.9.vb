@@ -356,7 +356,7 @@ Partial Public Class Form1
     ''' top edge and all its per-enemy state is cleared.
     ''' </summary>
     Private Sub PutTeki1_1(ByVal ti1_1 As Integer, ByVal ADD_DX As Integer, ByVal ADD_DY As Integer)
-        Dim ch_Ransu1 As New System.Random()
+        Static ch_Ransu1 As New System.Random()
 
 
         If ch_Teki1_1_Active(ti1_1) = 0 Then
