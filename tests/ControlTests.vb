@@ -1,4 +1,4 @@
-Public Class JobTests
+Public Class ControlTests
 
     Private Shared Sub KeyUp(ByVal game As Game, ByVal code As Keys)
         game.Call("Form1_KeyUp", game.Form, New KeyEventArgs(code))
