@@ -4,12 +4,12 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' The renderer: Timer1_Tick calls it every tick. It draws the play area, B270 by B480, back to
+    ''' The renderer: Timer1_Tick calls it every tick. It draws the play area, B360 by B480, back to
     ''' front into a new bitmap that PicOnScreen1 shows (StretchImage scales it to the layout).
     ''' Positions are top-left corners; only what is active is drawn.
     ''' </summary>
     Sub DisplayImage()
-        Dim bmp As New Bitmap(B270, B480)
+        Dim bmp As New Bitmap(B360, B480)
         Using g As Graphics = Graphics.FromImage(bmp)
             g.Clear(Color.Black)
 
@@ -134,7 +134,7 @@ Partial Public Class Form1
                 Dim lm As New ColorMatrix()
                 lm.Matrix33 = 0.3F
                 fx.SetColorMatrix(lm)
-                DrawCentred(g, picLayerImage1_1.Image, B270 \ 2, B480 \ 2, B270, B480, fx)
+                DrawCentred(g, picLayerImage1_1.Image, B360 \ 2, B480 \ 2, B360, B480, fx)
             End If
             fx.Dispose()
 
@@ -144,9 +144,9 @@ Partial Public Class Form1
                 g.DrawString("JIKI " & m_Jiki_Suu, f, Brushes.White, 4, 20)
                 ' Display > Gage: the ship's speed bonus from the items (0 to 6).
                 If m_Gage_On = 1 Then
-                    g.DrawString("SPEED", f, Brushes.White, B270 - 130, 20)
-                    g.FillRectangle(Brushes.Lime, B270 - 80, 24, 12 * ch_Item1_1_Jiki1_1_Speed, 8)
-                    g.DrawRectangle(Pens.White, B270 - 80, 24, 72, 8)
+                    g.DrawString("SPEED", f, Brushes.White, B360 - 130, 20)
+                    g.FillRectangle(Brushes.Lime, B360 - 80, 24, 12 * ch_Item1_1_Jiki1_1_Speed, 8)
+                    g.DrawRectangle(Pens.White, B360 - 80, 24, 72, 8)
                 End If
             End Using
         End Using
@@ -172,9 +172,9 @@ Partial Public Class Form1
                 If m_GameTime >= 101 Then
                     Dim cd() As Image = {picCd_Im_0_1.Image, picCd_Im_0_2.Image, picCd_Im_0_3.Image}
                     For k As Integer = 0 To 2
-                        DrawCentred(g, cd(k), B270 * (k + 1) \ 4, 360, cd(k).Width, cd(k).Height)
+                        DrawCentred(g, cd(k), B360 * (k + 1) \ 4, 360, cd(k).Width, cd(k).Height)
                     Next
-                    DrawCentred(g, picCd_Im_0_4.Image, B270 * m_Jiki_No \ 4, 360, picCd_Im_0_4.Image.Width, picCd_Im_0_4.Image.Height)
+                    DrawCentred(g, picCd_Im_0_4.Image, B360 * m_Jiki_No \ 4, 360, picCd_Im_0_4.Image.Width, picCd_Im_0_4.Image.Height)
                 End If
             End If
 
@@ -186,8 +186,8 @@ Partial Public Class Form1
             If m_Back_No >= 1 And m_Back_No <= 4 And m_GameTime >= 3901 And m_GameTime <= 4100 Then
                 Dim ns As Image = picNextStage1_1.Image
                 If (m_GameTime \ 10) Mod 2 = 1 Then ns = picNextStage1_2.Image
-                DrawSprite(g, ns, (B270 - ns.Width) \ 2, 100)
-                Dim kx As Integer = (B270 - picKiroku0_1.Image.Width) \ 2
+                DrawSprite(g, ns, (B360 - ns.Width) \ 2, 100)
+                Dim kx As Integer = (B360 - picKiroku0_1.Image.Width) \ 2
                 DrawSprite(g, picKiroku0_1.Image, kx, 160)
                 g.DrawString("SCORE " & m_Score & vbCrLf & "KILLS " & m_Gekituisuu & vbCrLf & "ITEMS " & m_Itemusuu & vbCrLf & "TOTAL " & m_Totalsuu, f, Brushes.Black, kx + 10, 166)
             End If
@@ -198,7 +198,7 @@ Partial Public Class Form1
                 DrawSprite(g, picEndText0_3.Image, ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 300)
                 ' The ranking rolls up behind the texts and stays in the middle.
                 Dim ry As Integer = Math.Max(ch_StaffRoll1_1_Py + 500, 180)
-                Dim rx As Integer = (B270 - picRanking0_1.Image.Width) \ 2
+                Dim rx As Integer = (B360 - picRanking0_1.Image.Width) \ 2
                 DrawSprite(g, picRanking0_1.Image, rx, ry)
                 g.DrawString("HI-SCORE " & m_HiScore, f, Brushes.Black, rx + 10, ry + 10)
             End If

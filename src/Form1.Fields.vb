@@ -11,10 +11,7 @@ Partial Public Class Form1
     Dim m_GameTime As Integer = 0, m_Score As Integer = 0, m_Gekituisuu As Integer = 0, m_Itemusuu As Integer = 0, m_CoinItemusuu As Integer = 0, m_Totalsuu As Integer = 0 _
     , m_HiScore As Integer = 0
     Dim WG1366 As Integer = 1366, HG768 As Integer = 768
-    ''' <summary>
-    ''' B270 holds 360, so code reading it gets 360 whatever the name says.
-    ''' </summary>
-    Dim B270 As Integer = 360, B480 As Integer = 480
+    Dim B360 As Integer = 360, B480 As Integer = 480
     Dim igs1_1 As Integer = -1, igs_max1_1 As Integer = 0, iwfs1_1 As Integer = 0, D2_1D As Integer = 1 _
     , Click_Jiki_No As Integer = 0, Click_Shot_No As Integer = 0
     Dim Tenmetu As Integer = 1, m_Muteki_Mode As Integer = 0, m_SpeedUp_On As Integer = 1, m_BackFire_On As Integer = 1

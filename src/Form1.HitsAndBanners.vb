@@ -14,7 +14,7 @@ Partial Public Class Form1
             If ch_Teki1_1_Active(i) = 1 And ch_Teki1_1_BonBon(i) = 1 Then
                 ch_Teki1_1_BonBon_Cnt(i) += 1
                 If ch_Teki1_1_BonBon_Cnt(i) > 18 Then
-                    ch_Teki1_1_Px(i) = (B270 - 30) / 2
+                    ch_Teki1_1_Px(i) = (B360 - 30) / 2
                     ch_Teki1_1_Py(i) = Er6550
                     ch_Teki1_1_Active(i) = 0
                     ch_Teki1_1_BonBon(i) = 0
@@ -92,8 +92,8 @@ Partial Public Class Form1
 
         'Warning: slides in from the right to the centre
         If m_GameTime = 2800 Then
-            SetTelop(ch_Warning1_1_Px, ch_Warning1_1_Py, ch_Warning1_1_Dx, ch_Warning1_1_Dy, ch_Warning1_1_Acnt, ch_Warning1_1_Acn, picWarning1_1.Image, 200, -8, 0, (B270 + picWarning1_1.Image.Width) \ 2 \ 8)
-            ch_Warning1_1_Px = B270
+            SetTelop(ch_Warning1_1_Px, ch_Warning1_1_Py, ch_Warning1_1_Dx, ch_Warning1_1_Dy, ch_Warning1_1_Acnt, ch_Warning1_1_Acn, picWarning1_1.Image, 200, -8, 0, (B360 + picWarning1_1.Image.Width) \ 2 \ 8)
+            ch_Warning1_1_Px = B360
         End If
         If m_GameTime = 2950 Then ParkTelop(ch_Warning1_1_Px, ch_Warning1_1_Py)
         StepTelop(ch_Warning1_1_Px, ch_Warning1_1_Py, ch_Warning1_1_Dx, ch_Warning1_1_Dy, ch_Warning1_1_Acnt, ch_Warning1_1_Acn)
@@ -103,7 +103,7 @@ Partial Public Class Form1
             If m_GameTime = 3901 Then SetTelop(ch_GameClear1_1_Px, ch_GameClear1_1_Py, ch_GameClear1_1_Dx, ch_GameClear1_1_Dy, ch_GameClear1_1_Acnt, ch_GameClear1_1_Acn, picGameClear1_1.Image, -40, 0, 6, 35)
             If m_GameTime = 4101 Then
                 ParkTelop(ch_GameClear1_1_Px, ch_GameClear1_1_Py)
-                ch_StaffRoll1_1_Px = (B270 - picEndText0_1.Image.Width) \ 2
+                ch_StaffRoll1_1_Px = (B360 - picEndText0_1.Image.Width) \ 2
                 ch_StaffRoll1_1_Py = B480
                 ch_StaffRoll1_1_Dx = 0
                 ch_StaffRoll1_1_Dy = -1
@@ -121,10 +121,10 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Places a banner centred across B270 at height y, to move by x_step, y_step for steps ticks.
+    ''' Places a banner centred across B360 at height y, to move by x_step, y_step for steps ticks.
     ''' </summary>
     Sub SetTelop(ByRef Px As Integer, ByRef Py As Integer, ByRef Dx As Integer, ByRef Dy As Integer, ByRef Acnt As Integer, ByRef Acn As Integer, ByVal img As Image, ByVal y As Integer, ByVal x_step As Integer, ByVal y_step As Integer, ByVal steps As Integer)
-        Px = (B270 - img.Width) \ 2
+        Px = (B360 - img.Width) \ 2
         Py = y
         Dx = x_step
         Dy = y_step

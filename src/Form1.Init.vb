@@ -11,9 +11,9 @@ Partial Public Class Form1
         Me.Show()
         PicOnScreen1.Left = 0
         PicOnScreen1.Top = 0
-        ' The play area is B270 by B480. MoveBack0_0_0 wraps the backgrounds at the same B480
-        ' height, and the enemy start X is centred within B270.
-        PicOnScreen1.Size = New Size(B270, B480)
+        ' The play area is B360 by B480. MoveBack0_0_0 wraps the backgrounds at the same B480
+        ' height, and the enemy start X is centred within B360.
+        PicOnScreen1.Size = New Size(B360, B480)
         ' Image.FromFile resolves these relative paths against the process's current directory,
         ' which is not necessarily the executable's folder. A missing file throws
         ' FileNotFoundException, and an unreadable image throws OutOfMemoryException. Either one
@@ -336,10 +336,10 @@ Partial Public Class Form1
         Dim ch_Teki1_1_i As Integer
         ch_Teki1_1_i = 0
         Do
-            ' This centres a span 30 wide across the B270 width. A difference of 240 gives X 120,
+            ' This centres a span 30 wide across the B360 width. A difference of 240 gives X 120,
             ' and an odd difference such as 241 also gives 120, because CInt sends halves to the
             ' even neighbour.
-            ch_Teki1_1_Px(ch_Teki1_1_i) = CInt((B270 - 30) / 2)
+            ch_Teki1_1_Px(ch_Teki1_1_i) = CInt((B360 - 30) / 2)
             ' Enemies start far above the visible area with Active 0.
             ch_Teki1_1_Py(ch_Teki1_1_i) = -2550
             ch_Teki1_1_Dx(ch_Teki1_1_i) = 0

@@ -416,8 +416,8 @@ Partial Public Class Form1
                 If igs1_1 = -1 Or igs1_1 = 0 Or igs1_1 = 1 Or igs1_1 = 5 Then
                     ' Layouts -1, 0, 1 and 5 share this mapping because all use the 360 by 480
                     ' picture. The cursor lands 25 right of and 20 below Px, Py, shifted by half
-                    ' the gap between B270 or B480 and the picture size.
-                    ch_Jiki1_1_Px = CInt(e.X - 25 + (B270 - PicOnScreen1.Width) / 2)
+                    ' the gap between B360 or B480 and the picture size.
+                    ch_Jiki1_1_Px = CInt(e.X - 25 + (B360 - PicOnScreen1.Width) / 2)
                     ch_Jiki1_1_Py = CInt(e.Y - 20 + (B480 - PicOnScreen1.Height) / 2)
                 End If
 

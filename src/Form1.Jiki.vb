@@ -247,8 +247,8 @@ Partial Public Class Form1
             If ch_Jiki1_1_Px <= 0 Then
                 ch_Jiki1_1_Px = 0
             End If
-            If ch_Jiki1_1_Px >= B270 - 50 Then
-                ch_Jiki1_1_Px = B270 - 50
+            If ch_Jiki1_1_Px >= B360 - 50 Then
+                ch_Jiki1_1_Px = B360 - 50
             End If
 
             ' The top limit of 260 holds only up to GameTime 3900.
@@ -363,7 +363,7 @@ Partial Public Class Form1
         If m_Back_No >= 1 Then
 
             If m_GameTime >= 201 And m_GameTime <= 220 Then
-                ch_Jiki1_1_Px = (B270 - 50) / 2
+                ch_Jiki1_1_Px = (B360 - 50) / 2
                 ch_Jiki1_1_Py = B480 + 280
             End If
 
@@ -427,8 +427,8 @@ Partial Public Class Form1
             If ch_Jiki1_1_Px <= 0 Then
                 ch_Jiki1_1_Px = 0
             End If
-            If ch_Jiki1_1_Px >= B270 - 50 Then
-                ch_Jiki1_1_Px = B270 - 50
+            If ch_Jiki1_1_Px >= B360 - 50 Then
+                ch_Jiki1_1_Px = B360 - 50
             End If
 
             If m_GameTime >= 221 And m_GameTime <= 3900 Then

@@ -174,13 +174,13 @@ Partial Public Class Form1
                             End If
 
                         End If
-                        ' Segments are retired 800 px outside the B270 by B480 field. The beam as
+                        ' Segments are retired 800 px outside the B360 by B480 field. The beam as
                         ' a whole ends only once segment 19 is also out.
-                        If sp_bl_1y_Ray2_ww1_x(ti2, rr2) > B270 + 800 Or sp_bl_1y_Ray2_ww1_x(ti2, rr2) < 0 - 800 Or sp_bl_1y_Ray2_ww1_y(ti2, rr2) > B480 + 800 Or sp_bl_1y_Ray2_ww1_y(ti2, rr2) < 0 - 800 Then
+                        If sp_bl_1y_Ray2_ww1_x(ti2, rr2) > B360 + 800 Or sp_bl_1y_Ray2_ww1_x(ti2, rr2) < 0 - 800 Or sp_bl_1y_Ray2_ww1_y(ti2, rr2) > B480 + 800 Or sp_bl_1y_Ray2_ww1_y(ti2, rr2) < 0 - 800 Then
                             sp_bl_1y_Ray2_ww1_active(ti2, rr2) = 2
                             sp_bl_1y_Ray2_ww1_rot(ti2, rr2) = 0
 
-                            If sp_bl_1y_Ray2_ww1_x(ti2, 19) > B270 + 800 Or sp_bl_1y_Ray2_ww1_x(ti2, 19) < 0 - 800 Or sp_bl_1y_Ray2_ww1_y(ti2, 19) > B480 + 800 Or sp_bl_1y_Ray2_ww1_y(ti2, 19) < 0 - 800 Then
+                            If sp_bl_1y_Ray2_ww1_x(ti2, 19) > B360 + 800 Or sp_bl_1y_Ray2_ww1_x(ti2, 19) < 0 - 800 Or sp_bl_1y_Ray2_ww1_y(ti2, 19) > B480 + 800 Or sp_bl_1y_Ray2_ww1_y(ti2, 19) < 0 - 800 Then
                                 sp_bl_1y_Ray2_ww1_active(ti2, 19) = 2
                                 bl_Ray2_ww1_Set_Active(ti2) = 2
                                 bl_Ray2_ww1_St(ti2) = -1000
@@ -265,7 +265,7 @@ Partial Public Class Form1
 
                         ' Sparks end 100 px outside the field and are parked at the same
                         ' off-screen spot Init uses.
-                        If ch_Jiki1_1_Stb1_1_RayShot1_1_Px(ti1_1, ti2, ti3) <= 0 - 100 Or ch_Jiki1_1_Stb1_1_RayShot1_1_Px(ti1_1, ti2, ti3) >= B270 + 100 _
+                        If ch_Jiki1_1_Stb1_1_RayShot1_1_Px(ti1_1, ti2, ti3) <= 0 - 100 Or ch_Jiki1_1_Stb1_1_RayShot1_1_Px(ti1_1, ti2, ti3) >= B360 + 100 _
                         Or ch_Jiki1_1_Stb1_1_RayShot1_1_Py(ti1_1, ti2, ti3) <= 0 - 100 Or ch_Jiki1_1_Stb1_1_RayShot1_1_Py(ti1_1, ti2, ti3) >= B480 + 100 Then
                             ch_Jiki1_1_Stb1_1_RayShot1_1_Px(ti1_1, ti2, ti3) = -2550
                             ch_Jiki1_1_Stb1_1_RayShot1_1_Py(ti1_1, ti2, ti3) = -3550
@@ -337,7 +337,7 @@ Partial Public Class Form1
                 ' leaves the field and frees its slot.
                 If ch_Jiki1_1_Bakuhatuen1_1_0_dy(ti2) = 0 Then ch_Jiki1_1_Bakuhatuen1_1_0_dy(ti2) = -20
 
-                If ch_Jiki1_1_Bakuhatuen1_1_0_x(ti2) <= 0 - 100 Or ch_Jiki1_1_Bakuhatuen1_1_0_x(ti2) >= B270 + 100 Or ch_Jiki1_1_Bakuhatuen1_1_0_y(ti2) <= 0 - 100 Or ch_Jiki1_1_Bakuhatuen1_1_0_y(ti2) >= B480 + 100 Then
+                If ch_Jiki1_1_Bakuhatuen1_1_0_x(ti2) <= 0 - 100 Or ch_Jiki1_1_Bakuhatuen1_1_0_x(ti2) >= B360 + 100 Or ch_Jiki1_1_Bakuhatuen1_1_0_y(ti2) <= 0 - 100 Or ch_Jiki1_1_Bakuhatuen1_1_0_y(ti2) >= B480 + 100 Then
 
                     ch_Jiki1_1_Bakuhatuen1_1_0_x(ti2) = -2550
                     ch_Jiki1_1_Bakuhatuen1_1_0_y(ti2) = -3550
@@ -360,8 +360,8 @@ Partial Public Class Form1
 
 
         If ch_Teki1_1_Active(ti1_1) = 0 Then
-            ' Next(B270 - 30) gives 0 to B270 - 31 and throws if B270 is below 30.
-            ch_Teki1_1_Px(ti1_1) = ch_Ransu1.Next(B270 - 30)
+            ' Next(B360 - 30) gives 0 to B360 - 31 and throws if B360 is below 30.
+            ch_Teki1_1_Px(ti1_1) = ch_Ransu1.Next(B360 - 30)
             ch_Teki1_1_Py(ti1_1) = 0 - 500
             ch_Teki1_1_Dx(ti1_1) = ADD_DX
             ch_Teki1_1_Dy(ti1_1) = ADD_DY

@@ -44,11 +44,11 @@ Partial Public Class Form1
         '-------------------------
         If ti1_1 >= 126 And ti1_1 <= 165 Then
             ' Indices 126–165 in stages 100–700 are pinned each frame to columns that move against
-            ' the player. Px = (B270 − 30)/2 + 100 − ch_Jiki1_1_Px for 126–145 and +400 for
+            ' the player. Px = (B360 − 30)/2 + 100 − ch_Jiki1_1_Px for 126–145 and +400 for
             ' 146–165, so the player moving 10 right moves them 10 left. Only Py advances.
             If m_Back_No >= 100 And m_Back_No <= 700 Then
-                If ti1_1 >= 126 And ti1_1 <= 145 Then ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2 - 150 - ch_Jiki1_1_Px + 250
-                If ti1_1 >= 146 And ti1_1 <= 165 Then ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2 + 150 - ch_Jiki1_1_Px + 250
+                If ti1_1 >= 126 And ti1_1 <= 145 Then ch_Teki1_1_Px(ti1_1) = (B360 - 30) / 2 - 150 - ch_Jiki1_1_Px + 250
+                If ti1_1 >= 146 And ti1_1 <= 165 Then ch_Teki1_1_Px(ti1_1) = (B360 - 30) / 2 + 150 - ch_Jiki1_1_Px + 250
                 ch_Teki1_1_Py(ti1_1) += ch_Teki1_1_Dy(ti1_1)
             Else
                 ' In other stages the same indices fly straight by Dx and Dy.
@@ -62,9 +62,9 @@ Partial Public Class Form1
             ' Indices 166–180 move only in stages 1–7 and keep their position in any other stage.
             ' Their columns sit at centre +250, +220 and +280, minus the player's X.
             If m_Back_No >= 1 And m_Back_No <= 7 Then
-                If ti1_1 >= 166 And ti1_1 <= 170 Then ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2 - ch_Jiki1_1_Px + 250
-                If ti1_1 >= 171 And ti1_1 <= 175 Then ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2 - 30 - ch_Jiki1_1_Px + 250
-                If ti1_1 >= 176 And ti1_1 <= 180 Then ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2 + 30 - ch_Jiki1_1_Px + 250
+                If ti1_1 >= 166 And ti1_1 <= 170 Then ch_Teki1_1_Px(ti1_1) = (B360 - 30) / 2 - ch_Jiki1_1_Px + 250
+                If ti1_1 >= 171 And ti1_1 <= 175 Then ch_Teki1_1_Px(ti1_1) = (B360 - 30) / 2 - 30 - ch_Jiki1_1_Px + 250
+                If ti1_1 >= 176 And ti1_1 <= 180 Then ch_Teki1_1_Px(ti1_1) = (B360 - 30) / 2 + 30 - ch_Jiki1_1_Px + 250
 
                 ch_Teki1_1_Py(ti1_1) += ch_Teki1_1_Dy(ti1_1)
             End If
@@ -86,8 +86,8 @@ Partial Public Class Form1
             ' Columns at centre +220 and +280, minus the player's X. These indices keep their
             ' position outside stages 1–7.
             If m_Back_No >= 1 And m_Back_No <= 7 Then
-                If ti1_1 >= 193 And ti1_1 <= 196 Then ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2 - 30 - ch_Jiki1_1_Px + 250
-                If ti1_1 >= 197 And ti1_1 <= 200 Then ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2 + 30 - ch_Jiki1_1_Px + 250
+                If ti1_1 >= 193 And ti1_1 <= 196 Then ch_Teki1_1_Px(ti1_1) = (B360 - 30) / 2 - 30 - ch_Jiki1_1_Px + 250
+                If ti1_1 >= 197 And ti1_1 <= 200 Then ch_Teki1_1_Px(ti1_1) = (B360 - 30) / 2 + 30 - ch_Jiki1_1_Px + 250
 
                 ch_Teki1_1_Py(ti1_1) += ch_Teki1_1_Dy(ti1_1)
             End If
@@ -98,9 +98,9 @@ Partial Public Class Form1
             ' Columns at centre +250, +210 and +290, minus the player's X. These indices keep
             ' their position outside stages 1–7.
             If m_Back_No >= 1 And m_Back_No <= 7 Then
-                If ti1_1 = 201 Or ti1_1 = 202 Then ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2 - ch_Jiki1_1_Px + 250
-                If ti1_1 >= 203 And ti1_1 <= 206 Then ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2 - 40 - ch_Jiki1_1_Px + 250
-                If ti1_1 >= 207 And ti1_1 <= 210 Then ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2 + 40 - ch_Jiki1_1_Px + 250
+                If ti1_1 = 201 Or ti1_1 = 202 Then ch_Teki1_1_Px(ti1_1) = (B360 - 30) / 2 - ch_Jiki1_1_Px + 250
+                If ti1_1 >= 203 And ti1_1 <= 206 Then ch_Teki1_1_Px(ti1_1) = (B360 - 30) / 2 - 40 - ch_Jiki1_1_Px + 250
+                If ti1_1 >= 207 And ti1_1 <= 210 Then ch_Teki1_1_Px(ti1_1) = (B360 - 30) / 2 + 40 - ch_Jiki1_1_Px + 250
 
                 ch_Teki1_1_Py(ti1_1) += ch_Teki1_1_Dy(ti1_1)
             End If
@@ -457,10 +457,10 @@ Partial Public Class Form1
             End If
         End If
         '-------------------
-        If ch_Teki1_1_Px(ti1_1) <= -600 Or ch_Teki1_1_Px(ti1_1) >= B270 + 600 Or ch_Teki1_1_Py(ti1_1) <= -2600 Or ch_Teki1_1_Py(ti1_1) >= B480 + 470 Then
+        If ch_Teki1_1_Px(ti1_1) <= -600 Or ch_Teki1_1_Px(ti1_1) >= B360 + 600 Or ch_Teki1_1_Py(ti1_1) <= -2600 Or ch_Teki1_1_Py(ti1_1) >= B480 + 470 Then
             ' The box reaches 2600 above the play area but only 470 below it. An enemy outside the
             ' box is parked at centre X and Er6550 and switched off.
-            ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2
+            ch_Teki1_1_Px(ti1_1) = (B360 - 30) / 2
             ch_Teki1_1_Py(ti1_1) = Er6550
             ch_Teki1_1_Active(ti1_1) = 0
         End If

@@ -184,7 +184,7 @@ Partial Public Class Form1
 
                 ' The margin is 100 pixels past the field. The shot is parked and turned off, but
                 ' the hit tests below still run this frame using the parked position.
-                If ch_Jiki1_1_Shot1_7_Px(a) <= -100 Or ch_Jiki1_1_Shot1_7_Px(a) >= B270 + 100 Or ch_Jiki1_1_Shot1_7_Py(a) <= -100 Or ch_Jiki1_1_Shot1_7_Py(a) >= B480 + 100 Then
+                If ch_Jiki1_1_Shot1_7_Px(a) <= -100 Or ch_Jiki1_1_Shot1_7_Px(a) >= B360 + 100 Or ch_Jiki1_1_Shot1_7_Py(a) <= -100 Or ch_Jiki1_1_Shot1_7_Py(a) >= B480 + 100 Then
                     ch_Jiki1_1_Shot1_7_Px(a) = -5550
                     ch_Jiki1_1_Shot1_7_Py(a) = -5550
                     ch_Jiki1_1_Shot1_7_Active(a) = 0
@@ -294,7 +294,7 @@ Partial Public Class Form1
                         ' A spark drawn with Dy 0 moves up at 20 per frame from its second move
                         ' on, so it leaves the field even when Dx is 0.
                         If ch_Jiki1_1_Stb1_1_Shot1_7_Dy(b, c, d) = 0 Then ch_Jiki1_1_Stb1_1_Shot1_7_Dy(b, c, d) = -20
-                        ' Sparks are bounded by WG1366 and HG768, not by the B270/B480 field that
+                        ' Sparks are bounded by WG1366 and HG768, not by the B360/B480 field that
                         ' the shots use.
                         If ch_Jiki1_1_Stb1_1_Shot1_7_Px(b, c, d) <= -100 Or ch_Jiki1_1_Stb1_1_Shot1_7_Px(b, c, d) >= WG1366 + 100 Or ch_Jiki1_1_Stb1_1_Shot1_7_Py(b, c, d) <= -100 Or ch_Jiki1_1_Stb1_1_Shot1_7_Py(b, c, d) >= HG768 + 100 Then
                             ch_Jiki1_1_Stb1_1_Shot1_7_Px(b, c, d) = -2550
@@ -332,9 +332,9 @@ Partial Public Class Form1
     Public Sub PutJiki1_1_Lock1_1()
         For a As Integer = 0 To ch_Teki1_1_MAX
 
-            ' The center is the position + 15. The box runs x from 0 to B270 - 30 and y from 30 to
+            ' The center is the position + 15. The box runs x from 0 to B360 - 30 and y from 30 to
             ' B480 + 72.
-            If ch_Teki1_1_Px(a) + 15 >= 0 And ch_Teki1_1_Px(a) + 15 <= B270 - 30 And ch_Teki1_1_Py(a) + 15 >= 30 And ch_Teki1_1_Py(a) + 15 <= B480 + 72 Then
+            If ch_Teki1_1_Px(a) + 15 >= 0 And ch_Teki1_1_Px(a) + 15 <= B360 - 30 And ch_Teki1_1_Py(a) + 15 >= 30 And ch_Teki1_1_Py(a) + 15 <= B480 + 72 Then
 
                 If ch_Jiki1_1_Lock1_1_Active(a) = 0 And ch_Teki1_1_BonBon(a) = 0 Then 'Shot3ロックコード
                     ch_Jiki1_1_Lock1_1_x(a) = ch_Teki1_1_Px(a) + 15

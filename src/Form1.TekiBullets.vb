@@ -35,7 +35,7 @@ Partial Public Class Form1
         ' (ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) before this runs.
         For i = 0 To ch_Teki1_1_MAX
             For j = 0 To ch_Teki1_1_V_Val1_1_0_MAX
-                ch_Teki1_1_V_Val1_1_0_x(i, j) = B270 + 2550       'Ｘ座標
+                ch_Teki1_1_V_Val1_1_0_x(i, j) = B360 + 2550       'Ｘ座標
                 ' The "/" operator gives a Double, and assigning it to an Integer rounds half to
                 ' even. For example, B480 = 480 gives 235.
                 ch_Teki1_1_V_Val1_1_0_y(i, j) = (B480 - 10) / 2   'Ｙ座標
@@ -175,11 +175,11 @@ Partial Public Class Form1
                     ' speed 10 at 45 degrees gives 7.07, which becomes 7 per frame.
                     ch_Teki1_1_V_Val1_1_0_x(i, j) += CInt(ch_Teki1_1_V_Val1_1_0_dx(i, j) * Math.Cos(ch_Teki1_1_V_Val1_1_0_dr(i, j)))
                     ch_Teki1_1_V_Val1_1_0_y(i, j) += CInt(ch_Teki1_1_V_Val1_1_0_dy(i, j) * Math.Sin(ch_Teki1_1_V_Val1_1_0_dr(i, j)))
-                    ' A bullet is dropped once it passes 130 pixels left of 0, B270+30 on the
-                    ' right, or 60 pixels beyond the top or bottom. The parked X of B270+2550 also
+                    ' A bullet is dropped once it passes 130 pixels left of 0, B360+30 on the
+                    ' right, or 60 pixels beyond the top or bottom. The parked X of B360+2550 also
                     ' lies beyond the right limit.
-                    If ch_Teki1_1_V_Val1_1_0_x(i, j) <= -130 Or ch_Teki1_1_V_Val1_1_0_x(i, j) >= B270 + 30 Or ch_Teki1_1_V_Val1_1_0_y(i, j) <= -60 Or ch_Teki1_1_V_Val1_1_0_y(i, j) >= B480 + 60 Then                      '画面外に出たら
-                        ch_Teki1_1_V_Val1_1_0_x(i, j) = B270 + 2550
+                    If ch_Teki1_1_V_Val1_1_0_x(i, j) <= -130 Or ch_Teki1_1_V_Val1_1_0_x(i, j) >= B360 + 30 Or ch_Teki1_1_V_Val1_1_0_y(i, j) <= -60 Or ch_Teki1_1_V_Val1_1_0_y(i, j) >= B480 + 60 Then                      '画面外に出たら
+                        ch_Teki1_1_V_Val1_1_0_x(i, j) = B360 + 2550
                         ch_Teki1_1_V_Val1_1_0_y(i, j) = (B480 - 10) / 2
                         ch_Teki1_1_V_Val1_1_0_dx(i, j) = 0
                         ch_Teki1_1_V_Val1_1_0_dy(i, j) = 0
@@ -215,7 +215,7 @@ Partial Public Class Form1
         ' The arrays must be sized to at least (ch_Teki1_1_MAX, 9).
         For i = 0 To ch_Teki1_1_MAX
             For j = 0 To 9
-                ch_Teki1_1_V4_1_Val0_0_0_x(i, j) = B270 + 2550       'Ｘ座標
+                ch_Teki1_1_V4_1_Val0_0_0_x(i, j) = B360 + 2550       'Ｘ座標
                 ch_Teki1_1_V4_1_Val0_0_0_y(i, j) = (B480 - 10) / 2   'Ｙ座標
                 ch_Teki1_1_V4_1_Val0_0_0_dx(i, j) = 0                'Ｘ加速度
                 ch_Teki1_1_V4_1_Val0_0_0_dy(i, j) = 0                'Ｙ加速度
@@ -301,8 +301,8 @@ Partial Public Class Form1
                 If ch_Teki1_1_V4_1_Val0_0_0_active(i, j) = 1 Then
                     ch_Teki1_1_V4_1_Val0_0_0_x(i, j) += CInt(ch_Teki1_1_V4_1_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_V4_1_Val0_0_0_dr(i, j)))
                     ch_Teki1_1_V4_1_Val0_0_0_y(i, j) += CInt(ch_Teki1_1_V4_1_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_V4_1_Val0_0_0_dr(i, j)))
-                    If ch_Teki1_1_V4_1_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_V4_1_Val0_0_0_x(i, j) >= B270 + 30 Or ch_Teki1_1_V4_1_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V4_1_Val0_0_0_y(i, j) >= B480 + 60 Then                      '画面外に出たら
-                        ch_Teki1_1_V4_1_Val0_0_0_x(i, j) = B270 + 2550
+                    If ch_Teki1_1_V4_1_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_V4_1_Val0_0_0_x(i, j) >= B360 + 30 Or ch_Teki1_1_V4_1_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V4_1_Val0_0_0_y(i, j) >= B480 + 60 Then                      '画面外に出たら
+                        ch_Teki1_1_V4_1_Val0_0_0_x(i, j) = B360 + 2550
                         ch_Teki1_1_V4_1_Val0_0_0_y(i, j) = (B480 - 10) / 2
                         ch_Teki1_1_V4_1_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_V4_1_Val0_0_0_dy(i, j) = 0
@@ -377,7 +377,7 @@ Partial Public Class Form1
                     If ch_Teki1_1_Bakuhatuen1_1_0_dy(i, j) = 0 Then ch_Teki1_1_Bakuhatuen1_1_0_dy(i, j) = -20
                     ' Debris is allowed 100 pixels past each screen edge before it is parked
                     ' again.
-                    If ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) <= -100 Or ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) >= B270 + 100 Or ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) <= -100 Or ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) >= B480 + 100 Then         '画面外に出たら
+                    If ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) <= -100 Or ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) >= B360 + 100 Or ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) <= -100 Or ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) >= B480 + 100 Then         '画面外に出たら
                         ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) = -2550
                         ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) = -3550
                         ch_Teki1_1_Bakuhatuen1_1_0_active(i, j) = 0                                                             '弾消去

@@ -304,28 +304,27 @@ Partial Public Class Form1
 
             ' Each wave fires only on the tick when m_GameTime equals its value exactly. The first
             ' argument is the enemy slot, and each slot used here must also be in the MoveTeki1_1
-            ' list in Timer1_Tick. (B270 - 30) / 2 is the centre column, for example 120 when B270
-            ' is 270.
-            PutTeki1_1p(2, (B270 - 30) / 2, -350, 0, 4)
+            ' list in Timer1_Tick. (B360 - 30) / 2 = 165 is the centre column.
+            PutTeki1_1p(2, (B360 - 30) / 2, -350, 0, 4)
         End If
 
         If m_GameTime = 370 Then
 
-            PutTeki1_1p(0, (B270 - 30) / 2 - 80, -350, 0, 4)
-            PutTeki1_1p(1, (B270 - 30) / 2 + 80, -350, 0, 4)
+            PutTeki1_1p(0, (B360 - 30) / 2 - 80, -350, 0, 4)
+            PutTeki1_1p(1, (B360 - 30) / 2 + 80, -350, 0, 4)
         End If
 
         If m_GameTime = 470 Then
 
-            PutTeki1_1p(3, (B270 - 30) / 2 - 50, -350, 0, 4)
-            PutTeki1_1p(4, (B270 - 30) / 2 + 50, -350, 0, 4)
+            PutTeki1_1p(3, (B360 - 30) / 2 - 50, -350, 0, 4)
+            PutTeki1_1p(4, (B360 - 30) / 2 + 50, -350, 0, 4)
         End If
 
 
         If m_GameTime = 500 Then
 
-            PutTeki1_1p(5, (B270 - 30) / 2 - 100, -350, 0, 4)
-            PutTeki1_1p(6, (B270 - 30) / 2 + 100, -350, 0, 4)
+            PutTeki1_1p(5, (B360 - 30) / 2 - 100, -350, 0, 4)
+            PutTeki1_1p(6, (B360 - 30) / 2 + 100, -350, 0, 4)
         End If
 
         If m_GameTime = 700 Then
@@ -349,22 +348,22 @@ Partial Public Class Form1
 
         If m_GameTime = 900 Then
 
-            PutTeki1_1p(11, B270 + 60, 60, 0, 0)
+            PutTeki1_1p(11, B360 + 60, 60, 0, 0)
         End If
 
         If m_GameTime = 930 Then
 
-            PutTeki1_1p(12, B270 + 60, 60, 0, 0)
+            PutTeki1_1p(12, B360 + 60, 60, 0, 0)
         End If
 
         If m_GameTime = 960 Then
 
-            PutTeki1_1p(13, B270 + 60, 60, 0, 0)
+            PutTeki1_1p(13, B360 + 60, 60, 0, 0)
         End If
 
         If m_GameTime = 990 Then
 
-            PutTeki1_1p(14, B270 + 60, 60, 0, 0)
+            PutTeki1_1p(14, B360 + 60, 60, 0, 0)
 
         End If
 
@@ -372,54 +371,54 @@ Partial Public Class Form1
         ' stages 1, 3 and 5, and at 1040 in stages 2 and 4.
         If m_Back_No = 1 Or m_Back_No = 3 Or m_Back_No = 5 Then
             If m_GameTime = 1100 Then
-                PutTeki1_1p(31, (B270 - 30) / 2 - 150, -210, 4, 4)
-                PutTeki1_1p(32, (B270 - 30) / 2 + 150, -210, 4, 4)
+                PutTeki1_1p(31, (B360 - 30) / 2 - 150, -210, 4, 4)
+                PutTeki1_1p(32, (B360 - 30) / 2 + 150, -210, 4, 4)
             End If
 
             If m_GameTime = 1200 Then
-                PutTeki1_1p(33, (B270 - 30) / 2, -210, 4, 4)
+                PutTeki1_1p(33, (B360 - 30) / 2, -210, 4, 4)
             End If
         End If
 
         If m_Back_No = 2 Or m_Back_No = 4 Then
             If m_GameTime = 1040 Then
-                PutTeki1_1p(31, (B270 - 30) / 2 - 150, -210, 4, 4)
-                PutTeki1_1p(32, (B270 - 30) / 2 + 150, -210, 4, 4)
+                PutTeki1_1p(31, (B360 - 30) / 2 - 150, -210, 4, 4)
+                PutTeki1_1p(32, (B360 - 30) / 2 + 150, -210, 4, 4)
             End If
 
             If m_GameTime = 1200 Then
-                PutTeki1_1p(33, (B270 - 30) / 2, -210, 4, 4)
+                PutTeki1_1p(33, (B360 - 30) / 2, -210, 4, 4)
             End If
         End If
 
 
         If m_GameTime = 1350 Then
-            PutTeki1_1p(30, (B270 - 30) / 2, -790, 4, 4)
+            PutTeki1_1p(30, (B360 - 30) / 2, -790, 4, 4)
         End If
 
 
         If m_GameTime = 1550 Then
-            PutTeki1_1p(28, (B270 - 30) / 2, -550, 4, 4)
+            PutTeki1_1p(28, (B360 - 30) / 2, -550, 4, 4)
         End If
 
         If m_GameTime = 1750 Then
-            PutTeki1_1p(29, (B270 - 30) / 2, -310, 4, 4)
+            PutTeki1_1p(29, (B360 - 30) / 2, -310, 4, 4)
         End If
 
 
         If m_Back_No = 1 Or m_Back_No = 3 Or m_Back_No = 5 Or m_Back_No = 7 Then
             If m_GameTime = 1850 Then
-                PutTeki1_1p(23, (B270 - 30) / 2 + 60, -360, 0, 4)
+                PutTeki1_1p(23, (B360 - 30) / 2 + 60, -360, 0, 4)
             End If
 
             If m_GameTime = 1900 Then
-                PutTeki1_1p(24, (B270 - 30) / 2 - 80, -370, 0, 4)
-                PutTeki1_1p(25, (B270 - 30) / 2 + 80, -370, 0, 4)
+                PutTeki1_1p(24, (B360 - 30) / 2 - 80, -370, 0, 4)
+                PutTeki1_1p(25, (B360 - 30) / 2 + 80, -370, 0, 4)
             End If
 
             If m_GameTime = 1950 Then
-                PutTeki1_1p(26, (B270 - 30) / 2 - 100, -380, 0, 4)
-                PutTeki1_1p(27, (B270 - 30) / 2 + 100, -380, 0, 4)
+                PutTeki1_1p(26, (B360 - 30) / 2 - 100, -380, 0, 4)
+                PutTeki1_1p(27, (B360 - 30) / 2 + 100, -380, 0, 4)
             End If
         End If
 
@@ -427,17 +426,17 @@ Partial Public Class Form1
         ' comes first at 1800, and the single centre enemy comes last at 1900.
         If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Then
             If m_GameTime = 1800 Then
-                PutTeki1_1p(26, (B270 - 30) / 2 - 100, -380, 0, 4)
-                PutTeki1_1p(27, (B270 - 30) / 2 + 100, -380, 0, 4)
+                PutTeki1_1p(26, (B360 - 30) / 2 - 100, -380, 0, 4)
+                PutTeki1_1p(27, (B360 - 30) / 2 + 100, -380, 0, 4)
             End If
 
             If m_GameTime = 1850 Then
-                PutTeki1_1p(24, (B270 - 30) / 2 - 80, -370, 0, 4)
-                PutTeki1_1p(25, (B270 - 30) / 2 + 80, -370, 0, 4)
+                PutTeki1_1p(24, (B360 - 30) / 2 - 80, -370, 0, 4)
+                PutTeki1_1p(25, (B360 - 30) / 2 + 80, -370, 0, 4)
             End If
 
             If m_GameTime = 1900 Then
-                PutTeki1_1p(23, (B270 - 30) / 2 + 60, -360, 0, 4)
+                PutTeki1_1p(23, (B360 - 30) / 2 + 60, -360, 0, 4)
             End If
         End If
 
@@ -462,28 +461,28 @@ Partial Public Class Form1
         End If
 
         If m_GameTime = 2480 Then
-            PutTeki1_1p(19, B270 + 60, 60, 0, 0)
+            PutTeki1_1p(19, B360 + 60, 60, 0, 0)
 
         End If
 
         If m_GameTime = 2500 Then
-            PutTeki1_1p(20, B270 + 60, 60, 0, 0)
+            PutTeki1_1p(20, B360 + 60, 60, 0, 0)
 
         End If
 
         If m_GameTime = 2520 Then
-            PutTeki1_1p(21, B270 + 60, 60, 0, 0)
+            PutTeki1_1p(21, B360 + 60, 60, 0, 0)
 
         End If
 
         If m_GameTime = 2540 Then
-            PutTeki1_1p(22, B270 + 60, 60, 0, 0)
+            PutTeki1_1p(22, B360 + 60, 60, 0, 0)
 
         End If
 
 
         If m_GameTime = 2650 Then
-            PutTeki1_1p(52, (B270 - 30) / 2, -380, 4, 4)
+            PutTeki1_1p(52, (B360 - 30) / 2, -380, 4, 4)
 
         End If
 
@@ -492,40 +491,40 @@ Partial Public Class Form1
         If m_GameTime = 2650 Then
 
             PutTeki1_1p(50, -191, 40, 0, 0)
-            PutTeki1_1p(51, B270 + 60 + 101, 40, 0, 0)
+            PutTeki1_1p(51, B360 + 60 + 101, 40, 0, 0)
         End If
 
         '●    後半最強攻撃キャラ
         If m_Back_No = 2 Then
             If m_GameTime = 2935 Then
-                PutTeki1_1p(40, (B270 - 30) / 2 - 100, -420, 0, 4)
-                PutTeki1_1p(41, (B270 - 30) / 2 + 100, -420, 0, 4)
+                PutTeki1_1p(40, (B360 - 30) / 2 - 100, -420, 0, 4)
+                PutTeki1_1p(41, (B360 - 30) / 2 + 100, -420, 0, 4)
             End If
         End If
 
         If m_Back_No = 3 Then
             If m_GameTime = 2935 Then
-                PutTeki1_1p(40, (B270 - 30) / 2 - 100, -350, 0, 4)
-                PutTeki1_1p(41, (B270 - 30) / 2 + 100, -350, 0, 4)
+                PutTeki1_1p(40, (B360 - 30) / 2 - 100, -350, 0, 4)
+                PutTeki1_1p(41, (B360 - 30) / 2 + 100, -350, 0, 4)
             End If
         End If
 
         If m_Back_No = 4 Or m_Back_No = 5 Then
             If m_GameTime = 2935 Then
-                PutTeki1_1p(40, (B270 - 30) / 2 - 100, -420, 0, 4)
-                PutTeki1_1p(41, (B270 - 30) / 2 + 100, -420, 0, 4)
+                PutTeki1_1p(40, (B360 - 30) / 2 - 100, -420, 0, 4)
+                PutTeki1_1p(41, (B360 - 30) / 2 + 100, -420, 0, 4)
             End If
         End If
 
         If m_Back_No >= 6 Then
             If m_GameTime = 2950 Then
-                PutTeki1_1p(42, (B270 - 30) / 2 - 100, -350, 0, 4)
-                PutTeki1_1p(43, (B270 - 30) / 2 + 100, -350, 0, 4)
+                PutTeki1_1p(42, (B360 - 30) / 2 - 100, -350, 0, 4)
+                PutTeki1_1p(43, (B360 - 30) / 2 + 100, -350, 0, 4)
             End If
         End If
 
         If m_GameTime = 2950 Then
-            PutTeki1_1p(54, (B270 - 30) / 2, -510, 4, 4)
+            PutTeki1_1p(54, (B360 - 30) / 2, -510, 4, 4)
         End If
 
 
