@@ -37,21 +37,21 @@ Partial Public Class Form1
     ''' bytes, about 22 MB, allocated when the form is constructed whether or not replay is used.
     ''' Keep all their bounds equal if one index walks them together.
     ''' </summary>
-    Dim ch_Jiki1_1_Replay_Px(240000) As Integer, ch_Jiki1_1_Replay_Py(240000) As Integer
-    Dim ch_Jiki1_1_Shot1_1_Replay_Ft(240000) As Integer, ch_Jiki1_1_Shot1_1_Replay_No(240000) As Integer
-    Dim ch_Jiki1_1_Shot1_2_Replay_Ft(240000) As Integer, ch_Jiki1_1_Shot1_2_Replay_No(240000) As Integer
-    Dim ch_Jiki1_1_Shot1_3_Replay_Ft(240000) As Integer, ch_Jiki1_1_Shot1_3_Replay_No(240000) As Integer
-    Dim ch_Jiki1_1_Shot1_4_Replay_Ft(240000) As Integer, ch_Jiki1_1_Shot1_4_Replay_No(240000) As Integer
-    Dim ch_Jiki1_1_Shot1_5_Replay_Ft(240000) As Integer, ch_Jiki1_1_Shot1_5_Replay_No(240000) As Integer
-    Dim ch_Jiki1_1_Shot1_6_Replay_Ft(240000) As Integer, ch_Jiki1_1_Shot1_6_Replay_No(240000) As Integer
-    Dim ch_Jiki1_1_Shot1_7_Replay_Ft(240000) As Integer, ch_Jiki1_1_Shot1_7_Replay_No(240000) As Integer
-    Dim ch_Jiki1_1_J_Laser1_1_Replay_Ft(240000) As Integer
-    Dim ch_Jiki1_1_J_Laser1_1_Hn1_1_Replay_Ft(240000) As Integer
-    Dim ch_Jiki1_1_J_Laser1_1_Hn1_2_Replay_Ft(240000) As Integer
-    Dim ch_Jiki1_1_J_Laser1_1_Bn1_1_Replay_Ft(240000) As Integer
-    Dim ch_Jiki1_1_J_Laser1_1_Bn1_2_Replay_Ft(240000) As Integer
-    Dim ch_Jiki1_1_J_Laser1_1_Bn1_3_Replay_Ft(240000) As Integer
-    Dim ch_Jiki1_1_J_Laser1_1_Bn1_4_Replay_Ft(240000) As Integer
+    Dim ch_Jiki1_1_Replay_Px(ch_Jiki1_1_Replay_MAX) As Integer, ch_Jiki1_1_Replay_Py(ch_Jiki1_1_Replay_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_1_Replay_Ft(ch_Jiki1_1_Replay_MAX) As Integer, ch_Jiki1_1_Shot1_1_Replay_No(ch_Jiki1_1_Replay_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_2_Replay_Ft(ch_Jiki1_1_Replay_MAX) As Integer, ch_Jiki1_1_Shot1_2_Replay_No(ch_Jiki1_1_Replay_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_3_Replay_Ft(ch_Jiki1_1_Replay_MAX) As Integer, ch_Jiki1_1_Shot1_3_Replay_No(ch_Jiki1_1_Replay_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_4_Replay_Ft(ch_Jiki1_1_Replay_MAX) As Integer, ch_Jiki1_1_Shot1_4_Replay_No(ch_Jiki1_1_Replay_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_5_Replay_Ft(ch_Jiki1_1_Replay_MAX) As Integer, ch_Jiki1_1_Shot1_5_Replay_No(ch_Jiki1_1_Replay_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_6_Replay_Ft(ch_Jiki1_1_Replay_MAX) As Integer, ch_Jiki1_1_Shot1_6_Replay_No(ch_Jiki1_1_Replay_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_7_Replay_Ft(ch_Jiki1_1_Replay_MAX) As Integer, ch_Jiki1_1_Shot1_7_Replay_No(ch_Jiki1_1_Replay_MAX) As Integer
+    Dim ch_Jiki1_1_J_Laser1_1_Replay_Ft(ch_Jiki1_1_Replay_MAX) As Integer
+    Dim ch_Jiki1_1_J_Laser1_1_Hn1_1_Replay_Ft(ch_Jiki1_1_Replay_MAX) As Integer
+    Dim ch_Jiki1_1_J_Laser1_1_Hn1_2_Replay_Ft(ch_Jiki1_1_Replay_MAX) As Integer
+    Dim ch_Jiki1_1_J_Laser1_1_Bn1_1_Replay_Ft(ch_Jiki1_1_Replay_MAX) As Integer
+    Dim ch_Jiki1_1_J_Laser1_1_Bn1_2_Replay_Ft(ch_Jiki1_1_Replay_MAX) As Integer
+    Dim ch_Jiki1_1_J_Laser1_1_Bn1_3_Replay_Ft(ch_Jiki1_1_Replay_MAX) As Integer
+    Dim ch_Jiki1_1_J_Laser1_1_Bn1_4_Replay_Ft(ch_Jiki1_1_Replay_MAX) As Integer
     Dim ch_Jiki1_1_Replay_Mem(0) As Integer
 
     ''' <summary>
@@ -59,177 +59,177 @@ Partial Public Class Form1
     ''' the middle dimension of its Stb1_1 arrays use the same bound, so resizing the pool means
     ''' resizing those too.
     ''' </summary>
-    Dim ch_Jiki1_1_Shot1_1_Px(9) As Integer, ch_Jiki1_1_Shot1_1_Py(9) As Integer
-    Dim ch_Jiki1_1_Shot1_1_Dx(9) As Integer, ch_Jiki1_1_Shot1_1_Dy(9) As Integer, ch_Jiki1_1_Shot1_1_Drt(9) As Integer
-    Dim ch_Jiki1_1_Shot1_1_Dr(9) As Double, ch_Jiki1_1_Shot1_1_Active(9) As Integer, ch_Jiki1_1_Shot1_1_Acnt(9) As Integer
+    Dim ch_Jiki1_1_Shot1_1_Px(ch_Jiki1_1_Shot1_1_MAX) As Integer, ch_Jiki1_1_Shot1_1_Py(ch_Jiki1_1_Shot1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_1_Dx(ch_Jiki1_1_Shot1_1_MAX) As Integer, ch_Jiki1_1_Shot1_1_Dy(ch_Jiki1_1_Shot1_1_MAX) As Integer, ch_Jiki1_1_Shot1_1_Drt(ch_Jiki1_1_Shot1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_1_Dr(ch_Jiki1_1_Shot1_1_MAX) As Double, ch_Jiki1_1_Shot1_1_Active(ch_Jiki1_1_Shot1_1_MAX) As Integer, ch_Jiki1_1_Shot1_1_Acnt(ch_Jiki1_1_Shot1_1_MAX) As Integer
     ''' <summary>
     ''' Stb(9, 245) pairs each of the 10 shot slots with each of the 246 ch_Teki1_1 slots, since the
     ''' ch_Teki1_1 arrays also use bound 245.
     ''' </summary>
-    Dim ch_Jiki1_1_Shot1_1_Stf(9) As Integer, ch_Jiki1_1_Shot1_1_Stb(9, 245) As Integer
+    Dim ch_Jiki1_1_Shot1_1_Stf(ch_Jiki1_1_Shot1_1_MAX) As Integer, ch_Jiki1_1_Shot1_1_Stb(ch_Jiki1_1_Shot1_1_MAX, ch_Teki1_1_MAX) As Integer
     Dim ch_Jiki1_1_Shot1_1_No As Integer = 1, ch_Jiki1_2_Shot1_1_No As Integer = 1
     ''' <summary>
     ''' Bounds (245, 9, 6) give 246 × 10 × 7 = 17,220 entries per array. The first bound matches the
     ''' ch_Teki1_1 arrays and the middle one matches the Shot1_1 pool.
     ''' </summary>
-    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Px(245, 9, 6) As Integer, ch_Jiki1_1_Stb1_1_Shot1_1_Py(245, 9, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Dx(245, 9, 6) As Integer, ch_Jiki1_1_Stb1_1_Shot1_1_Dy(245, 9, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Active(245, 9, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Sxyct(245, 9, 6) As Integer
-    Dim ch_Jiki1_1_Shot1_2_Px(9) As Integer, ch_Jiki1_1_Shot1_2_Py(9) As Integer
-    Dim ch_Jiki1_1_Shot1_2_Dx(9) As Integer, ch_Jiki1_1_Shot1_2_Dy(9) As Integer, ch_Jiki1_1_Shot1_2_Drt(9) As Integer
-    Dim ch_Jiki1_1_Shot1_2_Dr(9) As Double, ch_Jiki1_1_Shot1_2_Active(9) As Integer, ch_Jiki1_1_Shot1_2_Acnt(9) As Integer
-    Dim ch_Jiki1_1_Shot1_2_Stf(9) As Integer, ch_Jiki1_1_Shot1_2_Stb(9, 245) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Px(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_1_MAX, ch_Jiki1_1_Stb1_1_Shot1_1_MAX) As Integer, ch_Jiki1_1_Stb1_1_Shot1_1_Py(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_1_MAX, ch_Jiki1_1_Stb1_1_Shot1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Dx(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_1_MAX, ch_Jiki1_1_Stb1_1_Shot1_1_MAX) As Integer, ch_Jiki1_1_Stb1_1_Shot1_1_Dy(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_1_MAX, ch_Jiki1_1_Stb1_1_Shot1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Active(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_1_MAX, ch_Jiki1_1_Stb1_1_Shot1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Sxyct(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_1_MAX, ch_Jiki1_1_Stb1_1_Shot1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_2_Px(ch_Jiki1_1_Shot1_2_MAX) As Integer, ch_Jiki1_1_Shot1_2_Py(ch_Jiki1_1_Shot1_2_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_2_Dx(ch_Jiki1_1_Shot1_2_MAX) As Integer, ch_Jiki1_1_Shot1_2_Dy(ch_Jiki1_1_Shot1_2_MAX) As Integer, ch_Jiki1_1_Shot1_2_Drt(ch_Jiki1_1_Shot1_2_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_2_Dr(ch_Jiki1_1_Shot1_2_MAX) As Double, ch_Jiki1_1_Shot1_2_Active(ch_Jiki1_1_Shot1_2_MAX) As Integer, ch_Jiki1_1_Shot1_2_Acnt(ch_Jiki1_1_Shot1_2_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_2_Stf(ch_Jiki1_1_Shot1_2_MAX) As Integer, ch_Jiki1_1_Shot1_2_Stb(ch_Jiki1_1_Shot1_2_MAX, ch_Teki1_1_MAX) As Integer
     Dim ch_Jiki1_1_Shot1_2_No As Integer = 1, ch_Jiki1_2_Shot1_2_No As Integer = 1
-    Dim ch_Jiki1_1_Stb1_1_Shot1_2_Px(245, 9, 6) As Integer, ch_Jiki1_1_Stb1_1_Shot1_2_Py(245, 9, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_2_Dx(245, 9, 6) As Integer, ch_Jiki1_1_Stb1_1_Shot1_2_Dy(245, 9, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_2_Active(245, 9, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_2_Sxyct(245, 9, 6) As Integer
-    Dim ch_Jiki1_1_Shot1_3_Px(9) As Integer, ch_Jiki1_1_Shot1_3_Py(9) As Integer
-    Dim ch_Jiki1_1_Shot1_3_Dx(9) As Integer, ch_Jiki1_1_Shot1_3_Dy(9) As Integer, ch_Jiki1_1_Shot1_3_Drt(9) As Integer
-    Dim ch_Jiki1_1_Shot1_3_Dr(9) As Double, ch_Jiki1_1_Shot1_3_Active(9) As Integer, ch_Jiki1_1_Shot1_3_Acnt(9) As Integer
-    Dim ch_Jiki1_1_Shot1_3_Stf(9) As Integer, ch_Jiki1_1_Shot1_3_Stb(9, 245) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_2_Px(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_2_MAX, ch_Jiki1_1_Stb1_1_Shot1_2_MAX) As Integer, ch_Jiki1_1_Stb1_1_Shot1_2_Py(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_2_MAX, ch_Jiki1_1_Stb1_1_Shot1_2_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_2_Dx(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_2_MAX, ch_Jiki1_1_Stb1_1_Shot1_2_MAX) As Integer, ch_Jiki1_1_Stb1_1_Shot1_2_Dy(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_2_MAX, ch_Jiki1_1_Stb1_1_Shot1_2_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_2_Active(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_2_MAX, ch_Jiki1_1_Stb1_1_Shot1_2_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_2_Sxyct(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_2_MAX, ch_Jiki1_1_Stb1_1_Shot1_2_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_3_Px(ch_Jiki1_1_Shot1_3_MAX) As Integer, ch_Jiki1_1_Shot1_3_Py(ch_Jiki1_1_Shot1_3_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_3_Dx(ch_Jiki1_1_Shot1_3_MAX) As Integer, ch_Jiki1_1_Shot1_3_Dy(ch_Jiki1_1_Shot1_3_MAX) As Integer, ch_Jiki1_1_Shot1_3_Drt(ch_Jiki1_1_Shot1_3_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_3_Dr(ch_Jiki1_1_Shot1_3_MAX) As Double, ch_Jiki1_1_Shot1_3_Active(ch_Jiki1_1_Shot1_3_MAX) As Integer, ch_Jiki1_1_Shot1_3_Acnt(ch_Jiki1_1_Shot1_3_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_3_Stf(ch_Jiki1_1_Shot1_3_MAX) As Integer, ch_Jiki1_1_Shot1_3_Stb(ch_Jiki1_1_Shot1_3_MAX, ch_Teki1_1_MAX) As Integer
     Dim ch_Jiki1_1_Shot1_3_No As Integer = 1, ch_Jiki1_2_Shot1_3_No As Integer = 1
-    Dim ch_Jiki1_1_Stb1_1_Shot1_3_Px(245, 9, 6) As Integer, ch_Jiki1_1_Stb1_1_Shot1_3_Py(245, 9, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_3_Dx(245, 9, 6) As Integer, ch_Jiki1_1_Stb1_1_Shot1_3_Dy(245, 9, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_3_Active(245, 9, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_3_Sxyct(245, 9, 6) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_3_Px(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_3_MAX, ch_Jiki1_1_Stb1_1_Shot1_3_MAX) As Integer, ch_Jiki1_1_Stb1_1_Shot1_3_Py(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_3_MAX, ch_Jiki1_1_Stb1_1_Shot1_3_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_3_Dx(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_3_MAX, ch_Jiki1_1_Stb1_1_Shot1_3_MAX) As Integer, ch_Jiki1_1_Stb1_1_Shot1_3_Dy(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_3_MAX, ch_Jiki1_1_Stb1_1_Shot1_3_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_3_Active(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_3_MAX, ch_Jiki1_1_Stb1_1_Shot1_3_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_3_Sxyct(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_3_MAX, ch_Jiki1_1_Stb1_1_Shot1_3_MAX) As Integer
     ''' <summary>
     ''' This shot kind has a pool of 50 (bound 49), and its Stb and Stb1_1 arrays use 49 in the
     ''' matching position. Each three-dimensional array holds 246 × 50 × 7 = 86,100 entries.
     ''' </summary>
-    Dim ch_Jiki1_1_Shot1_4_Px(49) As Integer, ch_Jiki1_1_Shot1_4_Py(49) As Integer
-    Dim ch_Jiki1_1_Shot1_4_Dx(49) As Integer, ch_Jiki1_1_Shot1_4_Dy(49) As Integer, ch_Jiki1_1_Shot1_4_Drt(49) As Integer
-    Dim ch_Jiki1_1_Shot1_4_Dr(49) As Double, ch_Jiki1_1_Shot1_4_Active(49) As Integer, ch_Jiki1_1_Shot1_4_Acnt(49) As Integer
-    Dim ch_Jiki1_1_Shot1_4_Stf(49) As Integer, ch_Jiki1_1_Shot1_4_Stb(49, 245) As Integer
+    Dim ch_Jiki1_1_Shot1_4_Px(ch_Jiki1_1_Shot1_4_MAX) As Integer, ch_Jiki1_1_Shot1_4_Py(ch_Jiki1_1_Shot1_4_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_4_Dx(ch_Jiki1_1_Shot1_4_MAX) As Integer, ch_Jiki1_1_Shot1_4_Dy(ch_Jiki1_1_Shot1_4_MAX) As Integer, ch_Jiki1_1_Shot1_4_Drt(ch_Jiki1_1_Shot1_4_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_4_Dr(ch_Jiki1_1_Shot1_4_MAX) As Double, ch_Jiki1_1_Shot1_4_Active(ch_Jiki1_1_Shot1_4_MAX) As Integer, ch_Jiki1_1_Shot1_4_Acnt(ch_Jiki1_1_Shot1_4_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_4_Stf(ch_Jiki1_1_Shot1_4_MAX) As Integer, ch_Jiki1_1_Shot1_4_Stb(ch_Jiki1_1_Shot1_4_MAX, ch_Teki1_1_MAX) As Integer
     Dim ch_Jiki1_1_Shot1_4_No As Integer = 1, ch_Jiki1_2_Shot1_4_No As Integer = 1
-    Dim ch_Jiki1_1_Stb1_1_Shot1_4_Px(245, 49, 6) As Integer, ch_Jiki1_1_Stb1_1_Shot1_4_Py(245, 49, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_4_Dx(245, 49, 6) As Integer, ch_Jiki1_1_Stb1_1_Shot1_4_Dy(245, 49, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_4_Active(245, 49, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_4_Sxyct(245, 49, 6) As Integer
-    Dim ch_Jiki1_1_Shot1_5_Px(9) As Integer, ch_Jiki1_1_Shot1_5_Py(9) As Integer
-    Dim ch_Jiki1_1_Shot1_5_Dx(9) As Integer, ch_Jiki1_1_Shot1_5_Dy(9) As Integer, ch_Jiki1_1_Shot1_5_Drt(9) As Integer
-    Dim ch_Jiki1_1_Shot1_5_Dr(9) As Double, ch_Jiki1_1_Shot1_5_Active(9) As Integer, ch_Jiki1_1_Shot1_5_Acnt(9) As Integer
-    Dim ch_Jiki1_1_Shot1_5_Stf(9) As Integer, ch_Jiki1_1_Shot1_5_Stb(9, 245) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_4_Px(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_4_MAX, ch_Jiki1_1_Stb1_1_Shot1_4_MAX) As Integer, ch_Jiki1_1_Stb1_1_Shot1_4_Py(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_4_MAX, ch_Jiki1_1_Stb1_1_Shot1_4_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_4_Dx(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_4_MAX, ch_Jiki1_1_Stb1_1_Shot1_4_MAX) As Integer, ch_Jiki1_1_Stb1_1_Shot1_4_Dy(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_4_MAX, ch_Jiki1_1_Stb1_1_Shot1_4_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_4_Active(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_4_MAX, ch_Jiki1_1_Stb1_1_Shot1_4_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_4_Sxyct(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_4_MAX, ch_Jiki1_1_Stb1_1_Shot1_4_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_5_Px(ch_Jiki1_1_Shot1_5_MAX) As Integer, ch_Jiki1_1_Shot1_5_Py(ch_Jiki1_1_Shot1_5_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_5_Dx(ch_Jiki1_1_Shot1_5_MAX) As Integer, ch_Jiki1_1_Shot1_5_Dy(ch_Jiki1_1_Shot1_5_MAX) As Integer, ch_Jiki1_1_Shot1_5_Drt(ch_Jiki1_1_Shot1_5_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_5_Dr(ch_Jiki1_1_Shot1_5_MAX) As Double, ch_Jiki1_1_Shot1_5_Active(ch_Jiki1_1_Shot1_5_MAX) As Integer, ch_Jiki1_1_Shot1_5_Acnt(ch_Jiki1_1_Shot1_5_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_5_Stf(ch_Jiki1_1_Shot1_5_MAX) As Integer, ch_Jiki1_1_Shot1_5_Stb(ch_Jiki1_1_Shot1_5_MAX, ch_Teki1_1_MAX) As Integer
     Dim ch_Jiki1_1_Shot1_5_No As Integer = 1, ch_Jiki1_2_Shot1_5_No As Integer = 1
-    Dim ch_Jiki1_1_Stb1_1_Shot1_5_Px(245, 9, 6) As Integer, ch_Jiki1_1_Stb1_1_Shot1_5_Py(245, 9, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_5_Dx(245, 9, 6) As Integer, ch_Jiki1_1_Stb1_1_Shot1_5_Dy(245, 9, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_5_Active(245, 9, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_5_Sxyct(245, 9, 6) As Integer
-    Dim ch_Jiki1_1_Shot1_6_Px(9) As Integer, ch_Jiki1_1_Shot1_6_Py(9) As Integer
-    Dim ch_Jiki1_1_Shot1_6_Dx(9) As Integer, ch_Jiki1_1_Shot1_6_Dy(9) As Integer, ch_Jiki1_1_Shot1_6_Drt(9) As Integer
-    Dim ch_Jiki1_1_Shot1_6_Dr(9) As Double, ch_Jiki1_1_Shot1_6_Active(9) As Integer, ch_Jiki1_1_Shot1_6_Acnt(9) As Integer
-    Dim ch_Jiki1_1_Shot1_6_Stf(9) As Integer, ch_Jiki1_1_Shot1_6_Stb(9, 245) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_5_Px(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_5_MAX, ch_Jiki1_1_Stb1_1_Shot1_5_MAX) As Integer, ch_Jiki1_1_Stb1_1_Shot1_5_Py(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_5_MAX, ch_Jiki1_1_Stb1_1_Shot1_5_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_5_Dx(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_5_MAX, ch_Jiki1_1_Stb1_1_Shot1_5_MAX) As Integer, ch_Jiki1_1_Stb1_1_Shot1_5_Dy(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_5_MAX, ch_Jiki1_1_Stb1_1_Shot1_5_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_5_Active(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_5_MAX, ch_Jiki1_1_Stb1_1_Shot1_5_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_5_Sxyct(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_5_MAX, ch_Jiki1_1_Stb1_1_Shot1_5_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_6_Px(ch_Jiki1_1_Shot1_6_MAX) As Integer, ch_Jiki1_1_Shot1_6_Py(ch_Jiki1_1_Shot1_6_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_6_Dx(ch_Jiki1_1_Shot1_6_MAX) As Integer, ch_Jiki1_1_Shot1_6_Dy(ch_Jiki1_1_Shot1_6_MAX) As Integer, ch_Jiki1_1_Shot1_6_Drt(ch_Jiki1_1_Shot1_6_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_6_Dr(ch_Jiki1_1_Shot1_6_MAX) As Double, ch_Jiki1_1_Shot1_6_Active(ch_Jiki1_1_Shot1_6_MAX) As Integer, ch_Jiki1_1_Shot1_6_Acnt(ch_Jiki1_1_Shot1_6_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_6_Stf(ch_Jiki1_1_Shot1_6_MAX) As Integer, ch_Jiki1_1_Shot1_6_Stb(ch_Jiki1_1_Shot1_6_MAX, ch_Teki1_1_MAX) As Integer
     Dim ch_Jiki1_1_Shot1_6_No As Integer = 1, ch_Jiki1_2_Shot1_6_No As Integer = 1
-    Dim ch_Jiki1_1_Stb1_1_Shot1_6_Px(245, 9, 6) As Integer, ch_Jiki1_1_Stb1_1_Shot1_6_Py(245, 9, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_6_Dx(245, 9, 6) As Integer, ch_Jiki1_1_Stb1_1_Shot1_6_Dy(245, 9, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_6_Active(245, 9, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_6_Sxyct(245, 9, 6) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_6_Px(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_6_MAX, ch_Jiki1_1_Stb1_1_Shot1_6_MAX) As Integer, ch_Jiki1_1_Stb1_1_Shot1_6_Py(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_6_MAX, ch_Jiki1_1_Stb1_1_Shot1_6_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_6_Dx(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_6_MAX, ch_Jiki1_1_Stb1_1_Shot1_6_MAX) As Integer, ch_Jiki1_1_Stb1_1_Shot1_6_Dy(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_6_MAX, ch_Jiki1_1_Stb1_1_Shot1_6_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_6_Active(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_6_MAX, ch_Jiki1_1_Stb1_1_Shot1_6_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_6_Sxyct(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_6_MAX, ch_Jiki1_1_Stb1_1_Shot1_6_MAX) As Integer
     ''' <summary>
     ''' This shot kind has a pool of 80 (bound 79), and its Stb and Stb1_1 arrays use 79 in the
     ''' matching position. Each Stb1_1 array below holds 246 × 80 × 7 = 137,760 Integers, about 551
     ''' KB, so the six of them take about 3.3 MB.
     ''' </summary>
-    Dim ch_Jiki1_1_Shot1_7_Px(79) As Integer, ch_Jiki1_1_Shot1_7_Py(79) As Integer
-    Dim ch_Jiki1_1_Shot1_7_Dx(79) As Integer, ch_Jiki1_1_Shot1_7_Dy(79) As Integer, ch_Jiki1_1_Shot1_7_Drt(79) As Integer
-    Dim ch_Jiki1_1_Shot1_7_Dr(79) As Double, ch_Jiki1_1_Shot1_7_Active(79) As Integer, ch_Jiki1_1_Shot1_7_Acnt(79) As Integer
-    Dim ch_Jiki1_1_Shot1_7_Stf(79) As Integer, ch_Jiki1_1_Shot1_7_Stb(79, 245) As Integer
+    Dim ch_Jiki1_1_Shot1_7_Px(ch_Jiki1_1_Shot1_7_MAX) As Integer, ch_Jiki1_1_Shot1_7_Py(ch_Jiki1_1_Shot1_7_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_7_Dx(ch_Jiki1_1_Shot1_7_MAX) As Integer, ch_Jiki1_1_Shot1_7_Dy(ch_Jiki1_1_Shot1_7_MAX) As Integer, ch_Jiki1_1_Shot1_7_Drt(ch_Jiki1_1_Shot1_7_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_7_Dr(ch_Jiki1_1_Shot1_7_MAX) As Double, ch_Jiki1_1_Shot1_7_Active(ch_Jiki1_1_Shot1_7_MAX) As Integer, ch_Jiki1_1_Shot1_7_Acnt(ch_Jiki1_1_Shot1_7_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_7_Stf(ch_Jiki1_1_Shot1_7_MAX) As Integer, ch_Jiki1_1_Shot1_7_Stb(ch_Jiki1_1_Shot1_7_MAX, ch_Teki1_1_MAX) As Integer
     Dim ch_Jiki1_1_Shot1_7_No As Integer = 1, ch_Jiki1_2_Shot1_7_No As Integer = 1
-    Dim ch_Jiki1_1_Stb1_1_Shot1_7_Px(245, 79, 6) As Integer, ch_Jiki1_1_Stb1_1_Shot1_7_Py(245, 79, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_7_Dx(245, 79, 6) As Integer, ch_Jiki1_1_Stb1_1_Shot1_7_Dy(245, 79, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_7_Active(245, 79, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_7_Sxyct(245, 79, 6) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_7_Px(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_7_MAX, ch_Jiki1_1_Stb1_1_Shot1_7_MAX) As Integer, ch_Jiki1_1_Stb1_1_Shot1_7_Py(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_7_MAX, ch_Jiki1_1_Stb1_1_Shot1_7_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_7_Dx(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_7_MAX, ch_Jiki1_1_Stb1_1_Shot1_7_MAX) As Integer, ch_Jiki1_1_Stb1_1_Shot1_7_Dy(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_7_MAX, ch_Jiki1_1_Stb1_1_Shot1_7_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_7_Active(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_7_MAX, ch_Jiki1_1_Stb1_1_Shot1_7_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_7_Sxyct(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_7_MAX, ch_Jiki1_1_Stb1_1_Shot1_7_MAX) As Integer
 
     ''' <summary>
     ''' The Ray2 arrays hold 22 entries (bound 21) per ch_Teki1_1 slot. The RayShot1_1 arrays below
     ''' share the bounds 245 and 21 and add a third bound of 6, which gives 246 × 22 × 7 = 37,884
     ''' entries each.
     ''' </summary>
-    Dim sp_bl_1y_Ray2_ww1_x(245, 21) As Double, sp_bl_1y_Ray2_ww1_y(245, 21) As Double, sp_bl_1y_Ray2_ww1_active(245, 21) As Integer
-    Dim bl_Ray2_ww1_Dr(245, 21) As Double, bl_Ray2_ww1_Dr2(245, 21) As Double, bl_Ray2_ww1_D_Mt(245, 21) As Double
-    Dim sp_bl_1y_Ray2_ww1_rot(245, 21) As Double, bl_Ray2_ww1_dx(245, 21) As Double, bl_Ray2_ww1_dy(245, 21) As Double
-    Dim bl_Ray2_ww1_D_Mv(245, 21) As Double
+    Dim sp_bl_1y_Ray2_ww1_x(ch_Teki1_1_MAX, 21) As Double, sp_bl_1y_Ray2_ww1_y(ch_Teki1_1_MAX, 21) As Double, sp_bl_1y_Ray2_ww1_active(ch_Teki1_1_MAX, 21) As Integer
+    Dim bl_Ray2_ww1_Dr(ch_Teki1_1_MAX, 21) As Double, bl_Ray2_ww1_Dr2(ch_Teki1_1_MAX, 21) As Double, bl_Ray2_ww1_D_Mt(ch_Teki1_1_MAX, 21) As Double
+    Dim sp_bl_1y_Ray2_ww1_rot(ch_Teki1_1_MAX, 21) As Double, bl_Ray2_ww1_dx(ch_Teki1_1_MAX, 21) As Double, bl_Ray2_ww1_dy(ch_Teki1_1_MAX, 21) As Double
+    Dim bl_Ray2_ww1_D_Mv(ch_Teki1_1_MAX, 21) As Double
     'Ray2の初期設定
-    Dim bl_Ray2_ww1_St(245) As Integer, bl_Ray2_ww1_Set_Active(245) As Integer
-    Dim bl_Ray2_ww1_On(245) As Double, bl_Ray2_ww1_Suugi100(245) As Double, bl_Ray2_ww1_Suugi100_2(245) As Double 'ray2を使用するかどうか
+    Dim bl_Ray2_ww1_St(ch_Teki1_1_MAX) As Integer, bl_Ray2_ww1_Set_Active(ch_Teki1_1_MAX) As Integer
+    Dim bl_Ray2_ww1_On(ch_Teki1_1_MAX) As Double, bl_Ray2_ww1_Suugi100(ch_Teki1_1_MAX) As Double, bl_Ray2_ww1_Suugi100_2(ch_Teki1_1_MAX) As Double 'ray2を使用するかどうか
 
-    Dim ch_jiki1_Ray2_ww1_x(245) As Double, ch_jiki1_Ray2_ww1_y(245) As Double
+    Dim ch_jiki1_Ray2_ww1_x(ch_Teki1_1_MAX) As Double, ch_jiki1_Ray2_ww1_y(ch_Teki1_1_MAX) As Double
 
     '切断用
-    Dim ch_Jiki1_1_Stb1_1_RayShot1_1_Px(245, 21, 6) As Integer, ch_Jiki1_1_Stb1_1_RayShot1_1_Py(245, 21, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_RayShot1_1_Dx(245, 21, 6) As Integer, ch_Jiki1_1_Stb1_1_RayShot1_1_Dy(245, 21, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_RayShot1_1_Active(245, 21, 6) As Integer
-    Dim ch_Jiki1_1_Stb1_1_RayShot1_1_Sxyct(245, 21, 6) As Integer
+    Dim ch_Jiki1_1_Stb1_1_RayShot1_1_Px(ch_Teki1_1_MAX, 21, ch_Jiki1_1_Stb1_1_RayShot1_1_MAX) As Integer, ch_Jiki1_1_Stb1_1_RayShot1_1_Py(ch_Teki1_1_MAX, 21, ch_Jiki1_1_Stb1_1_RayShot1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_RayShot1_1_Dx(ch_Teki1_1_MAX, 21, ch_Jiki1_1_Stb1_1_RayShot1_1_MAX) As Integer, ch_Jiki1_1_Stb1_1_RayShot1_1_Dy(ch_Teki1_1_MAX, 21, ch_Jiki1_1_Stb1_1_RayShot1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_RayShot1_1_Active(ch_Teki1_1_MAX, 21, ch_Jiki1_1_Stb1_1_RayShot1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_RayShot1_1_Sxyct(ch_Teki1_1_MAX, 21, ch_Jiki1_1_Stb1_1_RayShot1_1_MAX) As Integer
 
     ''' <summary>
     ''' There is one lock entry per ch_Teki1_1 slot, with the same bound of 245.
     ''' </summary>
-    Dim ch_Jiki1_1_Lock1_1_x(245) As Integer, ch_Jiki1_1_Lock1_1_y(245) As Integer, ch_Jiki1_1_Lock1_1_cnt(245) As Integer
-    Dim ch_Jiki1_1_Lock1_1_cn(245) As Integer, ch_Jiki1_1_Lock1_1_Active(245) As Integer
+    Dim ch_Jiki1_1_Lock1_1_x(ch_Teki1_1_MAX) As Integer, ch_Jiki1_1_Lock1_1_y(ch_Teki1_1_MAX) As Integer, ch_Jiki1_1_Lock1_1_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Lock1_1_cn(ch_Teki1_1_MAX) As Integer, ch_Jiki1_1_Lock1_1_Active(ch_Teki1_1_MAX) As Integer
     ''' <summary>
     ''' Bound 64 gives 65 burst entries. The ch_Teki1_1 burst arrays below use the same 64 for their
     ''' second dimension.
     ''' </summary>
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_x(64) As Integer, ch_Jiki1_1_Bakuhatuen1_1_0_y(64) As Integer
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_dx(64) As Integer, ch_Jiki1_1_Bakuhatuen1_1_0_dy(64) As Integer
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_dr(64) As Double, ch_Jiki1_1_Bakuhatuen1_1_0_drt(64) As Integer
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_acnt(64) As Integer, ch_Jiki1_1_Bakuhatuen1_1_0_bonbon(64) As Integer
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_bonbon_cnt(64) As Integer, ch_Jiki1_1_Bakuhatuen1_1_0_active(64) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_x(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer, ch_Jiki1_1_Bakuhatuen1_1_0_y(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_dx(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer, ch_Jiki1_1_Bakuhatuen1_1_0_dy(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_dr(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Double, ch_Jiki1_1_Bakuhatuen1_1_0_drt(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_acnt(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer, ch_Jiki1_1_Bakuhatuen1_1_0_bonbon(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_bonbon_cnt(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer, ch_Jiki1_1_Bakuhatuen1_1_0_active(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
 
 
-    Dim ch_Teki1_1_Px(245) As Integer, ch_Teki1_1_Py(245) As Integer
-    Dim ch_Teki1_1_Dx(245) As Integer, ch_Teki1_1_Dy(245) As Integer
-    Dim ch_Teki1_1_BonBon(245) As Integer, ch_Teki1_1_BonBon_Cnt(245) As Integer, ch_Teki1_1_Active(245) As Integer
-    Dim ch_Teki1_1_Mrt1_1(245) As Integer, ch_Teki1_1_Mr1_1(245) As Integer
-    Dim ch_Teki1_1_Drt1_1(245) As Integer, ch_Teki1_1_Dr1_1(245) As Integer, ch_Teki1_1_Rt1_1(245) As Integer
-    Dim ch_Teki1_1_Rot1_1(245) As Integer, ch_Teki1_1_Rt1_2(245) As Integer, ch_Teki1_1_Rot1_2(245) As Integer
-    Dim ch_Teki1_1_Rt1_3(245) As Integer, ch_Teki1_1_Rot1_3(245) As Integer, ch_Teki1_1_Rt1_4(245) As Integer
-    Dim ch_Teki1_1_Rt1_5(245) As Integer, ch_Teki1_1_Rt1_6(245) As Integer, ch_Teki1_1_Rt1_7(245) As Integer
-    Dim ch_Teki1_1_Rt1_8(245) As Integer, ch_Teki1_1_Sxyt1_1(245) As Integer, ch_Teki1_1_Sx1_1(245) As Integer
-    Dim ch_Teki1_1_Sx1_2(245) As Integer, ch_Teki1_1_Sy1_1(245) As Integer, ch_Teki1_1_Sy1_2(245) As Integer
-    Dim ch_Teki1_1_BkfCt1_1(245) As Integer, ch_Teki1_1_BkfCnt1_1(245) As Integer
-    Dim ch_Teki1_1_Acnt1_1(245) As Integer, ch_Teki1_1_Acn1_1(245) As Integer
+    Dim ch_Teki1_1_Px(ch_Teki1_1_MAX) As Integer, ch_Teki1_1_Py(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Dx(ch_Teki1_1_MAX) As Integer, ch_Teki1_1_Dy(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_BonBon(ch_Teki1_1_MAX) As Integer, ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_MAX) As Integer, ch_Teki1_1_Active(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Mrt1_1(ch_Teki1_1_MAX) As Integer, ch_Teki1_1_Mr1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Drt1_1(ch_Teki1_1_MAX) As Integer, ch_Teki1_1_Dr1_1(ch_Teki1_1_MAX) As Integer, ch_Teki1_1_Rt1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rot1_1(ch_Teki1_1_MAX) As Integer, ch_Teki1_1_Rt1_2(ch_Teki1_1_MAX) As Integer, ch_Teki1_1_Rot1_2(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_3(ch_Teki1_1_MAX) As Integer, ch_Teki1_1_Rot1_3(ch_Teki1_1_MAX) As Integer, ch_Teki1_1_Rt1_4(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_5(ch_Teki1_1_MAX) As Integer, ch_Teki1_1_Rt1_6(ch_Teki1_1_MAX) As Integer, ch_Teki1_1_Rt1_7(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_8(ch_Teki1_1_MAX) As Integer, ch_Teki1_1_Sxyt1_1(ch_Teki1_1_MAX) As Integer, ch_Teki1_1_Sx1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Sx1_2(ch_Teki1_1_MAX) As Integer, ch_Teki1_1_Sy1_1(ch_Teki1_1_MAX) As Integer, ch_Teki1_1_Sy1_2(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_BkfCt1_1(ch_Teki1_1_MAX) As Integer, ch_Teki1_1_BkfCnt1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Acnt1_1(ch_Teki1_1_MAX) As Integer, ch_Teki1_1_Acn1_1(ch_Teki1_1_MAX) As Integer
     ''' <summary>
     ''' Bound 16 gives 17 entries per slot, and the one-dimensional _cnt array beside each group
     ''' keeps one value per first-dimension slot. The V_Val group uses 71 (72 entries) and the V4_1
     ''' group uses 9 (10 entries) in the same way.
     ''' </summary>
-    Dim ch_Teki1_1_M_Val1_1_0_x(245, 16) As Integer, ch_Teki1_1_M_Val1_1_0_y(245, 16) As Integer
-    Dim ch_Teki1_1_M_Val1_1_0_dx(245, 16) As Integer, ch_Teki1_1_M_Val1_1_0_dy(245, 16) As Integer
-    Dim ch_Teki1_1_M_Val1_1_0_dr(245, 16) As Double, ch_Teki1_1_M_Val1_1_0_drt(245, 16) As Integer
-    Dim ch_Teki1_1_M_Val1_1_0_acnt(245, 16) As Integer, ch_Teki1_1_M_Val1_1_0_bonbon(245, 16) As Integer
-    Dim ch_Teki1_1_M_Val1_1_0_bonbon_cnt(245, 16) As Integer, ch_Teki1_1_M_Val1_1_0_active(245, 16) As Integer
-    Dim ch_Teki1_1_M_Val1_1_0_cnt(245) As Integer, ch_Teki1_1_M_Val1_1_1_x(245, 16) As Integer
-    Dim ch_Teki1_1_M_Val1_1_1_y(245, 16) As Integer, ch_Teki1_1_M_Val1_1_1_dx(245, 16) As Integer
-    Dim ch_Teki1_1_M_Val1_1_1_dy(245, 16) As Integer, ch_Teki1_1_M_Val1_1_1_dr(245, 16) As Double
-    Dim ch_Teki1_1_M_Val1_1_1_drt(245, 16) As Integer, ch_Teki1_1_M_Val1_1_1_acnt(245, 16) As Integer
-    Dim ch_Teki1_1_M_Val1_1_1_bonbon(245, 16) As Integer, ch_Teki1_1_M_Val1_1_1_bonbon_cnt(245, 16) As Integer
-    Dim ch_Teki1_1_M_Val1_1_1_active(245, 16) As Integer, ch_Teki1_1_M_Val1_1_1_cnt(245) As Integer
-    Dim ch_Teki1_1_V_Val1_1_0_x(245, 71) As Integer, ch_Teki1_1_V_Val1_1_0_y(245, 71) As Integer
-    Dim ch_Teki1_1_V_Val1_1_0_dx(245, 71) As Integer, ch_Teki1_1_V_Val1_1_0_dy(245, 71) As Integer
-    Dim ch_Teki1_1_V_Val1_1_0_dr(245, 71) As Double, ch_Teki1_1_V_Val1_1_0_drt(245, 71) As Integer
-    Dim ch_Teki1_1_V_Val1_1_0_acnt(245, 71) As Integer, ch_Teki1_1_V_Val1_1_0_bonbon(245, 71) As Integer
-    Dim ch_Teki1_1_V_Val1_1_0_bonbon_cnt(245, 71) As Integer, ch_Teki1_1_V_Val1_1_0_active(245, 71) As Integer
-    Dim ch_Teki1_1_V_Val1_1_0_cnt(245) As Integer
-    Dim ch_Teki1_1_V4_1_Val0_0_0_x(245, 9) As Integer, ch_Teki1_1_V4_1_Val0_0_0_y(245, 9) As Integer
-    Dim ch_Teki1_1_V4_1_Val0_0_0_dx(245, 9) As Integer, ch_Teki1_1_V4_1_Val0_0_0_dy(245, 9) As Integer
-    Dim ch_Teki1_1_V4_1_Val0_0_0_dr(245, 9) As Double, ch_Teki1_1_V4_1_Val0_0_0_drt(245, 9) As Integer
-    Dim ch_Teki1_1_V4_1_Val0_0_0_acnt(245, 9) As Integer, ch_Teki1_1_V4_1_Val0_0_0_bonbon(245, 9) As Integer
-    Dim ch_Teki1_1_V4_1_Val0_0_0_bonbon_cnt(245, 9) As Integer, ch_Teki1_1_V4_1_Val0_0_0_active(245, 9) As Integer
-    Dim ch_Teki1_1_V4_1_Val0_0_0_cnt(245) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_x(245, 64) As Integer, ch_Teki1_1_Bakuhatuen1_1_0_y(245, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_dx(245, 64) As Integer, ch_Teki1_1_Bakuhatuen1_1_0_dy(245, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_dr(245, 64) As Double, ch_Teki1_1_Bakuhatuen1_1_0_drt(245, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_acnt(245, 64) As Integer, ch_Teki1_1_Bakuhatuen1_1_0_bonbon(245, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_bonbon_cnt(245, 64) As Integer, ch_Teki1_1_Bakuhatuen1_1_0_active(245, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_cnt(245) As Integer
+    Dim ch_Teki1_1_M_Val1_1_0_x(ch_Teki1_1_MAX, ch_Teki1_1_M_Val1_1_0_MAX) As Integer, ch_Teki1_1_M_Val1_1_0_y(ch_Teki1_1_MAX, ch_Teki1_1_M_Val1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_M_Val1_1_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_M_Val1_1_0_MAX) As Integer, ch_Teki1_1_M_Val1_1_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_M_Val1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_M_Val1_1_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_M_Val1_1_0_MAX) As Double, ch_Teki1_1_M_Val1_1_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_M_Val1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_M_Val1_1_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_M_Val1_1_0_MAX) As Integer, ch_Teki1_1_M_Val1_1_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_M_Val1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_M_Val1_1_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_M_Val1_1_0_MAX) As Integer, ch_Teki1_1_M_Val1_1_0_active(ch_Teki1_1_MAX, ch_Teki1_1_M_Val1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_M_Val1_1_0_cnt(ch_Teki1_1_MAX) As Integer, ch_Teki1_1_M_Val1_1_1_x(ch_Teki1_1_MAX, ch_Teki1_1_M_Val1_1_1_MAX) As Integer
+    Dim ch_Teki1_1_M_Val1_1_1_y(ch_Teki1_1_MAX, ch_Teki1_1_M_Val1_1_1_MAX) As Integer, ch_Teki1_1_M_Val1_1_1_dx(ch_Teki1_1_MAX, ch_Teki1_1_M_Val1_1_1_MAX) As Integer
+    Dim ch_Teki1_1_M_Val1_1_1_dy(ch_Teki1_1_MAX, ch_Teki1_1_M_Val1_1_1_MAX) As Integer, ch_Teki1_1_M_Val1_1_1_dr(ch_Teki1_1_MAX, ch_Teki1_1_M_Val1_1_1_MAX) As Double
+    Dim ch_Teki1_1_M_Val1_1_1_drt(ch_Teki1_1_MAX, ch_Teki1_1_M_Val1_1_1_MAX) As Integer, ch_Teki1_1_M_Val1_1_1_acnt(ch_Teki1_1_MAX, ch_Teki1_1_M_Val1_1_1_MAX) As Integer
+    Dim ch_Teki1_1_M_Val1_1_1_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_M_Val1_1_1_MAX) As Integer, ch_Teki1_1_M_Val1_1_1_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_M_Val1_1_1_MAX) As Integer
+    Dim ch_Teki1_1_M_Val1_1_1_active(ch_Teki1_1_MAX, ch_Teki1_1_M_Val1_1_1_MAX) As Integer, ch_Teki1_1_M_Val1_1_1_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_V_Val1_1_0_x(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Integer, ch_Teki1_1_V_Val1_1_0_y(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_V_Val1_1_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Integer, ch_Teki1_1_V_Val1_1_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_V_Val1_1_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Double, ch_Teki1_1_V_Val1_1_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_V_Val1_1_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Integer, ch_Teki1_1_V_Val1_1_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_V_Val1_1_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Integer, ch_Teki1_1_V_Val1_1_0_active(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_V_Val1_1_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_V4_1_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_V4_1_Val0_0_0_MAX) As Integer, ch_Teki1_1_V4_1_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_V4_1_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V4_1_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_V4_1_Val0_0_0_MAX) As Integer, ch_Teki1_1_V4_1_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_V4_1_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V4_1_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_V4_1_Val0_0_0_MAX) As Double, ch_Teki1_1_V4_1_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_V4_1_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V4_1_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_V4_1_Val0_0_0_MAX) As Integer, ch_Teki1_1_V4_1_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_V4_1_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V4_1_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_V4_1_Val0_0_0_MAX) As Integer, ch_Teki1_1_V4_1_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_V4_1_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V4_1_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_x(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer, ch_Teki1_1_Bakuhatuen1_1_0_y(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer, ch_Teki1_1_Bakuhatuen1_1_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Double, ch_Teki1_1_Bakuhatuen1_1_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer, ch_Teki1_1_Bakuhatuen1_1_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer, ch_Teki1_1_Bakuhatuen1_1_0_active(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_cnt(ch_Teki1_1_MAX) As Integer
     Dim ch_Item1_1_Jiki1_1_Speed As Integer = 0
     ''' <summary>
     ''' Each of the 246 slots carries 9 item entries (bound 8).
     ''' </summary>
-    Dim ch_Item1_1_x(245, 8) As Integer, ch_Item1_1_y(245, 8) As Integer, ch_Item1_1_dx(245, 8) As Integer, ch_Item1_1_dy(245, 8) As Integer
-    Dim ch_Item1_1_cnt1_1(245, 8) As Integer, ch_Item1_1_cn1_1(245, 8) As Integer, ch_Item1_1_dr1_1(245, 8) As Integer
-    Dim ch_Item1_1_acnt(245, 8) As Integer, ch_Item1_1_Active(245, 8) As Integer, ch_Item1_1_Active2(245, 8) As Integer
+    Dim ch_Item1_1_x(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer, ch_Item1_1_y(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer, ch_Item1_1_dx(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer, ch_Item1_1_dy(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer
+    Dim ch_Item1_1_cnt1_1(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer, ch_Item1_1_cn1_1(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer, ch_Item1_1_dr1_1(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer
+    Dim ch_Item1_1_acnt(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer, ch_Item1_1_Active(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer, ch_Item1_1_Active2(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer
 
     ''' <summary>
     ''' Field initializers run before InitializeComponent in this constructor, so every array

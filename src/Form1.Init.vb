@@ -251,7 +251,7 @@ Partial Public Class Form1
             Loop While ch_Jiki1_1_Shot1_6_j <= ch_Teki1_1_MAX
 
             ch_Jiki1_1_Shot1_1_i = ch_Jiki1_1_Shot1_1_i + 1
-        Loop While ch_Jiki1_1_Shot1_1_i <= 9
+        Loop While ch_Jiki1_1_Shot1_1_i <= ch_Jiki1_1_Shot1_1_MAX
 
         Dim ch_Jiki1_1_Shot1_4_i As Integer
         ch_Jiki1_1_Shot1_4_i = 0

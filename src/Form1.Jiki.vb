@@ -29,7 +29,7 @@ Partial Public Class Form1
 
             End If
 
-            If AutoPlay_Jiki1_1_Cmt >= ch_Teki1_1_V_Val1_1_0_MAX And AutoPlay_Jiki1_1_Cmt <= 90 Then
+            If AutoPlay_Jiki1_1_Cmt >= 71 And AutoPlay_Jiki1_1_Cmt <= 90 Then
 
                 ch_Jiki1_1_Px -= 6
 
@@ -72,7 +72,7 @@ Partial Public Class Form1
 
             End If
 
-            If AutoPlay_Jiki1_1_Cmt >= ch_Teki1_1_V_Val1_1_0_MAX And AutoPlay_Jiki1_1_Cmt <= 90 Then
+            If AutoPlay_Jiki1_1_Cmt >= 71 And AutoPlay_Jiki1_1_Cmt <= 90 Then
 
                 ch_Jiki1_1_Px -= 6
 
@@ -143,7 +143,7 @@ Partial Public Class Form1
 
             End If
 
-            If AutoPlay_Jiki1_1_Cmt >= ch_Teki1_1_V_Val1_1_0_MAX And AutoPlay_Jiki1_1_Cmt <= 90 Then
+            If AutoPlay_Jiki1_1_Cmt >= 71 And AutoPlay_Jiki1_1_Cmt <= 90 Then
 
                 ch_Jiki1_1_Px -= 6
 
@@ -516,7 +516,7 @@ Partial Public Class Form1
 
         Dim m_Suu As Integer
 
-        For m_Suu = 0 To 9
+        For m_Suu = 0 To ch_Jiki1_1_Shot1_1_MAX
 
             If ch_Jiki1_1_Shot1_1_Active(m_Suu) <> 1 Then Continue For
 
@@ -641,7 +641,7 @@ Partial Public Class Form1
             Dim m_Suu3 As Integer, m_Suu4 As Integer, m_Suu5 As Integer, m_Suu6 As Integer
 
             For m_Suu3 = 0 To ch_Teki1_1_MAX
-                For m_Suu4 = 0 To 16
+                For m_Suu4 = 0 To ch_Teki1_1_M_Val1_1_0_MAX
 
                     ' Only bullets with y of at least B480-500 are tested. The box is widened 10
                     ' px to the left and is 40 px tall. A hit cancels the bullet but leaves the
@@ -659,7 +659,7 @@ Partial Public Class Form1
             Next m_Suu3
 
             For m_Suu5 = 0 To ch_Teki1_1_MAX
-                For m_Suu6 = 0 To 16
+                For m_Suu6 = 0 To ch_Teki1_1_M_Val1_1_1_MAX
 
                     If ch_Teki1_1_M_Val1_1_1_y(m_Suu5, m_Suu6) >= B480 - 500 Then
                         If ch_Jiki1_1_Shot1_1_Px(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_x(m_Suu5, m_Suu6) - 10 And _

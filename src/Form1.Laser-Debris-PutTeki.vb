@@ -155,7 +155,7 @@ Partial Public Class Form1
                         If sp_bl_1y_Ray2_ww1_x(ti2, rr2) > ch_Teki1_1_Px(ti2) - 30 And sp_bl_1y_Ray2_ww1_x(ti2, rr2) < ch_Teki1_1_Px(ti2) + 30 And sp_bl_1y_Ray2_ww1_y(ti2, rr2) > ch_Teki1_1_Py(ti2) - 30 And sp_bl_1y_Ray2_ww1_y(ti2, rr2) < ch_Teki1_1_Py(ti2) + 30 Then
                             sp_bl_1y_Ray2_ww1_active(ti2, rr2) = 2
                             Dim ri2 As Integer
-                            For ri2 = 0 To 7 - 1
+                            For ri2 = 0 To ch_Jiki1_1_Stb1_1_RayShot1_1_MAX
                                 ch_Jiki1_1_Stb1_1_RayShot1_1_Active(ti2, rr2, ri2) = 0
                             Next ri2
                             sp_bl_1y_Ray2_ww1_rot(ti2, rr2) = 0
@@ -207,7 +207,7 @@ Partial Public Class Form1
         ' The arrays need bounds of at least ch_Teki1_1_MAX, 21 and 6.
         For ti1_1 = 0 To ch_Teki1_1_MAX
             For ti2 = 0 To 21
-                For ti3 = 0 To 7 - 1
+                For ti3 = 0 To ch_Jiki1_1_Stb1_1_RayShot1_1_MAX
                     ch_Jiki1_1_Stb1_1_RayShot1_1_Px(ti1_1, ti2, ti3) = -2550
                     ch_Jiki1_1_Stb1_1_RayShot1_1_Py(ti1_1, ti2, ti3) = -3550
                     ch_Jiki1_1_Stb1_1_RayShot1_1_Dx(ti1_1, ti2, ti3) = 0
@@ -232,7 +232,7 @@ Partial Public Class Form1
         ' to ch_Teki1_1_MAX.
         For ti1_1 = 0 To 55
             For ti2 = 0 To 21
-                For ti3 = 0 To 7 - 1
+                For ti3 = 0 To ch_Jiki1_1_Stb1_1_RayShot1_1_MAX
 
                     ' Active 0 means ready, so the spark is respawned at the enemy (+15, +25) with
                     ' a new random step. Active 2 means spent, and the spark stays parked until a
@@ -287,7 +287,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitJiki1_1_Bakuhatuen1_1_0()
         Dim ti2 As Integer
-        For ti2 = 0 To 65 - 1
+        For ti2 = 0 To ch_Jiki1_1_Bakuhatuen1_1_0_MAX
             ch_Jiki1_1_Bakuhatuen1_1_0_x(ti2) = -2550
             ch_Jiki1_1_Bakuhatuen1_1_0_y(ti2) = -3550
             ch_Jiki1_1_Bakuhatuen1_1_0_dx(ti2) = 0
@@ -303,7 +303,7 @@ Partial Public Class Form1
     Public Sub MoveJiki1_1_Bakuhatuen1_1_0()
         Dim ch_Jiki1_1_Bakuhatuen1_1_0_Ransu As New System.Random()
         Dim ti2 As Integer
-        For ti2 = 0 To 65 - 1
+        For ti2 = 0 To ch_Jiki1_1_Bakuhatuen1_1_0_MAX
             'zanki now
             If m_Jiki_Suu <= 0 Then
 

@@ -296,9 +296,9 @@ Partial Public Class Form1
                     End If
                 End If
                 '-------------------
-                If (m_Back_No >= 6 And (ti1_1 = 40 Or ti1_1 = 41)) Or (ti1_1 >= 42 And ti1_1 <= ch_Jiki1_1_Shot1_4_MAX) Then
+                If (m_Back_No >= 6 And (ti1_1 = 40 Or ti1_1 = 41)) Or (ti1_1 >= 42 And ti1_1 <= 49) Then
 
-                    ' Besides 40 and 41, this block takes indices 42 up to ch_Jiki1_1_Shot1_4_MAX,
+                    ' Besides 40 and 41, this block takes indices 42 up to 49,
                     ' which can overlap the groups above. Mr1_1 swings −180 and back over a
                     ' 120-frame cycle, and with the π offset this mirrors the first group's
                     ' opening swing.

@@ -33,9 +33,7 @@ Partial Public Class Form1
             If m_Suu >= 40 And m_Suu <= 47 Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = (45 * (m_Suu - 40)) * Math.PI / 180 + 50 * Math.PI / 180
             If m_Suu >= 48 And m_Suu <= 55 Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = (45 * (m_Suu - 48)) * Math.PI / 180 + 60 * Math.PI / 180
             If m_Suu >= 56 And m_Suu <= 63 Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = (45 * (m_Suu - 56)) * Math.PI / 180 + 70 * Math.PI / 180
-            ' The upper bound is ch_Teki1_1_V_Val1_1_0_MAX (71), and that is what ends this wave
-            ' at slot 71. Changing that constant changes which slots get this angle.
-            If m_Suu >= 64 And m_Suu <= ch_Teki1_1_V_Val1_1_0_MAX Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = (45 * (m_Suu - 64)) * Math.PI / 180 + 80 * Math.PI / 180
+            If m_Suu >= 64 And m_Suu <= 71 Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = (45 * (m_Suu - 64)) * Math.PI / 180 + 80 * Math.PI / 180
             If m_Suu >= 72 And m_Suu <= ch_Jiki1_1_Shot1_7_MAX Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = (45 * (m_Suu - 72)) * Math.PI / 180 + 90 * Math.PI / 180
         End If
         ch_Jiki1_1_Shot1_7_Stf(m_Suu) = 1
@@ -231,12 +229,12 @@ Partial Public Class Form1
                 ' A missile hit marks only the missile, and the shot keeps flying. Only missiles
                 ' with y at least B480 - 500 count, and their box reaches 10 to the left of x.
                 For b = 0 To ch_Teki1_1_MAX
-                    For c = 0 To 16
+                    For c = 0 To ch_Teki1_1_M_Val1_1_0_MAX
                         If ch_Teki1_1_M_Val1_1_0_y(b, c) >= B480 - 500 And ch_Jiki1_1_Shot1_7_Px(a) + 30 >= ch_Teki1_1_M_Val1_1_0_x(b, c) - 10 And ch_Jiki1_1_Shot1_7_Px(a) <= ch_Teki1_1_M_Val1_1_0_x(b, c) + 30 And ch_Jiki1_1_Shot1_7_Py(a) + 30 >= ch_Teki1_1_M_Val1_1_0_y(b, c) And ch_Jiki1_1_Shot1_7_Py(a) <= ch_Teki1_1_M_Val1_1_0_y(b, c) + 40 Then ch_Teki1_1_M_Val1_1_0_bonbon(b, c) = 1
                     Next
                 Next
                 For b = 0 To ch_Teki1_1_MAX
-                    For c = 0 To 16
+                    For c = 0 To ch_Teki1_1_M_Val1_1_1_MAX
                         If ch_Teki1_1_M_Val1_1_1_y(b, c) >= B480 - 500 And ch_Jiki1_1_Shot1_7_Px(a) + 30 >= ch_Teki1_1_M_Val1_1_1_x(b, c) - 10 And ch_Jiki1_1_Shot1_7_Px(a) <= ch_Teki1_1_M_Val1_1_1_x(b, c) + 30 And ch_Jiki1_1_Shot1_7_Py(a) + 30 >= ch_Teki1_1_M_Val1_1_1_y(b, c) And ch_Jiki1_1_Shot1_7_Py(a) <= ch_Teki1_1_M_Val1_1_1_y(b, c) + 40 Then ch_Teki1_1_M_Val1_1_1_bonbon(b, c) = 1
                     Next
                 Next
@@ -255,7 +253,7 @@ Partial Public Class Form1
     Public Sub InitJiki1_1_Stb1_1_Shot1_7()
         For a As Integer = 0 To ch_Teki1_1_MAX
             For b As Integer = 0 To ch_Jiki1_1_Shot1_7_MAX
-                For c As Integer = 0 To 6
+                For c As Integer = 0 To ch_Jiki1_1_Stb1_1_Shot1_7_MAX
                     ch_Jiki1_1_Stb1_1_Shot1_7_Px(a, b, c) = -2550
                     ch_Jiki1_1_Stb1_1_Shot1_7_Py(a, b, c) = -3550
                     ch_Jiki1_1_Stb1_1_Shot1_7_Dx(a, b, c) = 0
@@ -276,7 +274,7 @@ Partial Public Class Form1
 
         For b As Integer = 0 To ch_Teki1_1_MAX
             For c As Integer = 0 To ch_Jiki1_1_Shot1_7_MAX
-                For d As Integer = 0 To 6
+                For d As Integer = 0 To ch_Jiki1_1_Stb1_1_Shot1_7_MAX
                     If ch_Jiki1_1_Stb1_1_Shot1_7_Active(b, c, d) = 0 And ch_Jiki1_1_Shot1_7_Stb(c, b) = 1 Then
                         ch_Jiki1_1_Stb1_1_Shot1_7_Px(b, c, d) = ch_Teki1_1_Px(b) + 15
                         ch_Jiki1_1_Stb1_1_Shot1_7_Py(b, c, d) = ch_Teki1_1_Py(b) + 15

@@ -11,9 +11,9 @@ Partial Public Class Form1
         Dim k As Integer
 
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 9
+            For j = 0 To ch_Jiki1_1_Shot1_1_MAX
 
-                For k = 0 To 6
+                For k = 0 To ch_Jiki1_1_Stb1_1_Shot1_1_MAX
                     ' Parks the particle far off screen. The move routine parks a particle at the
                     ' same coordinates when it leaves the screen.
                     ch_Jiki1_1_Stb1_1_Shot1_1_Px(i, j, k) = -2550
@@ -40,9 +40,9 @@ Partial Public Class Form1
         Dim ran As System.Random = New System.Random
 
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 9
+            For j = 0 To ch_Jiki1_1_Shot1_1_MAX
 
-                For k = 0 To 6
+                For k = 0 To ch_Jiki1_1_Stb1_1_Shot1_1_MAX
                     ' The particle arrays are indexed (enemy, shot, particle), but the hit flag is
                     ' indexed (shot, enemy). While the flag is 1, every inactive particle of the
                     ' pair spawns in the same frame.
@@ -144,7 +144,7 @@ Partial Public Class Form1
 
         Dim i As Integer
         Dim no As Integer
-        For i = 0 To 9
+        For i = 0 To ch_Jiki1_1_Shot1_2_MAX
             If ch_Jiki1_1_Shot1_2_Active(i) = 1 Then
                 ' Shot types 7 and 13 gain 2 px per frame of speed, starting from 0 after
                 ' placement.
@@ -288,7 +288,7 @@ Partial Public Class Form1
                 Dim j As Integer
                 Dim k As Integer
                 For j = 0 To ch_Teki1_1_MAX
-                    For k = 0 To 16
+                    For k = 0 To ch_Teki1_1_M_Val1_1_0_MAX
                         ' Only missiles at y B480 - 500 or lower are tested. Their box spans 10 px
                         ' left of x to 30 px right, and 40 px down from y.
                         If ch_Teki1_1_M_Val1_1_0_y(j, k) >= B480 - 500 Then
@@ -307,7 +307,7 @@ Partial Public Class Form1
                 Dim l As Integer
                 Dim m As Integer
                 For l = 0 To ch_Teki1_1_MAX
-                    For m = 0 To 16
+                    For m = 0 To ch_Teki1_1_M_Val1_1_1_MAX
                         If ch_Teki1_1_M_Val1_1_1_y(l, m) >= B480 - 500 Then
                             If ch_Jiki1_1_Shot1_2_Px(i) + 30 >= ch_Teki1_1_M_Val1_1_1_x(l, m) - 10 And _
                                 ch_Jiki1_1_Shot1_2_Px(i) <= ch_Teki1_1_M_Val1_1_1_x(l, m) + 30 And _
@@ -333,9 +333,9 @@ Partial Public Class Form1
         Dim k As Integer
 
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 9
+            For j = 0 To ch_Jiki1_1_Shot1_2_MAX
 
-                For k = 0 To 6
+                For k = 0 To ch_Jiki1_1_Stb1_1_Shot1_2_MAX
                     ch_Jiki1_1_Stb1_1_Shot1_2_Px(i, j, k) = -2550
                     ch_Jiki1_1_Stb1_1_Shot1_2_Py(i, j, k) = -3550
                     ch_Jiki1_1_Stb1_1_Shot1_2_Dx(i, j, k) = 0
@@ -359,9 +359,9 @@ Partial Public Class Form1
         Dim ran As System.Random = New System.Random
 
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 9
+            For j = 0 To ch_Jiki1_1_Shot1_2_MAX
 
-                For k = 0 To 6
+                For k = 0 To ch_Jiki1_1_Stb1_1_Shot1_2_MAX
                     If ch_Jiki1_1_Stb1_1_Shot1_2_Active(i, j, k) = 0 And ch_Jiki1_1_Shot1_2_Stb(j, i) = 1 Then
                         ch_Jiki1_1_Stb1_1_Shot1_2_Px(i, j, k) = ch_Teki1_1_Px(i) + 15
                         ch_Jiki1_1_Stb1_1_Shot1_2_Py(i, j, k) = ch_Teki1_1_Py(i) + 15
@@ -441,7 +441,7 @@ Partial Public Class Form1
 
         Dim i As Integer
         Dim no As Integer
-        For i = 0 To 9
+        For i = 0 To ch_Jiki1_1_Shot1_3_MAX
             If ch_Jiki1_1_Shot1_3_Active(i) = 1 Then
                 If ch_Jiki1_1_Shot1_3_No = 7 Or ch_Jiki1_1_Shot1_3_No = 13 Then
                     ch_Jiki1_1_Shot1_3_Dx(i) += 2
@@ -562,7 +562,7 @@ Partial Public Class Form1
                 Dim j As Integer
                 Dim k As Integer
                 For j = 0 To ch_Teki1_1_MAX
-                    For k = 0 To 16
+                    For k = 0 To ch_Teki1_1_M_Val1_1_0_MAX
                         If ch_Teki1_1_M_Val1_1_0_y(j, k) >= B480 - 500 Then
                             If ch_Jiki1_1_Shot1_3_Px(i) + 30 >= ch_Teki1_1_M_Val1_1_0_x(j, k) - 10 And _
                                 ch_Jiki1_1_Shot1_3_Px(i) <= ch_Teki1_1_M_Val1_1_0_x(j, k) + 30 And _
@@ -579,7 +579,7 @@ Partial Public Class Form1
                 Dim l As Integer
                 Dim m As Integer
                 For l = 0 To ch_Teki1_1_MAX
-                    For m = 0 To 16
+                    For m = 0 To ch_Teki1_1_M_Val1_1_1_MAX
                         If ch_Teki1_1_M_Val1_1_1_y(l, m) >= B480 - 500 Then
                             If ch_Jiki1_1_Shot1_3_Px(i) + 30 >= ch_Teki1_1_M_Val1_1_1_x(l, m) - 10 And _
                                 ch_Jiki1_1_Shot1_3_Px(i) <= ch_Teki1_1_M_Val1_1_1_x(l, m) + 30 And _
@@ -605,9 +605,9 @@ Partial Public Class Form1
         Dim k As Integer
 
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 9
+            For j = 0 To ch_Jiki1_1_Shot1_3_MAX
 
-                For k = 0 To 6
+                For k = 0 To ch_Jiki1_1_Stb1_1_Shot1_3_MAX
                     ch_Jiki1_1_Stb1_1_Shot1_3_Px(i, j, k) = -2550
                     ch_Jiki1_1_Stb1_1_Shot1_3_Py(i, j, k) = -3550
                     ch_Jiki1_1_Stb1_1_Shot1_3_Dx(i, j, k) = 0

@@ -31,8 +31,8 @@ Partial Public Class Form1
         Dim rnd As New Random()
         For i = 0 To ch_Teki1_1_MAX
             '//初期化イニシシェーション
-            For j = 0 To 9
-                For k = 0 To 6
+            For j = 0 To ch_Jiki1_1_Shot1_3_MAX
+                For k = 0 To ch_Jiki1_1_Stb1_1_Shot1_3_MAX
                     '//当たり判定して消去するから、再度初期化イニシシェーションしておく
                     If ch_Jiki1_1_Stb1_1_Shot1_3_Active(i, j, k) = 0 And ch_Jiki1_1_Shot1_3_Stb(j, i) = 1 Then
                         ch_Jiki1_1_Stb1_1_Shot1_3_Px(i, j, k) = ch_Teki1_1_Px(i) + 15
@@ -347,7 +347,7 @@ Partial Public Class Form1
                 ' further left and is 40 tall. A missile hit sets bonbon but leaves the shot
                 ' active, so one shot can clear several missiles.
                 For l = 0 To ch_Teki1_1_MAX
-                    For m = 0 To 16
+                    For m = 0 To ch_Teki1_1_M_Val1_1_0_MAX
                         If ch_Teki1_1_M_Val1_1_0_y(l, m) >= B480 - 500 Then
                             If ch_Jiki1_1_Shot1_4_Px(i) + 30 >= ch_Teki1_1_M_Val1_1_0_x(l, m) - 10 And ch_Jiki1_1_Shot1_4_Px(i) <= ch_Teki1_1_M_Val1_1_0_x(l, m) + 30 Then
                                 If ch_Jiki1_1_Shot1_4_Py(i) + 30 >= ch_Teki1_1_M_Val1_1_0_y(l, m) And ch_Jiki1_1_Shot1_4_Py(i) <= ch_Teki1_1_M_Val1_1_0_y(l, m) + 40 Then
@@ -359,7 +359,7 @@ Partial Public Class Form1
                 Next
 
                 For jx = 0 To ch_Teki1_1_MAX
-                    For jy = 0 To 16
+                    For jy = 0 To ch_Teki1_1_M_Val1_1_1_MAX
                         If ch_Teki1_1_M_Val1_1_1_y(jx, jy) >= B480 - 500 Then
                             If ch_Jiki1_1_Shot1_4_Px(i) + 30 >= ch_Teki1_1_M_Val1_1_1_x(jx, jy) - 10 And ch_Jiki1_1_Shot1_4_Px(i) <= ch_Teki1_1_M_Val1_1_1_x(jx, jy) + 30 Then
                                 If ch_Jiki1_1_Shot1_4_Py(i) + 30 >= ch_Teki1_1_M_Val1_1_1_y(jx, jy) And ch_Jiki1_1_Shot1_4_Py(i) <= ch_Teki1_1_M_Val1_1_1_y(jx, jy) + 40 Then
@@ -390,7 +390,7 @@ Partial Public Class Form1
         For j = 0 To ch_Teki1_1_MAX
             '//初期化イニシシェーション
             For k = 0 To ch_Jiki1_1_Shot1_4_MAX
-                For l = 0 To 6
+                For l = 0 To ch_Jiki1_1_Stb1_1_Shot1_4_MAX
                     ch_Jiki1_1_Stb1_1_Shot1_4_Px(j, k, l) = -2550
                     ch_Jiki1_1_Stb1_1_Shot1_4_Py(j, k, l) = -3550
                     ch_Jiki1_1_Stb1_1_Shot1_4_Dx(j, k, l) = 0
@@ -413,7 +413,7 @@ Partial Public Class Form1
         For i = 0 To ch_Teki1_1_MAX
             '//初期化イニシシェーション
             For j = 0 To ch_Jiki1_1_Shot1_4_MAX
-                For k = 0 To 6
+                For k = 0 To ch_Jiki1_1_Stb1_1_Shot1_4_MAX
                     '//当たり判定して消去するから、再度初期化イニシシェーションしておく
                     If ch_Jiki1_1_Stb1_1_Shot1_4_Active(i, j, k) = 0 And ch_Jiki1_1_Shot1_4_Stb(j, i) = 1 Then
                         ch_Jiki1_1_Stb1_1_Shot1_4_Px(i, j, k) = ch_Teki1_1_Px(i) + 15

@@ -24,7 +24,7 @@ Partial Public Class Form1
             If ch_Jiki1_1_Shot1_5_Py_St >= 27 Then ch_Jiki1_1_Shot1_5_Py_St = 0
         End If
 
-        For m_Suu As Integer = 0 To 9
+        For m_Suu As Integer = 0 To ch_Jiki1_1_Shot1_5_MAX
             If ch_Jiki1_1_Shot1_5_Active(m_Suu) = 1 Then
                 ' With No 7 or 13, the speed grows by 2 every frame the shot lives. Otherwise it
                 ' is held at 30.
@@ -126,7 +126,7 @@ Partial Public Class Form1
                 Next ehan
                 'RenmaKuro
                 For sux As Integer = 0 To ch_Teki1_1_MAX Step +1
-                    For suy As Integer = 0 To 17 - 1 Step +1
+                    For suy As Integer = 0 To ch_Teki1_1_M_Val1_1_0_MAX
                         ' Chain targets are counted only at y of B480 - 500 or more. Their box
                         ' reaches 10 further left and is 40 tall. Hitting them never clears
                         ' Active, so the shot passes through.
@@ -137,7 +137,7 @@ Partial Public Class Form1
                 Next sux
                 'RenmaSiro
                 For sux As Integer = 0 To ch_Teki1_1_MAX Step +1
-                    For suy As Integer = 0 To 17 - 1 Step +1
+                    For suy As Integer = 0 To ch_Teki1_1_M_Val1_1_1_MAX
                         If ch_Teki1_1_M_Val1_1_1_y(sux, suy) >= (1 * B480) - 500 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_x(sux, suy) - 10 And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_M_Val1_1_1_x(sux, suy) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_y(sux, suy) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_M_Val1_1_1_y(sux, suy) + 40 Then
                             ch_Teki1_1_M_Val1_1_1_bonbon(sux, suy) = 1
                         End If
@@ -153,8 +153,8 @@ Partial Public Class Form1
     Public Sub InitJiki1_1_Stb1_1_Shot1_5()
         '2.Reset(ResetSTB)
         For suki As Integer = 0 To ch_Teki1_1_MAX Step 1
-            For sukn As Integer = 0 To 10 - 1 Step 1
-                For sukz As Integer = 0 To 6 Step 1
+            For sukn As Integer = 0 To ch_Jiki1_1_Shot1_5_MAX
+                For sukz As Integer = 0 To ch_Jiki1_1_Stb1_1_Shot1_5_MAX
                     ' Idle fragments are parked far off screen, away from every target, and all
                     ' speeds are zeroed.
                     ch_Jiki1_1_Stb1_1_Shot1_5_Px(suki, sukn, sukz) = -2550 * 1
@@ -173,8 +173,8 @@ Partial Public Class Form1
         Dim r As New Random
         '1.Fire On Teki Die
         For suki As Integer = 0 To ch_Teki1_1_MAX Step 1
-            For sukn As Integer = 0 To 10 - 1 Step 1
-                For sukz As Integer = 0 To 6 Step 1
+            For sukn As Integer = 0 To ch_Jiki1_1_Shot1_5_MAX
+                For sukz As Integer = 0 To ch_Jiki1_1_Stb1_1_Shot1_5_MAX
                     '3.Moving Hantei Ue Shita
                     If ch_Jiki1_1_Stb1_1_Shot1_5_Active(suki, sukn, sukz) = 0 And _
                        ch_Jiki1_1_Shot1_5_Stb(sukn, suki) = 1 Then
@@ -260,7 +260,7 @@ Partial Public Class Form1
             If ch_Jiki1_1_Shot1_6_Py_St >= 27 Then ch_Jiki1_1_Shot1_6_Py_St = 0
         End If
 
-        For m_Suu As Integer = 0 To 9
+        For m_Suu As Integer = 0 To ch_Jiki1_1_Shot1_6_MAX
             If ch_Jiki1_1_Shot1_6_Active(m_Suu) = 1 Then
                 If ch_Jiki1_1_Shot1_6_No = 7 Or ch_Jiki1_1_Shot1_6_No = 13 Then
                     ch_Jiki1_1_Shot1_6_Dx(m_Suu) += 2
@@ -346,7 +346,7 @@ Partial Public Class Form1
                 Next ehan
                 'RenmaKuro
                 For sux As Integer = 0 To ch_Teki1_1_MAX Step +1
-                    For suy As Integer = 0 To 17 - 1 Step +1
+                    For suy As Integer = 0 To ch_Teki1_1_M_Val1_1_0_MAX
                         If ch_Teki1_1_M_Val1_1_0_y(sux, suy) >= (1 * B480) - 500 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_0_x(sux, suy) - 10 And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_M_Val1_1_0_x(sux, suy) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_0_y(sux, suy) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_M_Val1_1_0_y(sux, suy) + 40 Then
                             ch_Teki1_1_M_Val1_1_0_bonbon(sux, suy) = 1
                         End If
@@ -354,7 +354,7 @@ Partial Public Class Form1
                 Next sux
                 'RenmaSiro
                 For sux As Integer = 0 To ch_Teki1_1_MAX Step +1
-                    For suy As Integer = 0 To 17 - 1 Step +1
+                    For suy As Integer = 0 To ch_Teki1_1_M_Val1_1_1_MAX
                         If ch_Teki1_1_M_Val1_1_1_y(sux, suy) >= (1 * B480) - 500 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_x(sux, suy) - 10 And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_M_Val1_1_1_x(sux, suy) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_y(sux, suy) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_M_Val1_1_1_y(sux, suy) + 40 Then
                             ch_Teki1_1_M_Val1_1_1_bonbon(sux, suy) = 1
                         End If
@@ -366,8 +366,8 @@ Partial Public Class Form1
     Public Sub InitJiki1_1_Stb1_1_Shot1_6()
         '2.Reset(ResetSTB)
         For suki As Integer = 0 To ch_Teki1_1_MAX Step 1
-            For sukn As Integer = 0 To 10 - 1 Step 1
-                For sukz As Integer = 0 To 6 Step 1
+            For sukn As Integer = 0 To ch_Jiki1_1_Shot1_6_MAX
+                For sukz As Integer = 0 To ch_Jiki1_1_Stb1_1_Shot1_6_MAX
                     ch_Jiki1_1_Stb1_1_Shot1_6_Px(suki, sukn, sukz) = -2550 * 1
                     ch_Jiki1_1_Stb1_1_Shot1_6_Py(suki, sukn, sukz) = -3550 * 1
                     ch_Jiki1_1_Stb1_1_Shot1_6_Dx(suki, sukn, sukz) = 0
@@ -382,8 +382,8 @@ Partial Public Class Form1
         Dim r As New Random
         '1.Fire On Teki Die
         For suki As Integer = 0 To ch_Teki1_1_MAX Step 1
-            For sukn As Integer = 0 To 10 - 1 Step 1
-                For sukz As Integer = 0 To 6 Step 1
+            For sukn As Integer = 0 To ch_Jiki1_1_Shot1_6_MAX
+                For sukz As Integer = 0 To ch_Jiki1_1_Stb1_1_Shot1_6_MAX
                     '3.Moving Hantei Ue Shita
                     If ch_Jiki1_1_Stb1_1_Shot1_6_Active(suki, sukn, sukz) = 0 And _
                        ch_Jiki1_1_Shot1_6_Stb(sukn, suki) = 1 Then

@@ -214,7 +214,7 @@ Partial Public Class Form1
 
         ' The arrays must be sized to at least (ch_Teki1_1_MAX, 9).
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 9
+            For j = 0 To ch_Teki1_1_V4_1_Val0_0_0_MAX
                 ch_Teki1_1_V4_1_Val0_0_0_x(i, j) = B360 + 2550       'Ｘ座標
                 ch_Teki1_1_V4_1_Val0_0_0_y(i, j) = (B480 - 10) / 2   'Ｙ座標
                 ch_Teki1_1_V4_1_Val0_0_0_dx(i, j) = 0                'Ｘ加速度
@@ -297,7 +297,7 @@ Partial Public Class Form1
         Dim i, j As Integer
 
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 9
+            For j = 0 To ch_Teki1_1_V4_1_Val0_0_0_MAX
                 If ch_Teki1_1_V4_1_Val0_0_0_active(i, j) = 1 Then
                     ch_Teki1_1_V4_1_Val0_0_0_x(i, j) += CInt(ch_Teki1_1_V4_1_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_V4_1_Val0_0_0_dr(i, j)))
                     ch_Teki1_1_V4_1_Val0_0_0_y(i, j) += CInt(ch_Teki1_1_V4_1_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_V4_1_Val0_0_0_dr(i, j)))
@@ -333,7 +333,7 @@ Partial Public Class Form1
         ' The arrays must be sized to at least (ch_Teki1_1_MAX, 64), which is 65 debris pieces per
         ' enemy.
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 64
+            For j = 0 To ch_Teki1_1_Bakuhatuen1_1_0_MAX
                 ' Parked debris sits far off screen, so it is never drawn and never counted as in
                 ' bounds.
                 ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) = -2550         'Ｘ座標
@@ -353,7 +353,7 @@ Partial Public Class Form1
         Dim rnd As New Random
 
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 64
+            For j = 0 To ch_Teki1_1_Bakuhatuen1_1_0_MAX
                 ' While the enemy's explosion number is between 1 and 18, every inactive debris
                 ' slot is refilled at the enemy position +15. Pieces that fly off early are
                 ' therefore replaced within that window.
@@ -395,7 +395,7 @@ Partial Public Class Form1
 
         ' The arrays must be sized to at least (ch_Teki1_1_MAX, 8), which is 9 items per enemy.
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 8
+            For j = 0 To ch_Item1_1_MAX
                 ' Parked items sit far off screen until they are placed.
                 ch_Item1_1_x(i, j) = -5550       'Ｘ座標
                 ch_Item1_1_y(i, j) = 5550        'Ｙ座標

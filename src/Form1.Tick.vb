@@ -10,7 +10,7 @@ Partial Public Class Form1
     ''' </summary>
     Sub MoveItem1_1()
         For i As Integer = 0 To ch_Teki1_1_MAX
-            For j As Integer = 0 To 8
+            For j As Integer = 0 To ch_Item1_1_MAX
 
                 If m_Itemu_On = 1 Then
 
