@@ -287,8 +287,7 @@ Partial Public Class Form1
                                     If (m_Laser_On = 0) Then
                                         ' Slot 54 is only destroyed once m_GameTime reaches 3200.
                                         ' Before that it still absorbs the shot.
-                                        If (m_GameTime < 3200) Then
-                                        Else
+                                        If (m_GameTime >= 3200) Then
                                             ch_Teki1_1_BonBon(j) = 1
                                         End If
                                     End If

@@ -55,23 +55,23 @@ Partial Public Class Form1
                 ch_Jiki1_1_Shot1_5_Px(m_Suu) += CInt(ch_Jiki1_1_Shot1_5_Dx(m_Suu) * Cos(ch_Jiki1_1_Shot1_5_Dr(m_Suu)))
                 ch_Jiki1_1_Shot1_5_Py(m_Suu) += CInt(ch_Jiki1_1_Shot1_5_Dy(m_Suu) * Sin(ch_Jiki1_1_Shot1_5_Dr(m_Suu)))
                 'Fire Hantei
-                If ch_Jiki1_1_Shot1_5_Py(m_Suu) <= (0 - 100) Or ch_Jiki1_1_Shot1_5_Py(m_Suu) >= (B480 + 100) Then
+                If ch_Jiki1_1_Shot1_5_Py(m_Suu) <= -100 Or ch_Jiki1_1_Shot1_5_Py(m_Suu) >= (B480 + 100) Then
                     ' Only Py is tested, so a shot that curves far sideways stays active until it
                     ' leaves vertically. The parked value -5550 keeps it clear of every hit box
                     ' below.
-                    ch_Jiki1_1_Shot1_5_Px(m_Suu) = -555 * 10
-                    ch_Jiki1_1_Shot1_5_Py(m_Suu) = -555 * 10
+                    ch_Jiki1_1_Shot1_5_Px(m_Suu) = -5550
+                    ch_Jiki1_1_Shot1_5_Py(m_Suu) = -5550
                     ch_Jiki1_1_Shot1_5_Active(m_Suu) = 0
                 End If
                 ' Index ranges: 0-53 are ordinary enemies, 54 and 55 are bosses with their own
                 ' height gates, and 56 up to ch_Teki1_1_MAX are enemies damaged even while the
                 ' laser is on.
-                For ehan As Integer = 0 To ch_Teki1_1_MAX Step +1
+                For ehan As Integer = 0 To ch_Teki1_1_MAX
                     'Teki 0
-                    If ehan >= 0 And ehan <= (54 - 1) Then
+                    If ehan >= 0 And ehan <= 53 Then
                         ' The hit box is a 30x30 shot against a target 30 wide and 60 tall. The
                         ' target must be at Py 190 or lower on screen.
-                        If ch_Teki1_1_Py(ehan) >= 1 * 190 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
+                        If ch_Teki1_1_Py(ehan) >= 190 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
                             ' While m_Laser_On is nonzero, this shot does not mark damage here. It
                             ' is still consumed and still sets the fragment flag.
                             If m_Laser_On = 0 Then ch_Teki1_1_BonBon(ehan) = 1
@@ -82,13 +82,12 @@ Partial Public Class Form1
                         End If
                     End If
                     'Boss
-                    If ehan = (54 - 0) Then
-                        If ch_Teki1_1_Py(ehan) >= 1 * 160 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
+                    If ehan = 54 Then
+                        If ch_Teki1_1_Py(ehan) >= 160 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
                             If m_Laser_On = 0 Then
                                 ' Before m_GameTime 3200, boss 54 takes no damage from this shot,
                                 ' but the shot is still used up.
-                                If m_GameTime < 3200 Then
-                                Else
+                                If m_GameTime >= 3200 Then
                                     ch_Teki1_1_BonBon(ehan) = 1
                                 End If
                             End If
@@ -97,17 +96,17 @@ Partial Public Class Form1
                         End If
                     End If
                     'Boss
-                    If ehan = (54 - (-1)) Then
+                    If ehan = 55 Then
                         ' Boss 55 can only be hit once it is at Py 360 or more.
-                        If ch_Teki1_1_Py(ehan) >= 1 * 360 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
+                        If ch_Teki1_1_Py(ehan) >= 360 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
                             If m_Laser_On = 0 Then ch_Teki1_1_BonBon(ehan) = 1
                             ch_Jiki1_1_Shot1_5_Active(m_Suu) = 0
                             ch_Jiki1_1_Shot1_5_Stb(m_Suu, ehan) = 1
                         End If
                     End If
                     'Teki 1
-                    If ehan >= (54 - (-2)) And ehan <= ch_Teki1_1_MAX Then
-                        If ch_Teki1_1_Py(ehan) >= 1 * 190 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
+                    If ehan >= 56 And ehan <= ch_Teki1_1_MAX Then
+                        If ch_Teki1_1_Py(ehan) >= 190 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
                             ' No m_Laser_On test here, so these indices are always marked.
                             ch_Teki1_1_BonBon(ehan) = 1
                             ch_Jiki1_1_Shot1_5_Active(m_Suu) = 0
@@ -119,26 +118,26 @@ Partial Public Class Form1
                         ' For a target at Py 190 or above, only the fragment flag is set. There is
                         ' no damage and the shot flies on. At exactly 190, both this block and the
                         ' one above match.
-                        If ch_Teki1_1_Py(ehan) <= 1 * 190 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
+                        If ch_Teki1_1_Py(ehan) <= 190 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
                             ch_Jiki1_1_Shot1_5_Stb(m_Suu, ehan) = 1
                         End If
                     End If
                 Next ehan
                 'RenmaKuro
-                For sux As Integer = 0 To ch_Teki1_1_MAX Step +1
+                For sux As Integer = 0 To ch_Teki1_1_MAX
                     For suy As Integer = 0 To ch_Teki1_1_M_Val1_1_0_MAX
                         ' Chain targets are counted only at y of B480 - 500 or more. Their box
                         ' reaches 10 further left and is 40 tall. Hitting them never clears
                         ' Active, so the shot passes through.
-                        If ch_Teki1_1_M_Val1_1_0_y(sux, suy) >= (1 * B480) - 500 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_0_x(sux, suy) - 10 And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_M_Val1_1_0_x(sux, suy) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_0_y(sux, suy) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_M_Val1_1_0_y(sux, suy) + 40 Then
+                        If ch_Teki1_1_M_Val1_1_0_y(sux, suy) >= B480 - 500 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_0_x(sux, suy) - 10 And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_M_Val1_1_0_x(sux, suy) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_0_y(sux, suy) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_M_Val1_1_0_y(sux, suy) + 40 Then
                             ch_Teki1_1_M_Val1_1_0_bonbon(sux, suy) = 1
                         End If
                     Next suy
                 Next sux
                 'RenmaSiro
-                For sux As Integer = 0 To ch_Teki1_1_MAX Step +1
+                For sux As Integer = 0 To ch_Teki1_1_MAX
                     For suy As Integer = 0 To ch_Teki1_1_M_Val1_1_1_MAX
-                        If ch_Teki1_1_M_Val1_1_1_y(sux, suy) >= (1 * B480) - 500 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_x(sux, suy) - 10 And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_M_Val1_1_1_x(sux, suy) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_y(sux, suy) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_M_Val1_1_1_y(sux, suy) + 40 Then
+                        If ch_Teki1_1_M_Val1_1_1_y(sux, suy) >= B480 - 500 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_x(sux, suy) - 10 And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_M_Val1_1_1_x(sux, suy) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_y(sux, suy) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_M_Val1_1_1_y(sux, suy) + 40 Then
                             ch_Teki1_1_M_Val1_1_1_bonbon(sux, suy) = 1
                         End If
                     Next suy
@@ -151,14 +150,14 @@ Partial Public Class Form1
     ''' flags.
     ''' </summary>
     Public Sub InitJiki1_1_Stb1_1_Shot1_5()
-        '2.Reset(ResetSTB)
-        For suki As Integer = 0 To ch_Teki1_1_MAX Step 1
+        'Reset(ResetSTB)
+        For suki As Integer = 0 To ch_Teki1_1_MAX
             For sukn As Integer = 0 To ch_Jiki1_1_Shot1_5_MAX
                 For sukz As Integer = 0 To ch_Jiki1_1_Stb1_1_Shot1_5_MAX
                     ' Idle fragments are parked far off screen, away from every target, and all
                     ' speeds are zeroed.
-                    ch_Jiki1_1_Stb1_1_Shot1_5_Px(suki, sukn, sukz) = -2550 * 1
-                    ch_Jiki1_1_Stb1_1_Shot1_5_Py(suki, sukn, sukz) = -3550 * 1
+                    ch_Jiki1_1_Stb1_1_Shot1_5_Px(suki, sukn, sukz) = -2550
+                    ch_Jiki1_1_Stb1_1_Shot1_5_Py(suki, sukn, sukz) = -3550
                     ch_Jiki1_1_Stb1_1_Shot1_5_Dx(suki, sukn, sukz) = 0
                     ch_Jiki1_1_Stb1_1_Shot1_5_Dy(suki, sukn, sukz) = 0
                     ch_Jiki1_1_Stb1_1_Shot1_5_Active(suki, sukn, sukz) = 0
@@ -171,11 +170,11 @@ Partial Public Class Form1
         ' A new Random is made on every call. On .NET Framework its default seed is the tick
         ' count, so calls made within the same tick draw the same numbers.
         Dim r As New Random
-        '1.Fire On Teki Die
-        For suki As Integer = 0 To ch_Teki1_1_MAX Step 1
+        'Fire On Teki Die
+        For suki As Integer = 0 To ch_Teki1_1_MAX
             For sukn As Integer = 0 To ch_Jiki1_1_Shot1_5_MAX
                 For sukz As Integer = 0 To ch_Jiki1_1_Stb1_1_Shot1_5_MAX
-                    '3.Moving Hantei Ue Shita
+                    'Moving Hantei Ue Shita
                     If ch_Jiki1_1_Stb1_1_Shot1_5_Active(suki, sukn, sukz) = 0 And _
                        ch_Jiki1_1_Shot1_5_Stb(sukn, suki) = 1 Then
                         ' A fragment spawns only while its own slot is idle and the shot-enemy
@@ -194,7 +193,7 @@ Partial Public Class Form1
                         ch_Jiki1_1_Stb1_1_Shot1_5_Active(suki, sukn, sukz) = 1
                         ch_Jiki1_1_Stb1_1_Shot1_5_Sxyct(suki, sukn, sukz) = 0
                     End If
-                    '2.Moving Hantei Ue Shita
+                    'Moving Hantei Ue Shita
                     If ch_Jiki1_1_Stb1_1_Shot1_5_Active(suki, sukn, sukz) = 1 Then
                         ch_Jiki1_1_Stb1_1_Shot1_5_Px(suki, sukn, sukz) += ch_Jiki1_1_Stb1_1_Shot1_5_Dx(suki, sukn, sukz)
                         ch_Jiki1_1_Stb1_1_Shot1_5_Py(suki, sukn, sukz) += ch_Jiki1_1_Stb1_1_Shot1_5_Dy(suki, sukn, sukz)
@@ -207,10 +206,10 @@ Partial Public Class Form1
                         If ch_Jiki1_1_Stb1_1_Shot1_5_Dy(suki, sukn, sukz) = 0 Then
                             ch_Jiki1_1_Stb1_1_Shot1_5_Dy(suki, sukn, sukz) = -20
                         End If
-                        '4.Move Out
-                        If ch_Jiki1_1_Stb1_1_Shot1_5_Px(suki, sukn, sukz) <= (0 - 100) Or ch_Jiki1_1_Stb1_1_Shot1_5_Px(suki, sukn, sukz) >= (WG1366 + 100) Or ch_Jiki1_1_Stb1_1_Shot1_5_Py(suki, sukn, sukz) <= (0 - 100) Or ch_Jiki1_1_Stb1_1_Shot1_5_Py(suki, sukn, sukz) >= (HG768 + 100) Then
-                            ch_Jiki1_1_Stb1_1_Shot1_5_Px(suki, sukn, sukz) = -2550 * 1
-                            ch_Jiki1_1_Stb1_1_Shot1_5_Py(suki, sukn, sukz) = -3550 * 1
+                        'Move Out
+                        If ch_Jiki1_1_Stb1_1_Shot1_5_Px(suki, sukn, sukz) <= -100 Or ch_Jiki1_1_Stb1_1_Shot1_5_Px(suki, sukn, sukz) >= (WG1366 + 100) Or ch_Jiki1_1_Stb1_1_Shot1_5_Py(suki, sukn, sukz) <= -100 Or ch_Jiki1_1_Stb1_1_Shot1_5_Py(suki, sukn, sukz) >= (HG768 + 100) Then
+                            ch_Jiki1_1_Stb1_1_Shot1_5_Px(suki, sukn, sukz) = -2550
+                            ch_Jiki1_1_Stb1_1_Shot1_5_Py(suki, sukn, sukz) = -3550
                             ' The first fragment of the pair to leave clears the pair's flag. The
                             ' other six keep moving if active, but idle ones stay idle until a new
                             ' hit sets the flag again.
@@ -288,15 +287,15 @@ Partial Public Class Form1
                 ch_Jiki1_1_Shot1_6_Px(m_Suu) += CInt(ch_Jiki1_1_Shot1_6_Dx(m_Suu) * Cos(ch_Jiki1_1_Shot1_6_Dr(m_Suu)))
                 ch_Jiki1_1_Shot1_6_Py(m_Suu) += CInt(ch_Jiki1_1_Shot1_6_Dy(m_Suu) * Sin(ch_Jiki1_1_Shot1_6_Dr(m_Suu)))
                 'Fire Hantei
-                If ch_Jiki1_1_Shot1_6_Py(m_Suu) <= (0 - 100) Or ch_Jiki1_1_Shot1_6_Py(m_Suu) >= (B480 + 100) Then
-                    ch_Jiki1_1_Shot1_6_Px(m_Suu) = -555 * 10
-                    ch_Jiki1_1_Shot1_6_Py(m_Suu) = -555 * 10
+                If ch_Jiki1_1_Shot1_6_Py(m_Suu) <= -100 Or ch_Jiki1_1_Shot1_6_Py(m_Suu) >= (B480 + 100) Then
+                    ch_Jiki1_1_Shot1_6_Px(m_Suu) = -5550
+                    ch_Jiki1_1_Shot1_6_Py(m_Suu) = -5550
                     ch_Jiki1_1_Shot1_6_Active(m_Suu) = 0
                 End If
-                For ehan As Integer = 0 To ch_Teki1_1_MAX Step +1
+                For ehan As Integer = 0 To ch_Teki1_1_MAX
                     'Teki 0
-                    If ehan >= 0 And ehan <= (54 - 1) Then
-                        If ch_Teki1_1_Py(ehan) >= 1 * 190 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
+                    If ehan >= 0 And ehan <= 53 Then
+                        If ch_Teki1_1_Py(ehan) >= 190 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
                             If m_Laser_On = 0 Then ch_Teki1_1_BonBon(ehan) = 1
                             ch_Jiki1_1_Shot1_6_Active(m_Suu) = 0
                             ' The first index is the shot slot and the second is the target,
@@ -305,13 +304,12 @@ Partial Public Class Form1
                         End If
                     End If
                     'Boss
-                    If ehan = (54 - 0) Then
-                        If ch_Teki1_1_Py(ehan) >= 1 * 160 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
+                    If ehan = 54 Then
+                        If ch_Teki1_1_Py(ehan) >= 160 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
                             If m_Laser_On = 0 Then
                                 ' Same rule as the other shot: no damage to boss 54 before
                                 ' m_GameTime 3200.
-                                If m_GameTime < 3200 Then
-                                Else
+                                If m_GameTime >= 3200 Then
                                     ch_Teki1_1_BonBon(ehan) = 1
                                 End If
                             End If
@@ -320,16 +318,16 @@ Partial Public Class Form1
                         End If
                     End If
                     'Boss
-                    If ehan = (54 - (-1)) Then
-                        If ch_Teki1_1_Py(ehan) >= 1 * 360 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
+                    If ehan = 55 Then
+                        If ch_Teki1_1_Py(ehan) >= 360 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
                             If m_Laser_On = 0 Then ch_Teki1_1_BonBon(ehan) = 1
                             ch_Jiki1_1_Shot1_6_Active(m_Suu) = 0
                             ch_Jiki1_1_Shot1_6_Stb(m_Suu, ehan) = 1
                         End If
                     End If
                     'Teki 1
-                    If ehan >= (54 - (-2)) And ehan <= ch_Teki1_1_MAX Then
-                        If ch_Teki1_1_Py(ehan) >= 1 * 190 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
+                    If ehan >= 56 And ehan <= ch_Teki1_1_MAX Then
+                        If ch_Teki1_1_Py(ehan) >= 190 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
                             ch_Teki1_1_BonBon(ehan) = 1
                             ch_Jiki1_1_Shot1_6_Active(m_Suu) = 0
                             ch_Jiki1_1_Shot1_6_Stb(m_Suu, ehan) = 1
@@ -339,23 +337,23 @@ Partial Public Class Form1
                     If ehan >= 0 And ehan <= ch_Teki1_1_MAX Then
                         ' Flag only, with no damage and no consumed shot, for targets at Py 190 or
                         ' above.
-                        If ch_Teki1_1_Py(ehan) <= 1 * 190 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
+                        If ch_Teki1_1_Py(ehan) <= 190 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
                             ch_Jiki1_1_Shot1_6_Stb(m_Suu, ehan) = 1
                         End If
                     End If
                 Next ehan
                 'RenmaKuro
-                For sux As Integer = 0 To ch_Teki1_1_MAX Step +1
+                For sux As Integer = 0 To ch_Teki1_1_MAX
                     For suy As Integer = 0 To ch_Teki1_1_M_Val1_1_0_MAX
-                        If ch_Teki1_1_M_Val1_1_0_y(sux, suy) >= (1 * B480) - 500 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_0_x(sux, suy) - 10 And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_M_Val1_1_0_x(sux, suy) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_0_y(sux, suy) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_M_Val1_1_0_y(sux, suy) + 40 Then
+                        If ch_Teki1_1_M_Val1_1_0_y(sux, suy) >= B480 - 500 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_0_x(sux, suy) - 10 And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_M_Val1_1_0_x(sux, suy) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_0_y(sux, suy) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_M_Val1_1_0_y(sux, suy) + 40 Then
                             ch_Teki1_1_M_Val1_1_0_bonbon(sux, suy) = 1
                         End If
                     Next suy
                 Next sux
                 'RenmaSiro
-                For sux As Integer = 0 To ch_Teki1_1_MAX Step +1
+                For sux As Integer = 0 To ch_Teki1_1_MAX
                     For suy As Integer = 0 To ch_Teki1_1_M_Val1_1_1_MAX
-                        If ch_Teki1_1_M_Val1_1_1_y(sux, suy) >= (1 * B480) - 500 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_x(sux, suy) - 10 And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_M_Val1_1_1_x(sux, suy) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_y(sux, suy) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_M_Val1_1_1_y(sux, suy) + 40 Then
+                        If ch_Teki1_1_M_Val1_1_1_y(sux, suy) >= B480 - 500 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_x(sux, suy) - 10 And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_M_Val1_1_1_x(sux, suy) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_y(sux, suy) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_M_Val1_1_1_y(sux, suy) + 40 Then
                             ch_Teki1_1_M_Val1_1_1_bonbon(sux, suy) = 1
                         End If
                     Next suy
@@ -364,12 +362,12 @@ Partial Public Class Form1
         Next m_Suu
     End Sub
     Public Sub InitJiki1_1_Stb1_1_Shot1_6()
-        '2.Reset(ResetSTB)
-        For suki As Integer = 0 To ch_Teki1_1_MAX Step 1
+        'Reset(ResetSTB)
+        For suki As Integer = 0 To ch_Teki1_1_MAX
             For sukn As Integer = 0 To ch_Jiki1_1_Shot1_6_MAX
                 For sukz As Integer = 0 To ch_Jiki1_1_Stb1_1_Shot1_6_MAX
-                    ch_Jiki1_1_Stb1_1_Shot1_6_Px(suki, sukn, sukz) = -2550 * 1
-                    ch_Jiki1_1_Stb1_1_Shot1_6_Py(suki, sukn, sukz) = -3550 * 1
+                    ch_Jiki1_1_Stb1_1_Shot1_6_Px(suki, sukn, sukz) = -2550
+                    ch_Jiki1_1_Stb1_1_Shot1_6_Py(suki, sukn, sukz) = -3550
                     ch_Jiki1_1_Stb1_1_Shot1_6_Dx(suki, sukn, sukz) = 0
                     ch_Jiki1_1_Stb1_1_Shot1_6_Dy(suki, sukn, sukz) = 0
                     ch_Jiki1_1_Stb1_1_Shot1_6_Active(suki, sukn, sukz) = 0
@@ -380,11 +378,11 @@ Partial Public Class Form1
     End Sub
     Public Sub MoveJiki1_1_Stb1_1_Shot1_6()
         Dim r As New Random
-        '1.Fire On Teki Die
-        For suki As Integer = 0 To ch_Teki1_1_MAX Step 1
+        'Fire On Teki Die
+        For suki As Integer = 0 To ch_Teki1_1_MAX
             For sukn As Integer = 0 To ch_Jiki1_1_Shot1_6_MAX
                 For sukz As Integer = 0 To ch_Jiki1_1_Stb1_1_Shot1_6_MAX
-                    '3.Moving Hantei Ue Shita
+                    'Moving Hantei Ue Shita
                     If ch_Jiki1_1_Stb1_1_Shot1_6_Active(suki, sukn, sukz) = 0 And _
                        ch_Jiki1_1_Shot1_6_Stb(sukn, suki) = 1 Then
                         ch_Jiki1_1_Stb1_1_Shot1_6_Px(suki, sukn, sukz) = ch_Teki1_1_Px(suki) + 15
@@ -396,7 +394,7 @@ Partial Public Class Form1
                         ch_Jiki1_1_Stb1_1_Shot1_6_Active(suki, sukn, sukz) = 1
                         ch_Jiki1_1_Stb1_1_Shot1_6_Sxyct(suki, sukn, sukz) = 0
                     End If
-                    '2.Moving Hantei Ue Shita
+                    'Moving Hantei Ue Shita
                     If ch_Jiki1_1_Stb1_1_Shot1_6_Active(suki, sukn, sukz) = 1 Then
                         ch_Jiki1_1_Stb1_1_Shot1_6_Px(suki, sukn, sukz) += ch_Jiki1_1_Stb1_1_Shot1_6_Dx(suki, sukn, sukz)
                         ch_Jiki1_1_Stb1_1_Shot1_6_Py(suki, sukn, sukz) += ch_Jiki1_1_Stb1_1_Shot1_6_Dy(suki, sukn, sukz)
@@ -407,10 +405,10 @@ Partial Public Class Form1
                         If ch_Jiki1_1_Stb1_1_Shot1_6_Dy(suki, sukn, sukz) = 0 Then
                             ch_Jiki1_1_Stb1_1_Shot1_6_Dy(suki, sukn, sukz) = -20
                         End If
-                        '4.Move Out
-                        If ch_Jiki1_1_Stb1_1_Shot1_6_Px(suki, sukn, sukz) <= (0 - 100) Or ch_Jiki1_1_Stb1_1_Shot1_6_Px(suki, sukn, sukz) >= (WG1366 + 100) Or ch_Jiki1_1_Stb1_1_Shot1_6_Py(suki, sukn, sukz) <= (0 - 100) Or ch_Jiki1_1_Stb1_1_Shot1_6_Py(suki, sukn, sukz) >= (HG768 + 100) Then
-                            ch_Jiki1_1_Stb1_1_Shot1_6_Px(suki, sukn, sukz) = -2550 * 1
-                            ch_Jiki1_1_Stb1_1_Shot1_6_Py(suki, sukn, sukz) = -3550 * 1
+                        'Move Out
+                        If ch_Jiki1_1_Stb1_1_Shot1_6_Px(suki, sukn, sukz) <= -100 Or ch_Jiki1_1_Stb1_1_Shot1_6_Px(suki, sukn, sukz) >= (WG1366 + 100) Or ch_Jiki1_1_Stb1_1_Shot1_6_Py(suki, sukn, sukz) <= -100 Or ch_Jiki1_1_Stb1_1_Shot1_6_Py(suki, sukn, sukz) >= (HG768 + 100) Then
+                            ch_Jiki1_1_Stb1_1_Shot1_6_Px(suki, sukn, sukz) = -2550
+                            ch_Jiki1_1_Stb1_1_Shot1_6_Py(suki, sukn, sukz) = -3550
                             ' The first fragment to leave ends spawning for this pair until it is
                             ' hit again.
                             ch_Jiki1_1_Shot1_6_Stb(sukn, suki) = 0
