@@ -104,10 +104,10 @@ Partial Public Class Form1
                             ' start on the ship's right and even beams on its left, and the
                             ' opposite signs make each pair bend the opposite way. After k
                             ' steering frames the offset is PI plus or minus k times this step.
-                            bl_Ray2_ww1_Dr(ti2, rr2) = bl_Ray2_ww1_Dr(ti2, rr2) + (-0.14959965017094254)
+                            bl_Ray2_ww1_Dr(ti2, rr2) = bl_Ray2_ww1_Dr(ti2, rr2) - Math.PI / 21
                         End If
                         If (ti2 = 0 Or ti2 = 2 Or ti2 = 4 Or ti2 = 6 Or ti2 = 8 Or ti2 = 10 Or ti2 = 12 Or ti2 = 14 Or ti2 = 16 Or ti2 = 18 Or ti2 = 20 Or ti2 = 22 Or ti2 = 24 Or ti2 = 26 Or ti2 = 28 Or ti2 = 30 Or ti2 = 32 Or ti2 = 34 Or ti2 = 36 Or ti2 = 38 Or ti2 = 40 Or ti2 = 42 Or ti2 = 44 Or ti2 = 46 Or ti2 = 48 Or ti2 = 50 Or ti2 = 52 Or ti2 = 54) Then
-                            bl_Ray2_ww1_Dr(ti2, rr2) = bl_Ray2_ww1_Dr(ti2, rr2) + (+0.14959965017094254)
+                            bl_Ray2_ww1_Dr(ti2, rr2) = bl_Ray2_ww1_Dr(ti2, rr2) + Math.PI / 21
                         End If
                         bl_Ray2_ww1_Dr2(ti2, rr2) = Math.Atan2((ch_Teki1_1_Py(ti2) + 15) - sp_bl_1y_Ray2_ww1_y(ti2, rr2), (ch_Teki1_1_Px(ti2) + 15) - sp_bl_1y_Ray2_ww1_x(ti2, rr2))
                         bl_Ray2_ww1_D_Mt(ti2, rr2) = (bl_Ray2_ww1_Dr(ti2, rr2) + bl_Ray2_ww1_Dr2(ti2, rr2)) * (180 / Math.PI)

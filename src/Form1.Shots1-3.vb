@@ -96,20 +96,20 @@ Partial Public Class Form1
 
         ' The +10 and -10 cancel, so this shot starts at the player's x. The third stream starts
         ' 20 px further right.
-        ch_Jiki1_1_Shot1_2_Px(m_Suu) = ch_Jiki1_1_Px + 10.0 - 10.0
+        ch_Jiki1_1_Shot1_2_Px(m_Suu) = ch_Jiki1_1_Px + 10 - 10
         ch_Jiki1_1_Shot1_2_Py(m_Suu) = ch_Jiki1_1_Py - 30
         ' Zero speed matters for the accelerating shot types, which then build up from rest by 2
         ' per frame.
         ch_Jiki1_1_Shot1_2_Dx(m_Suu) = 0
         ch_Jiki1_1_Shot1_2_Dy(m_Suu) = 0
         ch_Jiki1_1_Shot1_2_Drt(m_Suu) = 0
-        ' 4.5378 rad is 260° and 4.3633 rad is 250°, both a little left of straight up on a y-down
-        ' screen. For any other Shot1_1_No value the slot keeps its previous angle.
+        ' 260° and 250° are both a little left of straight up on a y-down screen. For any other
+        ' Shot1_1_No value the slot keeps its previous angle.
         If ch_Jiki1_1_Shot1_1_No = 1 Or ch_Jiki1_1_Shot1_1_No = 2 Then
-            ch_Jiki1_1_Shot1_2_Dr(m_Suu) = 4.537856055185257
+            ch_Jiki1_1_Shot1_2_Dr(m_Suu) = 260 * Math.PI / 180
         End If
         If ch_Jiki1_1_Shot1_1_No = 3 Then
-            ch_Jiki1_1_Shot1_2_Dr(m_Suu) = 4.363323129985823
+            ch_Jiki1_1_Shot1_2_Dr(m_Suu) = 250 * Math.PI / 180
         End If
         ch_Jiki1_1_Shot1_2_Stf(m_Suu) = 1
         ch_Jiki1_1_Shot1_2_Acnt(m_Suu) = 0
@@ -161,7 +161,7 @@ Partial Public Class Form1
                 ' cos is 0 and sin is -1, so the shot goes straight up.
                 If m_Jiki_No = 3 Then
                     If ch_Jiki1_1_Shot1_2_Py(i) < ch_Jiki1_1_Py - 150 Then
-                        ch_Jiki1_1_Shot1_2_Dr(i) = 4.71238898038469
+                        ch_Jiki1_1_Shot1_2_Dr(i) = 3 * Math.PI / 2
                     End If
                 End If
                 ' CInt rounds to the nearest integer (halves go to even), so small angles can lose
@@ -395,22 +395,21 @@ Partial Public Class Form1
 
 
     ''' <summary>
-    ''' Mirror of PutJiki1_1Shot1_2: 4.8869 rad is 280° and 5.0615 rad is 290°, the same angles
-    ''' reflected to the right of straight up. At speed 30 and 280°, a shot moves +5 in x and -30 in
-    ''' y each frame.
+    ''' Mirror of PutJiki1_1Shot1_2: 280° and 290° are the same angles reflected to the right of
+    ''' straight up. At speed 30 and 280°, a shot moves +5 in x and -30 in y each frame.
     ''' </summary>
     Private Sub PutJiki1_1Shot1_3(ByVal m_Suu As Integer)
 
-        ch_Jiki1_1_Shot1_3_Px(m_Suu) = ch_Jiki1_1_Px + 10.0 + 10.0
+        ch_Jiki1_1_Shot1_3_Px(m_Suu) = ch_Jiki1_1_Px + 10 + 10
         ch_Jiki1_1_Shot1_3_Py(m_Suu) = ch_Jiki1_1_Py - 30
         ch_Jiki1_1_Shot1_3_Dx(m_Suu) = 0
         ch_Jiki1_1_Shot1_3_Dy(m_Suu) = 0
         ch_Jiki1_1_Shot1_3_Drt(m_Suu) = 0
         If ch_Jiki1_1_Shot1_1_No = 1 Or ch_Jiki1_1_Shot1_1_No = 2 Then
-            ch_Jiki1_1_Shot1_3_Dr(m_Suu) = 4.886921905584122
+            ch_Jiki1_1_Shot1_3_Dr(m_Suu) = 280 * Math.PI / 180
         End If
         If ch_Jiki1_1_Shot1_1_No = 3 Then
-            ch_Jiki1_1_Shot1_3_Dr(m_Suu) = 5.061454830783555
+            ch_Jiki1_1_Shot1_3_Dr(m_Suu) = 290 * Math.PI / 180
         End If
         ch_Jiki1_1_Shot1_3_Stf(m_Suu) = 1
         ch_Jiki1_1_Shot1_3_Acnt(m_Suu) = 0
@@ -452,7 +451,7 @@ Partial Public Class Form1
                 End If
                 If m_Jiki_No = 3 Then
                     If ch_Jiki1_1_Shot1_3_Py(i) < ch_Jiki1_1_Py - 150 Then
-                        ch_Jiki1_1_Shot1_3_Dr(i) = 4.71238898038469
+                        ch_Jiki1_1_Shot1_3_Dr(i) = 3 * Math.PI / 2
                     End If
                 End If
                 ch_Jiki1_1_Shot1_3_Px(i) += CInt(ch_Jiki1_1_Shot1_3_Dx(i) * Math.Cos(ch_Jiki1_1_Shot1_3_Dr(i)))
