@@ -140,8 +140,8 @@ Partial Public Class Form1
         Call InitAutoPlay_Jiki1_1()
         ' Parks the player far outside the visible area, even though ch_Jiki1_1_Active is set to 1
         ' below.
-        ch_Jiki1_1_Px = -5550
-        ch_Jiki1_1_Py = -6550
+        ch_Jiki1_1_Px = Er5550
+        ch_Jiki1_1_Py = Er6550
 
         ch_Jiki1_1_Dx = 0
         ch_Jiki1_1_Dy = 0
@@ -162,8 +162,8 @@ Partial Public Class Form1
         ' Do...Loop While runs the body before it tests, so indices 0 through 9 are written. The
         ' arrays for shot types 1, 2, 3, 5 and 6 must each hold at least 10 entries.
         Do
-            ch_Jiki1_1_Shot1_1_Px(ch_Jiki1_1_Shot1_1_i) = -5550
-            ch_Jiki1_1_Shot1_1_Py(ch_Jiki1_1_Shot1_1_i) = -5550
+            ch_Jiki1_1_Shot1_1_Px(ch_Jiki1_1_Shot1_1_i) = Er5550
+            ch_Jiki1_1_Shot1_1_Py(ch_Jiki1_1_Shot1_1_i) = Er5550
             ch_Jiki1_1_Shot1_1_Dx(ch_Jiki1_1_Shot1_1_i) = 0
             ch_Jiki1_1_Shot1_1_Dy(ch_Jiki1_1_Shot1_1_i) = 0
             ch_Jiki1_1_Shot1_1_Drt(ch_Jiki1_1_Shot1_1_i) = 0
@@ -182,8 +182,8 @@ Partial Public Class Form1
                 ch_Jiki1_1_Shot1_1_j = ch_Jiki1_1_Shot1_1_j + 1
             Loop While ch_Jiki1_1_Shot1_1_j <= ch_Teki1_1_MAX
 
-            ch_Jiki1_1_Shot1_2_Px(ch_Jiki1_1_Shot1_1_i) = -5550
-            ch_Jiki1_1_Shot1_2_Py(ch_Jiki1_1_Shot1_1_i) = -5550
+            ch_Jiki1_1_Shot1_2_Px(ch_Jiki1_1_Shot1_1_i) = Er5550
+            ch_Jiki1_1_Shot1_2_Py(ch_Jiki1_1_Shot1_1_i) = Er5550
             ch_Jiki1_1_Shot1_2_Dx(ch_Jiki1_1_Shot1_1_i) = 0
             ch_Jiki1_1_Shot1_2_Dy(ch_Jiki1_1_Shot1_1_i) = 0
             ch_Jiki1_1_Shot1_2_Drt(ch_Jiki1_1_Shot1_1_i) = 0
@@ -199,8 +199,8 @@ Partial Public Class Form1
                 ch_Jiki1_1_Shot1_2_j = ch_Jiki1_1_Shot1_2_j + 1
             Loop While ch_Jiki1_1_Shot1_2_j <= ch_Teki1_1_MAX
 
-            ch_Jiki1_1_Shot1_3_Px(ch_Jiki1_1_Shot1_1_i) = -5550
-            ch_Jiki1_1_Shot1_3_Py(ch_Jiki1_1_Shot1_1_i) = -5550
+            ch_Jiki1_1_Shot1_3_Px(ch_Jiki1_1_Shot1_1_i) = Er5550
+            ch_Jiki1_1_Shot1_3_Py(ch_Jiki1_1_Shot1_1_i) = Er5550
             ch_Jiki1_1_Shot1_3_Dx(ch_Jiki1_1_Shot1_1_i) = 0
             ch_Jiki1_1_Shot1_3_Dy(ch_Jiki1_1_Shot1_1_i) = 0
             ch_Jiki1_1_Shot1_3_Drt(ch_Jiki1_1_Shot1_1_i) = 0
@@ -216,8 +216,8 @@ Partial Public Class Form1
                 ch_Jiki1_1_Shot1_3_j = ch_Jiki1_1_Shot1_3_j + 1
             Loop While ch_Jiki1_1_Shot1_3_j <= ch_Teki1_1_MAX
 
-            ch_Jiki1_1_Shot1_5_Px(ch_Jiki1_1_Shot1_1_i) = -5550
-            ch_Jiki1_1_Shot1_5_Py(ch_Jiki1_1_Shot1_1_i) = -5550
+            ch_Jiki1_1_Shot1_5_Px(ch_Jiki1_1_Shot1_1_i) = Er5550
+            ch_Jiki1_1_Shot1_5_Py(ch_Jiki1_1_Shot1_1_i) = Er5550
             ch_Jiki1_1_Shot1_5_Dx(ch_Jiki1_1_Shot1_1_i) = 0
             ch_Jiki1_1_Shot1_5_Dy(ch_Jiki1_1_Shot1_1_i) = 0
             ch_Jiki1_1_Shot1_5_Drt(ch_Jiki1_1_Shot1_1_i) = 0
@@ -233,8 +233,8 @@ Partial Public Class Form1
                 ch_Jiki1_1_Shot1_5_j = ch_Jiki1_1_Shot1_5_j + 1
             Loop While ch_Jiki1_1_Shot1_5_j <= ch_Teki1_1_MAX
 
-            ch_Jiki1_1_Shot1_6_Px(ch_Jiki1_1_Shot1_1_i) = -5550
-            ch_Jiki1_1_Shot1_6_Py(ch_Jiki1_1_Shot1_1_i) = -5550
+            ch_Jiki1_1_Shot1_6_Px(ch_Jiki1_1_Shot1_1_i) = Er5550
+            ch_Jiki1_1_Shot1_6_Py(ch_Jiki1_1_Shot1_1_i) = Er5550
             ch_Jiki1_1_Shot1_6_Dx(ch_Jiki1_1_Shot1_1_i) = 0
             ch_Jiki1_1_Shot1_6_Dy(ch_Jiki1_1_Shot1_1_i) = 0
             ch_Jiki1_1_Shot1_6_Drt(ch_Jiki1_1_Shot1_1_i) = 0
@@ -258,8 +258,8 @@ Partial Public Class Form1
         ' Shot types 4 and 7 use their own pool sizes, again inclusive, so ch_Jiki1_1_Shot1_4_MAX
         ' + 1 entries are reset here.
         Do
-            ch_Jiki1_1_Shot1_4_Px(ch_Jiki1_1_Shot1_4_i) = -5550
-            ch_Jiki1_1_Shot1_4_Py(ch_Jiki1_1_Shot1_4_i) = -5550
+            ch_Jiki1_1_Shot1_4_Px(ch_Jiki1_1_Shot1_4_i) = Er5550
+            ch_Jiki1_1_Shot1_4_Py(ch_Jiki1_1_Shot1_4_i) = Er5550
             ch_Jiki1_1_Shot1_4_Dx(ch_Jiki1_1_Shot1_4_i) = 0
             ch_Jiki1_1_Shot1_4_Dy(ch_Jiki1_1_Shot1_4_i) = 0
             ch_Jiki1_1_Shot1_4_Drt(ch_Jiki1_1_Shot1_4_i) = 0
@@ -281,8 +281,8 @@ Partial Public Class Form1
         Dim ch_Jiki1_1_Shot1_7_i As Integer
         ch_Jiki1_1_Shot1_7_i = 0
         Do
-            ch_Jiki1_1_Shot1_7_Px(ch_Jiki1_1_Shot1_7_i) = -5550
-            ch_Jiki1_1_Shot1_7_Py(ch_Jiki1_1_Shot1_7_i) = -5550
+            ch_Jiki1_1_Shot1_7_Px(ch_Jiki1_1_Shot1_7_i) = Er5550
+            ch_Jiki1_1_Shot1_7_Py(ch_Jiki1_1_Shot1_7_i) = Er5550
             ch_Jiki1_1_Shot1_7_Dx(ch_Jiki1_1_Shot1_7_i) = 0
             ch_Jiki1_1_Shot1_7_Dy(ch_Jiki1_1_Shot1_7_i) = 0
             ch_Jiki1_1_Shot1_7_Drt(ch_Jiki1_1_Shot1_7_i) = 0

@@ -536,8 +536,8 @@ Partial Public Class Form1
             ' A shot beyond -100 or HG768+100 is parked at -5550. The hit tests below still run on
             ' this pass, so the parked shot lies far from any target.
             If ch_Jiki1_1_Shot1_1_Py(m_Suu) <= -100 Or ch_Jiki1_1_Shot1_1_Py(m_Suu) >= HG768 + 100 Then
-                ch_Jiki1_1_Shot1_1_Px(m_Suu) = -5550
-                ch_Jiki1_1_Shot1_1_Py(m_Suu) = -5550
+                ch_Jiki1_1_Shot1_1_Px(m_Suu) = Er5550
+                ch_Jiki1_1_Shot1_1_Py(m_Suu) = Er5550
                 ch_Jiki1_1_Shot1_1_Active(m_Suu) = 0
             End If
 

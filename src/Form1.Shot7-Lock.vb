@@ -183,8 +183,8 @@ Partial Public Class Form1
                 ' The margin is 100 pixels past the field. The shot is parked and turned off, but
                 ' the hit tests below still run this frame using the parked position.
                 If ch_Jiki1_1_Shot1_7_Px(a) <= -100 Or ch_Jiki1_1_Shot1_7_Px(a) >= B360 + 100 Or ch_Jiki1_1_Shot1_7_Py(a) <= -100 Or ch_Jiki1_1_Shot1_7_Py(a) >= B480 + 100 Then
-                    ch_Jiki1_1_Shot1_7_Px(a) = -5550
-                    ch_Jiki1_1_Shot1_7_Py(a) = -5550
+                    ch_Jiki1_1_Shot1_7_Px(a) = Er5550
+                    ch_Jiki1_1_Shot1_7_Py(a) = Er5550
                     ch_Jiki1_1_Shot1_7_Active(a) = 0
 
                 End If
@@ -315,7 +315,7 @@ Partial Public Class Form1
 
     Public Sub InitJiki1_1_Lock1_1()
         For a As Integer = 0 To ch_Teki1_1_MAX
-            ch_Jiki1_1_Lock1_1_x(a) = -5550
+            ch_Jiki1_1_Lock1_1_x(a) = Er5550
             ch_Jiki1_1_Lock1_1_y(a) = 5550
             ch_Jiki1_1_Lock1_1_cnt(a) = 0
             ch_Jiki1_1_Lock1_1_cn(a) = 0
@@ -360,7 +360,7 @@ Partial Public Class Form1
 
             Else
                 ' cnt and cn are left as they are; a new lock resets them.
-                ch_Jiki1_1_Lock1_1_x(a) = -5550
+                ch_Jiki1_1_Lock1_1_x(a) = Er5550
                 ch_Jiki1_1_Lock1_1_y(a) = 5550
                 ch_Jiki1_1_Lock1_1_Active(a) = 0
 

@@ -170,8 +170,8 @@ Partial Public Class Form1
                 ch_Jiki1_1_Shot1_2_Py(i) += CInt(ch_Jiki1_1_Shot1_2_Dy(i) * Math.Sin(ch_Jiki1_1_Shot1_2_Dr(i)))
                 ' Only vertical exits remove the shot; sideways drift is not bounded here.
                 If ch_Jiki1_1_Shot1_2_Py(i) <= -100 Or ch_Jiki1_1_Shot1_2_Py(i) >= HG768 + 100 Then
-                    ch_Jiki1_1_Shot1_2_Px(i) = -5550
-                    ch_Jiki1_1_Shot1_2_Py(i) = -5550
+                    ch_Jiki1_1_Shot1_2_Px(i) = Er5550
+                    ch_Jiki1_1_Shot1_2_Py(i) = Er5550
                     ch_Jiki1_1_Shot1_2_Active(i) = 0
                 End If
                 ' The loop does not stop at the first hit. A shot can hit several overlapping
@@ -457,8 +457,8 @@ Partial Public Class Form1
                 ch_Jiki1_1_Shot1_3_Px(i) += CInt(ch_Jiki1_1_Shot1_3_Dx(i) * Math.Cos(ch_Jiki1_1_Shot1_3_Dr(i)))
                 ch_Jiki1_1_Shot1_3_Py(i) += CInt(ch_Jiki1_1_Shot1_3_Dy(i) * Math.Sin(ch_Jiki1_1_Shot1_3_Dr(i)))
                 If ch_Jiki1_1_Shot1_3_Py(i) <= -100 Or ch_Jiki1_1_Shot1_3_Py(i) >= HG768 + 100 Then
-                    ch_Jiki1_1_Shot1_3_Px(i) = -5550
-                    ch_Jiki1_1_Shot1_3_Py(i) = -5550
+                    ch_Jiki1_1_Shot1_3_Px(i) = Er5550
+                    ch_Jiki1_1_Shot1_3_Py(i) = Er5550
                     ch_Jiki1_1_Shot1_3_Active(i) = 0
                 End If
                 For no = 0 To ch_Teki1_1_MAX

@@ -243,8 +243,8 @@ Partial Public Class Form1
                 ' leaves -100 to B480 + 100. The box tests below still run with the parked
                 ' coordinates.
                 If ch_Jiki1_1_Shot1_4_Py(i) <= -100 Or ch_Jiki1_1_Shot1_4_Py(i) >= B480 + 100 Then
-                    ch_Jiki1_1_Shot1_4_Px(i) = -5550
-                    ch_Jiki1_1_Shot1_4_Py(i) = -5550
+                    ch_Jiki1_1_Shot1_4_Px(i) = Er5550
+                    ch_Jiki1_1_Shot1_4_Py(i) = Er5550
                     ch_Jiki1_1_Shot1_4_Active(i) = 0 'jActive
                 End If
 

@@ -59,8 +59,8 @@ Partial Public Class Form1
                     ' Only Py is tested, so a shot that curves far sideways stays active until it
                     ' leaves vertically. The parked value -5550 keeps it clear of every hit box
                     ' below.
-                    ch_Jiki1_1_Shot1_5_Px(m_Suu) = -5550
-                    ch_Jiki1_1_Shot1_5_Py(m_Suu) = -5550
+                    ch_Jiki1_1_Shot1_5_Px(m_Suu) = Er5550
+                    ch_Jiki1_1_Shot1_5_Py(m_Suu) = Er5550
                     ch_Jiki1_1_Shot1_5_Active(m_Suu) = 0
                 End If
                 ' Index ranges: 0-53 are ordinary enemies, 54 and 55 are bosses with their own
@@ -288,8 +288,8 @@ Partial Public Class Form1
                 ch_Jiki1_1_Shot1_6_Py(m_Suu) += CInt(ch_Jiki1_1_Shot1_6_Dy(m_Suu) * Sin(ch_Jiki1_1_Shot1_6_Dr(m_Suu)))
                 'Fire Hantei
                 If ch_Jiki1_1_Shot1_6_Py(m_Suu) <= -100 Or ch_Jiki1_1_Shot1_6_Py(m_Suu) >= (B480 + 100) Then
-                    ch_Jiki1_1_Shot1_6_Px(m_Suu) = -5550
-                    ch_Jiki1_1_Shot1_6_Py(m_Suu) = -5550
+                    ch_Jiki1_1_Shot1_6_Px(m_Suu) = Er5550
+                    ch_Jiki1_1_Shot1_6_Py(m_Suu) = Er5550
                     ch_Jiki1_1_Shot1_6_Active(m_Suu) = 0
                 End If
                 For ehan As Integer = 0 To ch_Teki1_1_MAX

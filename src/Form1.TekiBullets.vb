@@ -397,7 +397,7 @@ Partial Public Class Form1
         For i = 0 To ch_Teki1_1_MAX
             For j = 0 To ch_Item1_1_MAX
                 ' Parked items sit far off screen until they are placed.
-                ch_Item1_1_x(i, j) = -5550       'Ｘ座標
+                ch_Item1_1_x(i, j) = Er5550       'Ｘ座標
                 ch_Item1_1_y(i, j) = 5550        'Ｙ座標
                 ch_Item1_1_dx(i, j) = 0          'Ｘ速度
                 ch_Item1_1_dy(i, j) = 0          'Ｙ速度

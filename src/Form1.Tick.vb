@@ -236,7 +236,7 @@ Partial Public Class Form1
                         ' A y of 5550 passes the ">= B480 + 100" test at the end of this same
                         ' pass, unless B480 is 5450 or more. That test is what frees the slot for
                         ' a new drop.
-                        ch_Item1_1_x(i, j) = -5550
+                        ch_Item1_1_x(i, j) = Er5550
                         ch_Item1_1_y(i, j) = 5550
                         ch_Item1_1_Active2(i, j) = 2
 
@@ -278,7 +278,7 @@ Partial Public Class Form1
                 ' Anything 100 units past B480 is reset. Active2 and dr1_1 are not cleared here.
                 ' The spawn code clears them.
                 If ch_Item1_1_y(i, j) >= B480 + 100 Then
-                    ch_Item1_1_x(i, j) = -5550
+                    ch_Item1_1_x(i, j) = Er5550
                     ch_Item1_1_y(i, j) = 5550
                     ch_Item1_1_dx(i, j) = 0
                     ch_Item1_1_dy(i, j) = 0
