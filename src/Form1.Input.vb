@@ -304,7 +304,7 @@ Partial Public Class Form1
             Size = New Size(376, 519)
             PicOnScreen1.Left = 0
             PicOnScreen1.Top = 0
-            PicOnScreen1.Size = New Size(360, 480)
+            PicOnScreen1.Size = New Size(B360, B480)
         End If
 
         If igs1_1 = 1 Then 'Form1
@@ -317,7 +317,7 @@ Partial Public Class Form1
             ' at y = 533.5 instead.
             PicOnScreen1.Left = 503
             PicOnScreen1.Top = 144
-            PicOnScreen1.Size = New Size(360, 480)
+            PicOnScreen1.Size = New Size(B360, B480)
         End If
 
 
@@ -344,7 +344,7 @@ Partial Public Class Form1
         If igs1_1 = 5 Then 'Form1
             PicOnScreen1.Left = 503
             PicOnScreen1.Top = 144
-            PicOnScreen1.Size = New Size(360, 480)
+            PicOnScreen1.Size = New Size(B360, B480)
         End If
 
         If igs1_1 = 6 Then 'Big1

@@ -29,15 +29,15 @@ Partial Public Class Form1
                 ' Launch delay in frames. St counts up by one per frame and the beam fires at 0,
                 ' so -15 fires after 15 frames and -140 after 140.
                 If (ti2 = 40 Or ti2 = 41) Then
-                    bl_Ray2_ww1_St(ti2) = (0 - 140)
+                    bl_Ray2_ww1_St(ti2) = -140
                 ElseIf ti2 >= 51 And ti2 <= 53 Then
-                    bl_Ray2_ww1_St(ti2) = (0 - 25)
+                    bl_Ray2_ww1_St(ti2) = -25
                 ElseIf (ti2 = 54) Then
-                    bl_Ray2_ww1_St(ti2) = (0 - 140)
+                    bl_Ray2_ww1_St(ti2) = -140
                 ElseIf (ti2 = 55) Then
-                    bl_Ray2_ww1_St(ti2) = (0 - 45)
+                    bl_Ray2_ww1_St(ti2) = -45
                 Else
-                    bl_Ray2_ww1_St(ti2) = (0 - 15)
+                    bl_Ray2_ww1_St(ti2) = -15
                 End If
                 bl_Ray2_ww1_Set_Active(ti2) = 1
             End If

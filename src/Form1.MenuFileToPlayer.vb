@@ -73,7 +73,7 @@ Partial Public Class Form1
             ' 640 / 2 = 384.
             PicOnScreen1.Left = 503
             PicOnScreen1.Top = 144
-            PicOnScreen1.Size = New System.Drawing.Size(360, 480)
+            PicOnScreen1.Size = New System.Drawing.Size(B360, B480)
 
         End If
         ' ToolStripMenuItem has no radio grouping, so every other size item is cleared by hand.

@@ -258,7 +258,7 @@ Partial Public Class Form1
                 ' differs per slot: 190 for 0-53 and for 56 up, 160 for 54, and 360 for 55.
                 For j = 0 To ch_Teki1_1_MAX
                     If j >= 0 And j <= 53 Then
-                        If ch_Teki1_1_Py(j) >= 160 + 30 Then
+                        If ch_Teki1_1_Py(j) >= 190 Then
                             If ch_Jiki1_1_Shot1_4_Px(i) + 30 >= ch_Teki1_1_Px(j) And ch_Jiki1_1_Shot1_4_Px(i) <= ch_Teki1_1_Px(j) + 30 Then
                                 If ch_Jiki1_1_Shot1_4_Py(i) + 30 >= ch_Teki1_1_Py(j) And ch_Jiki1_1_Shot1_4_Py(i) <= ch_Teki1_1_Py(j) + 60 Then
                                     ' With m_Laser_On nonzero, slots 0-55 still absorb the shot
@@ -313,7 +313,7 @@ Partial Public Class Form1
                     End If
 
                     If j >= 56 And j <= ch_Teki1_1_MAX Then
-                        If ch_Teki1_1_Py(j) >= 160 + 30 Then
+                        If ch_Teki1_1_Py(j) >= 190 Then
                             If ch_Jiki1_1_Shot1_4_Px(i) + 30 >= ch_Teki1_1_Px(j) And ch_Jiki1_1_Shot1_4_Px(i) <= ch_Teki1_1_Px(j) + 30 Then
                                 If ch_Jiki1_1_Shot1_4_Py(i) + 30 >= ch_Teki1_1_Py(j) And ch_Jiki1_1_Shot1_4_Py(i) <= ch_Teki1_1_Py(j) + 60 Then
                                     ch_Teki1_1_BonBon(j) = 1
@@ -329,7 +329,7 @@ Partial Public Class Form1
                         ' Enemies with Py at most 190 only get the debris flag: the shot stays
                         ' active and BonBon is untouched. At exactly 190 both this and the
                         ' branches above apply.
-                        If ch_Teki1_1_Py(j) <= 160 + 30 Then
+                        If ch_Teki1_1_Py(j) <= 190 Then
                             If ch_Jiki1_1_Shot1_4_Px(i) + 30 >= ch_Teki1_1_Px(j) And ch_Jiki1_1_Shot1_4_Px(i) <= ch_Teki1_1_Px(j) + 30 Then
                                 If ch_Jiki1_1_Shot1_4_Py(i) + 30 >= ch_Teki1_1_Py(j) And ch_Jiki1_1_Shot1_4_Py(i) <= ch_Teki1_1_Py(j) + 60 Then
                                     ch_Jiki1_1_Shot1_4_Stb(i, j) = 1 'jTrue

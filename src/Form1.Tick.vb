@@ -22,8 +22,8 @@ Partial Public Class Form1
                             ' leave them dirty.
                             If ch_Item1_1_Active(i, j) = 0 And ch_Teki1_1_BonBon_Cnt(i) = 8 Then
 
-                                ch_Item1_1_x(i, j) = ch_Teki1_1_Px(i) + -1
-                                ch_Item1_1_y(i, j) = ch_Teki1_1_Py(i) + -1
+                                ch_Item1_1_x(i, j) = ch_Teki1_1_Px(i) - 1
+                                ch_Item1_1_y(i, j) = ch_Teki1_1_Py(i) - 1
 
 
                                 ch_Item1_1_dx(i, j) = 0
@@ -48,8 +48,8 @@ Partial Public Class Form1
 
                             If ch_Item1_1_Active(i, j) = 0 And ch_Teki1_1_BonBon_Cnt(i) = 8 Then
 
-                                ch_Item1_1_x(i, j) = ch_Teki1_1_Px(i) + -1
-                                ch_Item1_1_y(i, j) = ch_Teki1_1_Py(i) + -1
+                                ch_Item1_1_x(i, j) = ch_Teki1_1_Px(i) - 1
+                                ch_Item1_1_y(i, j) = ch_Teki1_1_Py(i) - 1
 
 
                                 ch_Item1_1_dx(i, j) = 0
@@ -71,8 +71,8 @@ Partial Public Class Form1
 
                             If ch_Item1_1_Active(i, j) = 0 And ch_Teki1_1_BonBon_Cnt(i) = 8 Then
 
-                                ch_Item1_1_x(i, j) = ch_Teki1_1_Px(i) + -1
-                                ch_Item1_1_y(i, j) = ch_Teki1_1_Py(i) + -1
+                                ch_Item1_1_x(i, j) = ch_Teki1_1_Px(i) - 1
+                                ch_Item1_1_y(i, j) = ch_Teki1_1_Py(i) - 1
 
 
                                 ch_Item1_1_dx(i, j) = 0
@@ -96,8 +96,8 @@ Partial Public Class Form1
 
                             If ch_Item1_1_Active(i, j) = 0 And ch_Teki1_1_BonBon_Cnt(i) = 8 Then
 
-                                ch_Item1_1_x(i, j) = ch_Teki1_1_Px(i) + -1
-                                ch_Item1_1_y(i, j) = ch_Teki1_1_Py(i) + -1
+                                ch_Item1_1_x(i, j) = ch_Teki1_1_Px(i) - 1
+                                ch_Item1_1_y(i, j) = ch_Teki1_1_Py(i) - 1
 
 
                                 ch_Item1_1_dx(i, j) = 0
@@ -122,8 +122,8 @@ Partial Public Class Form1
 
                             If ch_Item1_1_Active(i, j) = 0 And ch_Teki1_1_BonBon_Cnt(i) = 8 Then
 
-                                ch_Item1_1_x(i, j) = ch_Teki1_1_Px(i) + -1
-                                ch_Item1_1_y(i, j) = ch_Teki1_1_Py(i) + -1
+                                ch_Item1_1_x(i, j) = ch_Teki1_1_Px(i) - 1
+                                ch_Item1_1_y(i, j) = ch_Teki1_1_Py(i) - 1
 
 
                                 ch_Item1_1_dx(i, j) = 0
