@@ -270,7 +270,7 @@ Partial Public Class Form1
     ''' enemy's center. This goes on until one of its sparks leaves the field and clears the mark.
     ''' </summary>
     Public Sub MoveJiki1_1_Stb1_1_Shot1_7()
-        Dim a As New Random
+        Dim rnd As New Random
 
         For b As Integer = 0 To ch_Teki1_1_MAX
             For c As Integer = 0 To ch_Jiki1_1_Shot1_7_MAX
@@ -280,8 +280,8 @@ Partial Public Class Form1
                         ch_Jiki1_1_Stb1_1_Shot1_7_Py(b, c, d) = ch_Teki1_1_Py(b) + 15
                         ' Two draws of 0-19, less 4, give -23 to 15, leaning negative. For example
                         ' 19 - 0 - 4 = 15 and 0 - 19 - 4 = -23.
-                        ch_Jiki1_1_Stb1_1_Shot1_7_Dx(b, c, d) = a.Next(20) - a.Next(20) - 4
-                        ch_Jiki1_1_Stb1_1_Shot1_7_Dy(b, c, d) = a.Next(20) - a.Next(20) - 4
+                        ch_Jiki1_1_Stb1_1_Shot1_7_Dx(b, c, d) = rnd.Next(20) - rnd.Next(20) - 4
+                        ch_Jiki1_1_Stb1_1_Shot1_7_Dy(b, c, d) = rnd.Next(20) - rnd.Next(20) - 4
                         ch_Jiki1_1_Stb1_1_Shot1_7_Active(b, c, d) = 1
                         ch_Jiki1_1_Stb1_1_Shot1_7_Sxyct(b, c, d) = 0
                     End If

@@ -66,82 +66,82 @@ Partial Public Class Form1
                 ' Index ranges: 0-53 are ordinary enemies, 54 and 55 are bosses with their own
                 ' height gates, and 56 up to ch_Teki1_1_MAX are enemies damaged even while the
                 ' laser is on.
-                For ehan As Integer = 0 To ch_Teki1_1_MAX
+                For m_Suu2 As Integer = 0 To ch_Teki1_1_MAX
                     'Teki 0
-                    If ehan >= 0 And ehan <= 53 Then
+                    If m_Suu2 >= 0 And m_Suu2 <= 53 Then
                         ' The hit box is a 30x30 shot against a target 30 wide and 60 tall. The
                         ' target must be at Py 190 or lower on screen.
-                        If ch_Teki1_1_Py(ehan) >= 190 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
+                        If ch_Teki1_1_Py(m_Suu2) >= 190 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_Px(m_Suu2) And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_Px(m_Suu2) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_Py(m_Suu2) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_Py(m_Suu2) + 60 Then
                             ' While m_Laser_On is nonzero, this shot does not mark damage here. It
                             ' is still consumed and still sets the fragment flag.
-                            If m_Laser_On = 0 Then ch_Teki1_1_BonBon(ehan) = 1
+                            If m_Laser_On = 0 Then ch_Teki1_1_BonBon(m_Suu2) = 1
                             ' Clearing Active does not leave the loop. One shot can hit every
                             ' overlapping target this frame, and the chain checks below still run.
                             ch_Jiki1_1_Shot1_5_Active(m_Suu) = 0
-                            ch_Jiki1_1_Shot1_5_Stb(m_Suu, ehan) = 1
+                            ch_Jiki1_1_Shot1_5_Stb(m_Suu, m_Suu2) = 1
                         End If
                     End If
                     'Boss
-                    If ehan = 54 Then
-                        If ch_Teki1_1_Py(ehan) >= 160 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
+                    If m_Suu2 = 54 Then
+                        If ch_Teki1_1_Py(m_Suu2) >= 160 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_Px(m_Suu2) And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_Px(m_Suu2) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_Py(m_Suu2) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_Py(m_Suu2) + 60 Then
                             If m_Laser_On = 0 Then
                                 ' Before m_GameTime 3200, boss 54 takes no damage from this shot,
                                 ' but the shot is still used up.
                                 If m_GameTime >= 3200 Then
-                                    ch_Teki1_1_BonBon(ehan) = 1
+                                    ch_Teki1_1_BonBon(m_Suu2) = 1
                                 End If
                             End If
                             ch_Jiki1_1_Shot1_5_Active(m_Suu) = 0
-                            ch_Jiki1_1_Shot1_5_Stb(m_Suu, ehan) = 1
+                            ch_Jiki1_1_Shot1_5_Stb(m_Suu, m_Suu2) = 1
                         End If
                     End If
                     'Boss
-                    If ehan = 55 Then
+                    If m_Suu2 = 55 Then
                         ' Boss 55 can only be hit once it is at Py 360 or more.
-                        If ch_Teki1_1_Py(ehan) >= 360 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
-                            If m_Laser_On = 0 Then ch_Teki1_1_BonBon(ehan) = 1
+                        If ch_Teki1_1_Py(m_Suu2) >= 360 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_Px(m_Suu2) And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_Px(m_Suu2) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_Py(m_Suu2) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_Py(m_Suu2) + 60 Then
+                            If m_Laser_On = 0 Then ch_Teki1_1_BonBon(m_Suu2) = 1
                             ch_Jiki1_1_Shot1_5_Active(m_Suu) = 0
-                            ch_Jiki1_1_Shot1_5_Stb(m_Suu, ehan) = 1
+                            ch_Jiki1_1_Shot1_5_Stb(m_Suu, m_Suu2) = 1
                         End If
                     End If
                     'Teki 1
-                    If ehan >= 56 And ehan <= ch_Teki1_1_MAX Then
-                        If ch_Teki1_1_Py(ehan) >= 190 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
+                    If m_Suu2 >= 56 And m_Suu2 <= ch_Teki1_1_MAX Then
+                        If ch_Teki1_1_Py(m_Suu2) >= 190 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_Px(m_Suu2) And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_Px(m_Suu2) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_Py(m_Suu2) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_Py(m_Suu2) + 60 Then
                             ' No m_Laser_On test here, so these indices are always marked.
-                            ch_Teki1_1_BonBon(ehan) = 1
+                            ch_Teki1_1_BonBon(m_Suu2) = 1
                             ch_Jiki1_1_Shot1_5_Active(m_Suu) = 0
-                            ch_Jiki1_1_Shot1_5_Stb(m_Suu, ehan) = 1
+                            ch_Jiki1_1_Shot1_5_Stb(m_Suu, m_Suu2) = 1
                         End If
                     End If
                     'dummy stb set 1
-                    If ehan >= 0 And ehan <= ch_Teki1_1_MAX Then
+                    If m_Suu2 >= 0 And m_Suu2 <= ch_Teki1_1_MAX Then
                         ' For a target at Py 190 or above, only the fragment flag is set. There is
                         ' no damage and the shot flies on. At exactly 190, both this block and the
                         ' one above match.
-                        If ch_Teki1_1_Py(ehan) <= 190 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
-                            ch_Jiki1_1_Shot1_5_Stb(m_Suu, ehan) = 1
+                        If ch_Teki1_1_Py(m_Suu2) <= 190 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_Px(m_Suu2) And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_Px(m_Suu2) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_Py(m_Suu2) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_Py(m_Suu2) + 60 Then
+                            ch_Jiki1_1_Shot1_5_Stb(m_Suu, m_Suu2) = 1
                         End If
                     End If
-                Next ehan
+                Next m_Suu2
                 'RenmaKuro
-                For sux As Integer = 0 To ch_Teki1_1_MAX
-                    For suy As Integer = 0 To ch_Teki1_1_M_Val1_1_0_MAX
+                For m_Suu3 As Integer = 0 To ch_Teki1_1_MAX
+                    For m_Suu4 As Integer = 0 To ch_Teki1_1_M_Val1_1_0_MAX
                         ' Chain targets are counted only at y of B480 - 500 or more. Their box
                         ' reaches 10 further left and is 40 tall. Hitting them never clears
                         ' Active, so the shot passes through.
-                        If ch_Teki1_1_M_Val1_1_0_y(sux, suy) >= B480 - 500 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_0_x(sux, suy) - 10 And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_M_Val1_1_0_x(sux, suy) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_0_y(sux, suy) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_M_Val1_1_0_y(sux, suy) + 40 Then
-                            ch_Teki1_1_M_Val1_1_0_bonbon(sux, suy) = 1
+                        If ch_Teki1_1_M_Val1_1_0_y(m_Suu3, m_Suu4) >= B480 - 500 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_0_x(m_Suu3, m_Suu4) - 10 And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_M_Val1_1_0_x(m_Suu3, m_Suu4) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_0_y(m_Suu3, m_Suu4) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_M_Val1_1_0_y(m_Suu3, m_Suu4) + 40 Then
+                            ch_Teki1_1_M_Val1_1_0_bonbon(m_Suu3, m_Suu4) = 1
                         End If
-                    Next suy
-                Next sux
+                    Next m_Suu4
+                Next m_Suu3
                 'RenmaSiro
-                For sux As Integer = 0 To ch_Teki1_1_MAX
-                    For suy As Integer = 0 To ch_Teki1_1_M_Val1_1_1_MAX
-                        If ch_Teki1_1_M_Val1_1_1_y(sux, suy) >= B480 - 500 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_x(sux, suy) - 10 And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_M_Val1_1_1_x(sux, suy) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_y(sux, suy) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_M_Val1_1_1_y(sux, suy) + 40 Then
-                            ch_Teki1_1_M_Val1_1_1_bonbon(sux, suy) = 1
+                For m_Suu5 As Integer = 0 To ch_Teki1_1_MAX
+                    For m_Suu6 As Integer = 0 To ch_Teki1_1_M_Val1_1_1_MAX
+                        If ch_Teki1_1_M_Val1_1_1_y(m_Suu5, m_Suu6) >= B480 - 500 And ch_Jiki1_1_Shot1_5_Px(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_x(m_Suu5, m_Suu6) - 10 And ch_Jiki1_1_Shot1_5_Px(m_Suu) <= ch_Teki1_1_M_Val1_1_1_x(m_Suu5, m_Suu6) + 30 And ch_Jiki1_1_Shot1_5_Py(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_y(m_Suu5, m_Suu6) And ch_Jiki1_1_Shot1_5_Py(m_Suu) <= ch_Teki1_1_M_Val1_1_1_y(m_Suu5, m_Suu6) + 40 Then
+                            ch_Teki1_1_M_Val1_1_1_bonbon(m_Suu5, m_Suu6) = 1
                         End If
-                    Next suy
-                Next sux
+                    Next m_Suu6
+                Next m_Suu5
             End If
         Next m_Suu
     End Sub
@@ -151,75 +151,75 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitJiki1_1_Stb1_1_Shot1_5()
         'Reset(ResetSTB)
-        For suki As Integer = 0 To ch_Teki1_1_MAX
-            For sukn As Integer = 0 To ch_Jiki1_1_Shot1_5_MAX
-                For sukz As Integer = 0 To ch_Jiki1_1_Stb1_1_Shot1_5_MAX
+        For i As Integer = 0 To ch_Teki1_1_MAX
+            For j As Integer = 0 To ch_Jiki1_1_Shot1_5_MAX
+                For k As Integer = 0 To ch_Jiki1_1_Stb1_1_Shot1_5_MAX
                     ' Idle fragments are parked far off screen, away from every target, and all
                     ' speeds are zeroed.
-                    ch_Jiki1_1_Stb1_1_Shot1_5_Px(suki, sukn, sukz) = -2550
-                    ch_Jiki1_1_Stb1_1_Shot1_5_Py(suki, sukn, sukz) = -3550
-                    ch_Jiki1_1_Stb1_1_Shot1_5_Dx(suki, sukn, sukz) = 0
-                    ch_Jiki1_1_Stb1_1_Shot1_5_Dy(suki, sukn, sukz) = 0
-                    ch_Jiki1_1_Stb1_1_Shot1_5_Active(suki, sukn, sukz) = 0
-                    ch_Jiki1_1_Stb1_1_Shot1_5_Sxyct(suki, sukn, sukz) = 0
-                Next sukz
-            Next sukn
-        Next suki
+                    ch_Jiki1_1_Stb1_1_Shot1_5_Px(i, j, k) = -2550
+                    ch_Jiki1_1_Stb1_1_Shot1_5_Py(i, j, k) = -3550
+                    ch_Jiki1_1_Stb1_1_Shot1_5_Dx(i, j, k) = 0
+                    ch_Jiki1_1_Stb1_1_Shot1_5_Dy(i, j, k) = 0
+                    ch_Jiki1_1_Stb1_1_Shot1_5_Active(i, j, k) = 0
+                    ch_Jiki1_1_Stb1_1_Shot1_5_Sxyct(i, j, k) = 0
+                Next k
+            Next j
+        Next i
     End Sub
     Public Sub MoveJiki1_1_Stb1_1_Shot1_5()
         ' A new Random is made on every call. On .NET Framework its default seed is the tick
         ' count, so calls made within the same tick draw the same numbers.
         Dim r As New Random
         'Fire On Teki Die
-        For suki As Integer = 0 To ch_Teki1_1_MAX
-            For sukn As Integer = 0 To ch_Jiki1_1_Shot1_5_MAX
-                For sukz As Integer = 0 To ch_Jiki1_1_Stb1_1_Shot1_5_MAX
+        For i As Integer = 0 To ch_Teki1_1_MAX
+            For j As Integer = 0 To ch_Jiki1_1_Shot1_5_MAX
+                For k As Integer = 0 To ch_Jiki1_1_Stb1_1_Shot1_5_MAX
                     'Moving Hantei Ue Shita
-                    If ch_Jiki1_1_Stb1_1_Shot1_5_Active(suki, sukn, sukz) = 0 And _
-                       ch_Jiki1_1_Shot1_5_Stb(sukn, suki) = 1 Then
+                    If ch_Jiki1_1_Stb1_1_Shot1_5_Active(i, j, k) = 0 And _
+                       ch_Jiki1_1_Shot1_5_Stb(j, i) = 1 Then
                         ' A fragment spawns only while its own slot is idle and the shot-enemy
                         ' pair is flagged. A flag that stays set over several frames therefore
                         ' never restarts fragments already in flight. The +15 puts it at the
                         ' middle of the 30-wide enemy box.
-                        ch_Jiki1_1_Stb1_1_Shot1_5_Px(suki, sukn, sukz) = ch_Teki1_1_Px(suki) + 15
-                        ch_Jiki1_1_Stb1_1_Shot1_5_Py(suki, sukn, sukz) = ch_Teki1_1_Py(suki) + 15
+                        ch_Jiki1_1_Stb1_1_Shot1_5_Px(i, j, k) = ch_Teki1_1_Px(i) + 15
+                        ch_Jiki1_1_Stb1_1_Shot1_5_Py(i, j, k) = ch_Teki1_1_Py(i) + 15
                         ' Each r.Next(20) gives 0 to 19, so the difference spans -19 to 19 and the
                         ' -4 shifts it to -23 to 15. For example, 3 - 12 - 4 = -13. More fragments
                         ' go left than right.
-                        ch_Jiki1_1_Stb1_1_Shot1_5_Dx(suki, sukn, sukz) = r.Next(20) - r.Next(20) - 4
+                        ch_Jiki1_1_Stb1_1_Shot1_5_Dx(i, j, k) = r.Next(20) - r.Next(20) - 4
                         ' Same range, -23 to 15, so more fragments rise than fall. The speed never
                         ' changes after this, so each fragment flies in a straight line.
-                        ch_Jiki1_1_Stb1_1_Shot1_5_Dy(suki, sukn, sukz) = r.Next(20) - r.Next(20) - 4
-                        ch_Jiki1_1_Stb1_1_Shot1_5_Active(suki, sukn, sukz) = 1
-                        ch_Jiki1_1_Stb1_1_Shot1_5_Sxyct(suki, sukn, sukz) = 0
+                        ch_Jiki1_1_Stb1_1_Shot1_5_Dy(i, j, k) = r.Next(20) - r.Next(20) - 4
+                        ch_Jiki1_1_Stb1_1_Shot1_5_Active(i, j, k) = 1
+                        ch_Jiki1_1_Stb1_1_Shot1_5_Sxyct(i, j, k) = 0
                     End If
                     'Moving Hantei Ue Shita
-                    If ch_Jiki1_1_Stb1_1_Shot1_5_Active(suki, sukn, sukz) = 1 Then
-                        ch_Jiki1_1_Stb1_1_Shot1_5_Px(suki, sukn, sukz) += ch_Jiki1_1_Stb1_1_Shot1_5_Dx(suki, sukn, sukz)
-                        ch_Jiki1_1_Stb1_1_Shot1_5_Py(suki, sukn, sukz) += ch_Jiki1_1_Stb1_1_Shot1_5_Dy(suki, sukn, sukz)
-                        If ch_Jiki1_1_Stb1_1_Shot1_5_Dx(suki, sukn, sukz) = 0 Then
-                            ch_Jiki1_1_Stb1_1_Shot1_5_Dx(suki, sukn, sukz) = 0
+                    If ch_Jiki1_1_Stb1_1_Shot1_5_Active(i, j, k) = 1 Then
+                        ch_Jiki1_1_Stb1_1_Shot1_5_Px(i, j, k) += ch_Jiki1_1_Stb1_1_Shot1_5_Dx(i, j, k)
+                        ch_Jiki1_1_Stb1_1_Shot1_5_Py(i, j, k) += ch_Jiki1_1_Stb1_1_Shot1_5_Dy(i, j, k)
+                        If ch_Jiki1_1_Stb1_1_Shot1_5_Dx(i, j, k) = 0 Then
+                            ch_Jiki1_1_Stb1_1_Shot1_5_Dx(i, j, k) = 0
                         End If
                         ' This runs after the move, so a zero vertical speed moves 0 this frame
                         ' and -20 (upward) from the next. If both speeds were 0, the fragment
                         ' would never reach an edge and its slot would stay busy forever.
-                        If ch_Jiki1_1_Stb1_1_Shot1_5_Dy(suki, sukn, sukz) = 0 Then
-                            ch_Jiki1_1_Stb1_1_Shot1_5_Dy(suki, sukn, sukz) = -20
+                        If ch_Jiki1_1_Stb1_1_Shot1_5_Dy(i, j, k) = 0 Then
+                            ch_Jiki1_1_Stb1_1_Shot1_5_Dy(i, j, k) = -20
                         End If
                         'Move Out
-                        If ch_Jiki1_1_Stb1_1_Shot1_5_Px(suki, sukn, sukz) <= -100 Or ch_Jiki1_1_Stb1_1_Shot1_5_Px(suki, sukn, sukz) >= (WG1366 + 100) Or ch_Jiki1_1_Stb1_1_Shot1_5_Py(suki, sukn, sukz) <= -100 Or ch_Jiki1_1_Stb1_1_Shot1_5_Py(suki, sukn, sukz) >= (HG768 + 100) Then
-                            ch_Jiki1_1_Stb1_1_Shot1_5_Px(suki, sukn, sukz) = -2550
-                            ch_Jiki1_1_Stb1_1_Shot1_5_Py(suki, sukn, sukz) = -3550
+                        If ch_Jiki1_1_Stb1_1_Shot1_5_Px(i, j, k) <= -100 Or ch_Jiki1_1_Stb1_1_Shot1_5_Px(i, j, k) >= (WG1366 + 100) Or ch_Jiki1_1_Stb1_1_Shot1_5_Py(i, j, k) <= -100 Or ch_Jiki1_1_Stb1_1_Shot1_5_Py(i, j, k) >= (HG768 + 100) Then
+                            ch_Jiki1_1_Stb1_1_Shot1_5_Px(i, j, k) = -2550
+                            ch_Jiki1_1_Stb1_1_Shot1_5_Py(i, j, k) = -3550
                             ' The first fragment of the pair to leave clears the pair's flag. The
                             ' other six keep moving if active, but idle ones stay idle until a new
                             ' hit sets the flag again.
-                            ch_Jiki1_1_Shot1_5_Stb(sukn, suki) = 0
-                            ch_Jiki1_1_Stb1_1_Shot1_5_Active(suki, sukn, sukz) = 0
+                            ch_Jiki1_1_Shot1_5_Stb(j, i) = 0
+                            ch_Jiki1_1_Stb1_1_Shot1_5_Active(i, j, k) = 0
                         End If
                     End If
-                Next sukz
-            Next sukn
-        Next suki
+                Next k
+            Next j
+        Next i
     End Sub
 
     Private Sub PutJiki1_1Shot1_6(ByVal m_Suu As Integer)
@@ -292,132 +292,132 @@ Partial Public Class Form1
                     ch_Jiki1_1_Shot1_6_Py(m_Suu) = Er5550
                     ch_Jiki1_1_Shot1_6_Active(m_Suu) = 0
                 End If
-                For ehan As Integer = 0 To ch_Teki1_1_MAX
+                For m_Suu2 As Integer = 0 To ch_Teki1_1_MAX
                     'Teki 0
-                    If ehan >= 0 And ehan <= 53 Then
-                        If ch_Teki1_1_Py(ehan) >= 190 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
-                            If m_Laser_On = 0 Then ch_Teki1_1_BonBon(ehan) = 1
+                    If m_Suu2 >= 0 And m_Suu2 <= 53 Then
+                        If ch_Teki1_1_Py(m_Suu2) >= 190 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_Px(m_Suu2) And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_Px(m_Suu2) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_Py(m_Suu2) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_Py(m_Suu2) + 60 Then
+                            If m_Laser_On = 0 Then ch_Teki1_1_BonBon(m_Suu2) = 1
                             ch_Jiki1_1_Shot1_6_Active(m_Suu) = 0
                             ' The first index is the shot slot and the second is the target,
                             ' matching the reads in MoveJiki1_1_Stb1_1_Shot1_6.
-                            ch_Jiki1_1_Shot1_6_Stb(m_Suu, ehan) = 1
+                            ch_Jiki1_1_Shot1_6_Stb(m_Suu, m_Suu2) = 1
                         End If
                     End If
                     'Boss
-                    If ehan = 54 Then
-                        If ch_Teki1_1_Py(ehan) >= 160 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
+                    If m_Suu2 = 54 Then
+                        If ch_Teki1_1_Py(m_Suu2) >= 160 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_Px(m_Suu2) And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_Px(m_Suu2) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_Py(m_Suu2) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_Py(m_Suu2) + 60 Then
                             If m_Laser_On = 0 Then
                                 ' Same rule as the other shot: no damage to boss 54 before
                                 ' m_GameTime 3200.
                                 If m_GameTime >= 3200 Then
-                                    ch_Teki1_1_BonBon(ehan) = 1
+                                    ch_Teki1_1_BonBon(m_Suu2) = 1
                                 End If
                             End If
                             ch_Jiki1_1_Shot1_6_Active(m_Suu) = 0
-                            ch_Jiki1_1_Shot1_6_Stb(m_Suu, ehan) = 1
+                            ch_Jiki1_1_Shot1_6_Stb(m_Suu, m_Suu2) = 1
                         End If
                     End If
                     'Boss
-                    If ehan = 55 Then
-                        If ch_Teki1_1_Py(ehan) >= 360 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
-                            If m_Laser_On = 0 Then ch_Teki1_1_BonBon(ehan) = 1
+                    If m_Suu2 = 55 Then
+                        If ch_Teki1_1_Py(m_Suu2) >= 360 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_Px(m_Suu2) And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_Px(m_Suu2) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_Py(m_Suu2) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_Py(m_Suu2) + 60 Then
+                            If m_Laser_On = 0 Then ch_Teki1_1_BonBon(m_Suu2) = 1
                             ch_Jiki1_1_Shot1_6_Active(m_Suu) = 0
-                            ch_Jiki1_1_Shot1_6_Stb(m_Suu, ehan) = 1
+                            ch_Jiki1_1_Shot1_6_Stb(m_Suu, m_Suu2) = 1
                         End If
                     End If
                     'Teki 1
-                    If ehan >= 56 And ehan <= ch_Teki1_1_MAX Then
-                        If ch_Teki1_1_Py(ehan) >= 190 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
-                            ch_Teki1_1_BonBon(ehan) = 1
+                    If m_Suu2 >= 56 And m_Suu2 <= ch_Teki1_1_MAX Then
+                        If ch_Teki1_1_Py(m_Suu2) >= 190 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_Px(m_Suu2) And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_Px(m_Suu2) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_Py(m_Suu2) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_Py(m_Suu2) + 60 Then
+                            ch_Teki1_1_BonBon(m_Suu2) = 1
                             ch_Jiki1_1_Shot1_6_Active(m_Suu) = 0
-                            ch_Jiki1_1_Shot1_6_Stb(m_Suu, ehan) = 1
+                            ch_Jiki1_1_Shot1_6_Stb(m_Suu, m_Suu2) = 1
                         End If
                     End If
                     'dummy stb set 1
-                    If ehan >= 0 And ehan <= ch_Teki1_1_MAX Then
+                    If m_Suu2 >= 0 And m_Suu2 <= ch_Teki1_1_MAX Then
                         ' Flag only, with no damage and no consumed shot, for targets at Py 190 or
                         ' above.
-                        If ch_Teki1_1_Py(ehan) <= 190 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_Px(ehan) And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_Px(ehan) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_Py(ehan) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_Py(ehan) + 60 Then
-                            ch_Jiki1_1_Shot1_6_Stb(m_Suu, ehan) = 1
+                        If ch_Teki1_1_Py(m_Suu2) <= 190 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_Px(m_Suu2) And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_Px(m_Suu2) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_Py(m_Suu2) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_Py(m_Suu2) + 60 Then
+                            ch_Jiki1_1_Shot1_6_Stb(m_Suu, m_Suu2) = 1
                         End If
                     End If
-                Next ehan
+                Next m_Suu2
                 'RenmaKuro
-                For sux As Integer = 0 To ch_Teki1_1_MAX
-                    For suy As Integer = 0 To ch_Teki1_1_M_Val1_1_0_MAX
-                        If ch_Teki1_1_M_Val1_1_0_y(sux, suy) >= B480 - 500 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_0_x(sux, suy) - 10 And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_M_Val1_1_0_x(sux, suy) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_0_y(sux, suy) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_M_Val1_1_0_y(sux, suy) + 40 Then
-                            ch_Teki1_1_M_Val1_1_0_bonbon(sux, suy) = 1
+                For m_Suu3 As Integer = 0 To ch_Teki1_1_MAX
+                    For m_Suu4 As Integer = 0 To ch_Teki1_1_M_Val1_1_0_MAX
+                        If ch_Teki1_1_M_Val1_1_0_y(m_Suu3, m_Suu4) >= B480 - 500 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_0_x(m_Suu3, m_Suu4) - 10 And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_M_Val1_1_0_x(m_Suu3, m_Suu4) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_0_y(m_Suu3, m_Suu4) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_M_Val1_1_0_y(m_Suu3, m_Suu4) + 40 Then
+                            ch_Teki1_1_M_Val1_1_0_bonbon(m_Suu3, m_Suu4) = 1
                         End If
-                    Next suy
-                Next sux
+                    Next m_Suu4
+                Next m_Suu3
                 'RenmaSiro
-                For sux As Integer = 0 To ch_Teki1_1_MAX
-                    For suy As Integer = 0 To ch_Teki1_1_M_Val1_1_1_MAX
-                        If ch_Teki1_1_M_Val1_1_1_y(sux, suy) >= B480 - 500 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_x(sux, suy) - 10 And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_M_Val1_1_1_x(sux, suy) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_y(sux, suy) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_M_Val1_1_1_y(sux, suy) + 40 Then
-                            ch_Teki1_1_M_Val1_1_1_bonbon(sux, suy) = 1
+                For m_Suu5 As Integer = 0 To ch_Teki1_1_MAX
+                    For m_Suu6 As Integer = 0 To ch_Teki1_1_M_Val1_1_1_MAX
+                        If ch_Teki1_1_M_Val1_1_1_y(m_Suu5, m_Suu6) >= B480 - 500 And ch_Jiki1_1_Shot1_6_Px(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_x(m_Suu5, m_Suu6) - 10 And ch_Jiki1_1_Shot1_6_Px(m_Suu) <= ch_Teki1_1_M_Val1_1_1_x(m_Suu5, m_Suu6) + 30 And ch_Jiki1_1_Shot1_6_Py(m_Suu) + 30 >= ch_Teki1_1_M_Val1_1_1_y(m_Suu5, m_Suu6) And ch_Jiki1_1_Shot1_6_Py(m_Suu) <= ch_Teki1_1_M_Val1_1_1_y(m_Suu5, m_Suu6) + 40 Then
+                            ch_Teki1_1_M_Val1_1_1_bonbon(m_Suu5, m_Suu6) = 1
                         End If
-                    Next suy
-                Next sux
+                    Next m_Suu6
+                Next m_Suu5
             End If
         Next m_Suu
     End Sub
     Public Sub InitJiki1_1_Stb1_1_Shot1_6()
         'Reset(ResetSTB)
-        For suki As Integer = 0 To ch_Teki1_1_MAX
-            For sukn As Integer = 0 To ch_Jiki1_1_Shot1_6_MAX
-                For sukz As Integer = 0 To ch_Jiki1_1_Stb1_1_Shot1_6_MAX
-                    ch_Jiki1_1_Stb1_1_Shot1_6_Px(suki, sukn, sukz) = -2550
-                    ch_Jiki1_1_Stb1_1_Shot1_6_Py(suki, sukn, sukz) = -3550
-                    ch_Jiki1_1_Stb1_1_Shot1_6_Dx(suki, sukn, sukz) = 0
-                    ch_Jiki1_1_Stb1_1_Shot1_6_Dy(suki, sukn, sukz) = 0
-                    ch_Jiki1_1_Stb1_1_Shot1_6_Active(suki, sukn, sukz) = 0
-                    ch_Jiki1_1_Stb1_1_Shot1_6_Sxyct(suki, sukn, sukz) = 0
-                Next sukz
-            Next sukn
-        Next suki
+        For i As Integer = 0 To ch_Teki1_1_MAX
+            For j As Integer = 0 To ch_Jiki1_1_Shot1_6_MAX
+                For k As Integer = 0 To ch_Jiki1_1_Stb1_1_Shot1_6_MAX
+                    ch_Jiki1_1_Stb1_1_Shot1_6_Px(i, j, k) = -2550
+                    ch_Jiki1_1_Stb1_1_Shot1_6_Py(i, j, k) = -3550
+                    ch_Jiki1_1_Stb1_1_Shot1_6_Dx(i, j, k) = 0
+                    ch_Jiki1_1_Stb1_1_Shot1_6_Dy(i, j, k) = 0
+                    ch_Jiki1_1_Stb1_1_Shot1_6_Active(i, j, k) = 0
+                    ch_Jiki1_1_Stb1_1_Shot1_6_Sxyct(i, j, k) = 0
+                Next k
+            Next j
+        Next i
     End Sub
     Public Sub MoveJiki1_1_Stb1_1_Shot1_6()
         Dim r As New Random
         'Fire On Teki Die
-        For suki As Integer = 0 To ch_Teki1_1_MAX
-            For sukn As Integer = 0 To ch_Jiki1_1_Shot1_6_MAX
-                For sukz As Integer = 0 To ch_Jiki1_1_Stb1_1_Shot1_6_MAX
+        For i As Integer = 0 To ch_Teki1_1_MAX
+            For j As Integer = 0 To ch_Jiki1_1_Shot1_6_MAX
+                For k As Integer = 0 To ch_Jiki1_1_Stb1_1_Shot1_6_MAX
                     'Moving Hantei Ue Shita
-                    If ch_Jiki1_1_Stb1_1_Shot1_6_Active(suki, sukn, sukz) = 0 And _
-                       ch_Jiki1_1_Shot1_6_Stb(sukn, suki) = 1 Then
-                        ch_Jiki1_1_Stb1_1_Shot1_6_Px(suki, sukn, sukz) = ch_Teki1_1_Px(suki) + 15
-                        ch_Jiki1_1_Stb1_1_Shot1_6_Py(suki, sukn, sukz) = ch_Teki1_1_Py(suki) + 15
+                    If ch_Jiki1_1_Stb1_1_Shot1_6_Active(i, j, k) = 0 And _
+                       ch_Jiki1_1_Shot1_6_Stb(j, i) = 1 Then
+                        ch_Jiki1_1_Stb1_1_Shot1_6_Px(i, j, k) = ch_Teki1_1_Px(i) + 15
+                        ch_Jiki1_1_Stb1_1_Shot1_6_Py(i, j, k) = ch_Teki1_1_Py(i) + 15
                         ' Range -23 to 15 on each axis, the same as for the other shot's
                         ' fragments.
-                        ch_Jiki1_1_Stb1_1_Shot1_6_Dx(suki, sukn, sukz) = r.Next(20) - r.Next(20) - 4
-                        ch_Jiki1_1_Stb1_1_Shot1_6_Dy(suki, sukn, sukz) = r.Next(20) - r.Next(20) - 4
-                        ch_Jiki1_1_Stb1_1_Shot1_6_Active(suki, sukn, sukz) = 1
-                        ch_Jiki1_1_Stb1_1_Shot1_6_Sxyct(suki, sukn, sukz) = 0
+                        ch_Jiki1_1_Stb1_1_Shot1_6_Dx(i, j, k) = r.Next(20) - r.Next(20) - 4
+                        ch_Jiki1_1_Stb1_1_Shot1_6_Dy(i, j, k) = r.Next(20) - r.Next(20) - 4
+                        ch_Jiki1_1_Stb1_1_Shot1_6_Active(i, j, k) = 1
+                        ch_Jiki1_1_Stb1_1_Shot1_6_Sxyct(i, j, k) = 0
                     End If
                     'Moving Hantei Ue Shita
-                    If ch_Jiki1_1_Stb1_1_Shot1_6_Active(suki, sukn, sukz) = 1 Then
-                        ch_Jiki1_1_Stb1_1_Shot1_6_Px(suki, sukn, sukz) += ch_Jiki1_1_Stb1_1_Shot1_6_Dx(suki, sukn, sukz)
-                        ch_Jiki1_1_Stb1_1_Shot1_6_Py(suki, sukn, sukz) += ch_Jiki1_1_Stb1_1_Shot1_6_Dy(suki, sukn, sukz)
-                        If ch_Jiki1_1_Stb1_1_Shot1_6_Dx(suki, sukn, sukz) = 0 Then
-                            ch_Jiki1_1_Stb1_1_Shot1_6_Dx(suki, sukn, sukz) = 0
+                    If ch_Jiki1_1_Stb1_1_Shot1_6_Active(i, j, k) = 1 Then
+                        ch_Jiki1_1_Stb1_1_Shot1_6_Px(i, j, k) += ch_Jiki1_1_Stb1_1_Shot1_6_Dx(i, j, k)
+                        ch_Jiki1_1_Stb1_1_Shot1_6_Py(i, j, k) += ch_Jiki1_1_Stb1_1_Shot1_6_Dy(i, j, k)
+                        If ch_Jiki1_1_Stb1_1_Shot1_6_Dx(i, j, k) = 0 Then
+                            ch_Jiki1_1_Stb1_1_Shot1_6_Dx(i, j, k) = 0
                         End If
                         ' Keeps a fragment with both speeds 0 from staying on screen forever.
-                        If ch_Jiki1_1_Stb1_1_Shot1_6_Dy(suki, sukn, sukz) = 0 Then
-                            ch_Jiki1_1_Stb1_1_Shot1_6_Dy(suki, sukn, sukz) = -20
+                        If ch_Jiki1_1_Stb1_1_Shot1_6_Dy(i, j, k) = 0 Then
+                            ch_Jiki1_1_Stb1_1_Shot1_6_Dy(i, j, k) = -20
                         End If
                         'Move Out
-                        If ch_Jiki1_1_Stb1_1_Shot1_6_Px(suki, sukn, sukz) <= -100 Or ch_Jiki1_1_Stb1_1_Shot1_6_Px(suki, sukn, sukz) >= (WG1366 + 100) Or ch_Jiki1_1_Stb1_1_Shot1_6_Py(suki, sukn, sukz) <= -100 Or ch_Jiki1_1_Stb1_1_Shot1_6_Py(suki, sukn, sukz) >= (HG768 + 100) Then
-                            ch_Jiki1_1_Stb1_1_Shot1_6_Px(suki, sukn, sukz) = -2550
-                            ch_Jiki1_1_Stb1_1_Shot1_6_Py(suki, sukn, sukz) = -3550
+                        If ch_Jiki1_1_Stb1_1_Shot1_6_Px(i, j, k) <= -100 Or ch_Jiki1_1_Stb1_1_Shot1_6_Px(i, j, k) >= (WG1366 + 100) Or ch_Jiki1_1_Stb1_1_Shot1_6_Py(i, j, k) <= -100 Or ch_Jiki1_1_Stb1_1_Shot1_6_Py(i, j, k) >= (HG768 + 100) Then
+                            ch_Jiki1_1_Stb1_1_Shot1_6_Px(i, j, k) = -2550
+                            ch_Jiki1_1_Stb1_1_Shot1_6_Py(i, j, k) = -3550
                             ' The first fragment to leave ends spawning for this pair until it is
                             ' hit again.
-                            ch_Jiki1_1_Shot1_6_Stb(sukn, suki) = 0
-                            ch_Jiki1_1_Stb1_1_Shot1_6_Active(suki, sukn, sukz) = 0
+                            ch_Jiki1_1_Shot1_6_Stb(j, i) = 0
+                            ch_Jiki1_1_Stb1_1_Shot1_6_Active(i, j, k) = 0
                         End If
                     End If
-                Next sukz
-            Next sukn
-        Next suki
+                Next k
+            Next j
+        Next i
     End Sub
 
 End Class
