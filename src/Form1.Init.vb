@@ -336,9 +336,7 @@ Partial Public Class Form1
         Dim ch_Teki1_1_i As Integer
         ch_Teki1_1_i = 0
         Do
-            ' This centres a span 30 wide across the B360 width. A difference of 240 gives X 120,
-            ' and an odd difference such as 241 also gives 120, because CInt sends halves to the
-            ' even neighbour.
+            ' This centres a span 30 wide across the B360 width: (360 - 30) / 2 = 165.
             ch_Teki1_1_Px(ch_Teki1_1_i) = CInt((B360 - 30) / 2)
             ' Enemies start far above the visible area with Active 0.
             ch_Teki1_1_Py(ch_Teki1_1_i) = -2550
