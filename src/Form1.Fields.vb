@@ -4,10 +4,6 @@ Partial Public Class Form1
     Dim m_Back_No As Integer = 0, m_Jiki_No As Integer = 1, m_Jiki_Suu As Integer = 50000
     Dim m_Lock_On As Integer = 1, m_Lock_On_No As Integer = 1, m_Laser_On As Integer = 1, m_Laser_On_No As Integer = 1
 
-    ''' <summary>
-    ''' These counters are Integer. With Visual Basic's default integer overflow checking, going
-    ''' past 2,147,483,647 raises an OverflowException instead of wrapping.
-    ''' </summary>
     Dim m_GameTime As Integer = 0, m_Score As Integer = 0, m_Gekituisuu As Integer = 0, m_Itemusuu As Integer = 0, m_CoinItemusuu As Integer = 0, m_Totalsuu As Integer = 0 _
     , m_HiScore As Integer = 0
     Dim WG1366 As Integer = 1366, HG768 As Integer = 768
@@ -231,10 +227,6 @@ Partial Public Class Form1
     Dim ch_Item1_1_cnt1_1(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer, ch_Item1_1_cn1_1(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer, ch_Item1_1_dr1_1(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer
     Dim ch_Item1_1_acnt(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer, ch_Item1_1_Active(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer, ch_Item1_1_Active2(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer
 
-    ''' <summary>
-    ''' Field initializers run before InitializeComponent in this constructor, so every array
-    ''' declared above is allocated first.
-    ''' </summary>
     Public Sub New()
         InitializeComponent()
     End Sub

@@ -46,9 +46,6 @@ Partial Public Class Form1
     End Sub
 
 
-    ''' <summary>
-    ''' Close raises FormClosing, where a handler can still cancel it.
-    ''' </summary>
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
     End Sub

@@ -254,12 +254,6 @@ Partial Public Class Form1
 
     'コントロールの宣言
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
-    ''' <summary>
-    ''' WithEvents lets methods attach to these controls with Handles clauses. Assigning a new
-    ''' control to one of these fields detaches those handlers from the old control and attaches
-    ''' them to the new one. Assigning Nothing detaches them. Each field is Nothing until the
-    ''' control is created.
-    ''' </summary>
     Friend WithEvents PicOnScreen1 As System.Windows.Forms.PictureBox
     Friend WithEvents picTitle01 As System.Windows.Forms.PictureBox
     Friend WithEvents picTitle02 As System.Windows.Forms.PictureBox
@@ -334,11 +328,6 @@ Partial Public Class Form1
     Friend WithEvents picCd_Im_0_2 As System.Windows.Forms.PictureBox
     Friend WithEvents picCd_Im_0_3 As System.Windows.Forms.PictureBox
     Friend WithEvents picCd_Im_0_4 As System.Windows.Forms.PictureBox
-    ''' <summary>
-    ''' These menu fields are Friend, so code anywhere in this assembly can reach them, but other
-    ''' assemblies cannot. Their Click handlers run on the UI thread, between Timer1 ticks rather
-    ''' than during one.
-    ''' </summary>
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Stage1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
